@@ -91,9 +91,9 @@ Friend Class dlgFont
 					' The size text is a number plus a two-character unit, for example "10.5pt"
 					' gives 10.5 and "pt". Text shorter than two characters, or a value outside
 					' the control's range, throws and jumps to the Catch.
-					NUDFontSize.Value = CDec(Left(FName, Len(FName) - 2))
+					NUDFontSize.Value = CDec(Strings.Left(FName, Len(FName) - 2))
 					' Any suffix other than "mm" is treated as points.
-					If Right(FName, 2) = "mm" Then
+					If Strings.Right(FName, 2) = "mm" Then
 						cmbTani.Text = "mm"
 					Else
 						cmbTani.Text = "pt"
@@ -112,8 +112,8 @@ Friend Class dlgFont
 					cmbAlign.Enabled = True
 					lblFontName.Text = frmTanafuda.lblFontName_Hinban.Text
 					FName = frmTanafuda.lblFontSize_Hinban.Text
-					NUDFontSize.Value = CDec(Left(FName, Len(FName) - 2))
-					If Right(FName, 2) = "mm" Then
+					NUDFontSize.Value = CDec(Strings.Left(FName, Len(FName) - 2))
+					If Strings.Right(FName, 2) = "mm" Then
 						cmbTani.Text = "mm"
 					Else
 						cmbTani.Text = "pt"
@@ -129,8 +129,8 @@ Friend Class dlgFont
 					cmbAlign.Enabled = True
 					lblFontName.Text = frmTanafuda.lblFontName_Hinmei.Text
 					FName = frmTanafuda.lblFontSize_Hinmei.Text
-					NUDFontSize.Value = CDec(Left(FName, Len(FName) - 2))
-					If Right(FName, 2) = "mm" Then
+					NUDFontSize.Value = CDec(Strings.Left(FName, Len(FName) - 2))
+					If Strings.Right(FName, 2) = "mm" Then
 						cmbTani.Text = "mm"
 					Else
 						cmbTani.Text = "pt"
@@ -146,8 +146,8 @@ Friend Class dlgFont
 					cmbAlign.Enabled = True
 					lblFontName.Text = frmTanafuda.lblFontName_Kingaku.Text
 					FName = frmTanafuda.lblFontSize_Kingaku.Text
-					NUDFontSize.Value = CDec(Left(FName, Len(FName) - 2))
-					If Right(FName, 2) = "mm" Then
+					NUDFontSize.Value = CDec(Strings.Left(FName, Len(FName) - 2))
+					If Strings.Right(FName, 2) = "mm" Then
 						cmbTani.Text = "mm"
 					Else
 						cmbTani.Text = "pt"
@@ -163,8 +163,8 @@ Friend Class dlgFont
 					cmbAlign.Enabled = True
 					lblFontName.Text = frmTanafuda.lblFontName_Tax.Text
 					FName = frmTanafuda.lblFontSize_Tax.Text
-					NUDFontSize.Value = CDec(Left(FName, Len(FName) - 2))
-					If Right(FName, 2) = "mm" Then
+					NUDFontSize.Value = CDec(Strings.Left(FName, Len(FName) - 2))
+					If Strings.Right(FName, 2) = "mm" Then
 						cmbTani.Text = "mm"
 					Else
 						cmbTani.Text = "pt"
@@ -180,8 +180,8 @@ Friend Class dlgFont
 					cmbAlign.Enabled = True
 					lblFontName.Text = frmTanafuda.lblFontName_Alt.Text
 					FName = frmTanafuda.lblFontSize_Alt.Text
-					NUDFontSize.Value = CDec(Left(FName, Len(FName) - 2))
-					If Right(FName, 2) = "mm" Then
+					NUDFontSize.Value = CDec(Strings.Left(FName, Len(FName) - 2))
+					If Strings.Right(FName, 2) = "mm" Then
 						cmbTani.Text = "mm"
 					Else
 						cmbTani.Text = "pt"
@@ -202,8 +202,8 @@ Friend Class dlgFont
 					lblFontName.Text = frmTanafuda.lblFontName_YMark.Text
 					List1.Text = lblFontName.Text
 					FName = frmTanafuda.lblFontSize_YMark.Text
-					NUDFontSize.Value = CDec(Left(FName, Len(FName) - 2))
-					If Right(FName, 2) = "mm" Then
+					NUDFontSize.Value = CDec(Strings.Left(FName, Len(FName) - 2))
+					If Strings.Right(FName, 2) = "mm" Then
 						cmbTani.Text = "mm"
 					Else
 						cmbTani.Text = "pt"
@@ -217,8 +217,8 @@ Friend Class dlgFont
 					cmbAlign.Enabled = True
 					lblFontName.Text = frmNefuda.lblCFontName_0.Text
 					FName = frmNefuda.lblCFontSize_0.Text
-					NUDFontSize.Value = CDec(Left(FName, Len(FName) - 2))
-					If Right(FName, 2) = "mm" Then
+					NUDFontSize.Value = CDec(Strings.Left(FName, Len(FName) - 2))
+					If Strings.Right(FName, 2) = "mm" Then
 						cmbTani.Text = "mm"
 					Else
 						cmbTani.Text = "pt"
@@ -234,8 +234,8 @@ Friend Class dlgFont
 					cmbAlign.Enabled = True
 					lblFontName.Text = frmNefuda.lblCFontName_1.Text
 					FName = frmNefuda.lblCFontSize_1.Text
-					NUDFontSize.Value = CDec(Left(FName, Len(FName) - 2))
-					If Right(FName, 2) = "mm" Then
+					NUDFontSize.Value = CDec(Strings.Left(FName, Len(FName) - 2))
+					If Strings.Right(FName, 2) = "mm" Then
 						cmbTani.Text = "mm"
 					Else
 						cmbTani.Text = "pt"
@@ -251,8 +251,8 @@ Friend Class dlgFont
 					cmbAlign.Enabled = True
 					lblFontName.Text = frmNefuda.lblCFontName_2.Text
 					FName = frmNefuda.lblCFontSize_2.Text
-					NUDFontSize.Value = CDec(Left(FName, Len(FName) - 2))
-					If Right(FName, 2) = "mm" Then
+					NUDFontSize.Value = CDec(Strings.Left(FName, Len(FName) - 2))
+					If Strings.Right(FName, 2) = "mm" Then
 						cmbTani.Text = "mm"
 					Else
 						cmbTani.Text = "pt"
@@ -268,8 +268,8 @@ Friend Class dlgFont
 					cmbAlign.Enabled = True
 					lblFontName.Text = frmNefuda.lblCFontName_3.Text
 					FName = frmNefuda.lblCFontSize_3.Text
-					NUDFontSize.Value = CDec(Left(FName, Len(FName) - 2))
-					If Right(FName, 2) = "mm" Then
+					NUDFontSize.Value = CDec(Strings.Left(FName, Len(FName) - 2))
+					If Strings.Right(FName, 2) = "mm" Then
 						cmbTani.Text = "mm"
 					Else
 						cmbTani.Text = "pt"
@@ -285,8 +285,8 @@ Friend Class dlgFont
 					cmbAlign.Enabled = True
 					lblFontName.Text = frmNefuda.lblCFontName_4.Text
 					FName = frmNefuda.lblCFontSize_4.Text
-					NUDFontSize.Value = CDec(Left(FName, Len(FName) - 2))
-					If Right(FName, 2) = "mm" Then
+					NUDFontSize.Value = CDec(Strings.Left(FName, Len(FName) - 2))
+					If Strings.Right(FName, 2) = "mm" Then
 						cmbTani.Text = "mm"
 					Else
 						cmbTani.Text = "pt"

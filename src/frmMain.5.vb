@@ -115,16 +115,16 @@ ErrorHandler:
                     _OptionType_0.Checked = True
                     _OptionType_1.Checked = False
                     txtBarCode.MaxLength = 12
-                    txtBarCode.Text = Left(.SubItems(5).Text, 12)
-                    If Right(.SubItems(5).Text, 1) <> GetCheckDigit(txtBarCode.Text) Then
+                    txtBarCode.Text = Strings.Left(.SubItems(5).Text, 12)
+                    If Strings.Right(.SubItems(5).Text, 1) <> GetCheckDigit(txtBarCode.Text) Then
                         MsgBox("バーコード・チェックデジット(最右桁)が違います." & """登録ボタンで修正します.", MsgBoxStyle.Critical, "チェックデジット")
                     End If
                 Case 8          ' UPCEの場合
                     _OptionType_0.Checked = False
                     _OptionType_1.Checked = True
                     txtBarCode.MaxLength = 7
-                    txtBarCode.Text = Left(.SubItems(5).Text, 7)
-                    If Right(.SubItems(5).Text, 1) <> GetCheckDigit(txtBarCode.Text) Then
+                    txtBarCode.Text = Strings.Left(.SubItems(5).Text, 7)
+                    If Strings.Right(.SubItems(5).Text, 1) <> GetCheckDigit(txtBarCode.Text) Then
                         MsgBox("バーコード・チェックデジット(最右桁)が違います." & """登録ボタンで修正します.", MsgBoxStyle.Critical, "チェックデジット")
                     End If
                 Case 12         ' EAN(CD抜き)の場合

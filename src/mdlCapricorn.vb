@@ -179,20 +179,11 @@ Module mdlCapricorn
         Dim strDTJanCode As String          'JANコード（20）
     End Structure
 
-    'INIファイル操作
-    Declare Function GetPrivateProfileString Lib "KERNEL32.DLL" Alias "GetPrivateProfileStringA" (ByVal lpAppName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As String, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
-    Declare Function WritePrivateProfileString Lib "KERNEL32.DLL" Alias "WritePrivateProfileStringA" (ByVal lpAppName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
+    'INIファイル操作・ShellExecute・SetWindowPos は stubs/Win32Api.vb
 
-    Declare Function ShellExecute Lib "shell32.dll" Alias "ShellExecuteA" _
-    (ByVal hwnd As Integer, _
-     ByVal lpOperation As String, _
-     ByVal lpFile As String, _
-     ByVal lpParameters As String, _
-     ByVal lpDirectory As String, _
-     ByVal nShowCmd As Integer) _
-As Integer
-
-    Declare Function SetWindowPos Lib "user32" (ByVal hwnd As Integer, ByVal hWndInsertAfter As Integer, ByVal X As Integer, ByVal Y As Integer, ByVal cx As Integer, ByVal cy As Integer, ByVal wFlags As Integer) As Integer
+    Public Const HWND_TOPMOST As Integer = -1
+    Public Const SWP_NOSIZE As Integer = &H1
+    Public Const SWP_NOMOVE As Integer = &H2
 
     ''' <summary>
     ''' Reads under HKEY_CURRENT_USER only. Any exception, such as a bad key path, returns "".
