@@ -14,7 +14,7 @@ Partial Friend Class frmMain
         Dim intRem As Integer
         Dim strVal As String
 
-        strVal = GetReg(HKEY_CURRENT_USER, "Software\MQ SolmeLor\HpcMaker", "S")
+        strVal = GetReg(HKEY_CURRENT_USER, "Software\BelleTo\HpcMaker", "S")
         ' A missing value or "0" is treated as broken setup. End then stops the process at once,
         ' and nothing after it runs.
         If Not (strVal = "0") And Not (strVal = "") Then

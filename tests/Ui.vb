@@ -1,17 +1,69 @@
-' Test helper: answers the modal boxes that the program opens while a test drives it.
+' Test helper: drives the program on one UI thread (My.Forms default instances belong to the thread
+' that made them) and answers the modal boxes that it opens.
 Imports System.Reflection
+Imports System.Threading
 
 Friend Module Ui
 
     ''' <summary>Every box answered during the last Run: its title, then its message for a MsgBox.</summary>
     Friend ReadOnly Seen As New List(Of String)
 
-    ''' <summary>Runs action; each modal box that opens meanwhile gets the next answer, in order.</summary>
+    Private ReadOnly Marshal As Control = StartUiThread()
+
+    Private Function StartUiThread() As Control
+        Dim made As Control = Nothing
+        Dim ready As New ManualResetEvent(False)
+        Dim t As New Thread(Sub()
+                                made = New Control()
+                                made.CreateControl()
+                                ready.Set()
+                                Application.Run()
+                            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.IsBackground = True
+        t.Start()
+        ready.WaitOne()
+        ' Mono aborts a UI thread that is still running at exit, which fails the run.
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub()
+                                                            made.Invoke(New MethodInvoker(AddressOf Application.ExitThread))
+                                                            t.Join(5000)
+                                                        End Sub
+        Return made
+    End Function
+
+    ''' <summary>Runs action on the UI thread; each modal box that opens meanwhile gets the next answer, in order.</summary>
     Friend Sub Run(ByVal action As Action, ParamArray ByVal answers() As Action(Of Form))
+        Dim failure As Exception = Nothing
+        Marshal.Invoke(New MethodInvoker(Sub()
+                                             Try
+                                                 RunHere(action, answers)
+                                             Catch ex As Exception
+                                                 failure = ex
+                                             End Try
+                                         End Sub))
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+    End Sub
+
+    ''' <summary>Shows the main window as the program starts (the trial notice answered OK) and returns it.</summary>
+    Friend Function Start() As frmMain
+        Dim main As frmMain = Nothing
+        ' The first start copies BarCode from beside the exe, which here is the test runner's folder.
+        Dim barCode As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "MQ SolmeLor", "HpcMakerEx", "BarCode")
+        If Not Directory.Exists(barCode) Then My.Computer.FileSystem.CopyDirectory(Path.Combine(Path.GetDirectoryName(GetType(frmMain).Assembly.Location), "BarCode"), barCode)
+        Marshal.Invoke(New MethodInvoker(Sub()
+                                             RunHere(Sub()
+                                                         main = HpcMakerEx.My.MyProject.Forms.frmMain
+                                                         If Not main.Visible Then main.Show()
+                                                     End Sub, {Reply(DialogResult.OK)}, False)
+                                         End Sub))
+        Return main
+    End Function
+
+    Private Sub RunHere(ByVal action As Action, ByVal answers() As Action(Of Form), Optional ByVal strict As Boolean = True)
         Dim queue As New Queue(Of Action(Of Form))(answers)
         Dim answered As New HashSet(Of Form)
         Seen.Clear()
-        Using timer As New Timer With {.Interval = 50}
+        Using timer As New System.Windows.Forms.Timer With {.Interval = 50}
             AddHandler timer.Tick,
                 Sub()
                     For Each f As Form In Application.OpenForms
@@ -19,7 +71,10 @@ Friend Module Ui
                             answered.Add(f)
                             Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
                             Seen.Add(f.Text & If(text Is Nothing, "", ": " & CStr(text.GetValue(f))))
-                            If queue.Count = 0 Then Throw New InvalidOperationException("unexpected box: " & Seen(Seen.Count - 1))
+                            If queue.Count = 0 Then
+                                f.DialogResult = DialogResult.Cancel
+                                Throw New InvalidOperationException("unexpected box: " & Seen(Seen.Count - 1))
+                            End If
                             queue.Dequeue()(f)
                             Exit For
                         End If
@@ -28,7 +83,7 @@ Friend Module Ui
             timer.Start()
             action()
         End Using
-        Assert.Empty(queue)
+        If strict Then Assert.Empty(queue)
     End Sub
 
     ''' <summary>An answer that closes the box with this result (a MsgBox button, or OK/Cancel).</summary>
