@@ -229,7 +229,7 @@ Partial Friend Class frmMain
         End Try
     End Sub
 
-    Private Sub ComboBoxTax_SelectedIndexChanged_1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ComboBoxTax_SelectedIndexChanged_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBoxTax.SelectedIndexChanged
         Dim cur As Decimal
 
         ' 一時退避
@@ -266,7 +266,7 @@ Partial Friend Class frmMain
     ''' SelectionChangeCommitted fires only when the user picks an item, so setting the rate from
     ''' code does not mark the data as changed.
     ''' </summary>
-    Private Sub ComboBoxTax_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ComboBoxTax_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBoxTax.SelectionChangeCommitted
         mdlCapricorn.blnChanged = True
 
     End Sub

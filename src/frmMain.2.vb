@@ -84,7 +84,7 @@ Partial Friend Class frmMain
 
         Call SetTxtBackColor()
 
-        strBarCodePath = strAppDataPath & "\BarCode\"
+        strBarCodePath = IO.Path.Combine(strAppDataPath, "BarCode") & IO.Path.DirectorySeparatorChar
 
         Me.Width = My.Settings.App_Width
         Me.Height = My.Settings.App_Height

@@ -11,7 +11,7 @@ Partial Class frmMain
         CalcData()
     End Sub
 
-    Public Sub mnuCyoufu_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuCyoufu.Click
+    Public Sub mnuCyoufu_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuCyoufu.Click, cmdCyofu.Click
         ' The dialog opens even when the list is empty, but its create button and count controls
         ' are disabled and blnExistData is False.
         If ListView1.Items.Count <> 0 Then
@@ -51,7 +51,7 @@ Partial Class frmMain
         End If
     End Sub
 
-    Public Sub mnuDaicyo_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuDaicyo.Click
+    Public Sub mnuDaicyo_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuDaicyo.Click, cmdDaicyo.Click
         ' As with price tags, the ledger dialog opens either way, and the create button follows
         ' whether the list has rows.
         If ListView1.Items.Count <> 0 Then
@@ -74,7 +74,7 @@ Partial Class frmMain
         ListMoveDown()
     End Sub
 
-    Public Sub mnuEnd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuEnd.Click
+    Public Sub mnuEnd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuEnd.Click, cmdQuit.Click
         Me.Close()
     End Sub
 
@@ -579,7 +579,7 @@ ErrorHandler:
         End Try
     End Sub
 
-    Public Sub mnuTanafuda_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuTanafuda.Click
+    Public Sub mnuTanafuda_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuTanafuda.Click, cmdTanafuda.Click
         ' With data, the create button is left as it is. It is disabled only when the list is
         ' empty.
         If ListView1.Items.Count <> 0 Then

@@ -103,8 +103,8 @@ Err_Renamed:
             mdlCapricorn.strMyDocumentPath = strMyDocumentPath & "\MQ SolmeLor"
             mdlCapricorn.strMyDocPath = mdlCapricorn.strMyDocumentPath & "\値札データ"
             Dim strApplicationDataPath As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData)
-            mdlCapricorn.strApplicationDataPath = strApplicationDataPath & "\MQ SolmeLor"
-            mdlCapricorn.strAppDataPath = mdlCapricorn.strApplicationDataPath & "\HpcMakerEx"
+            mdlCapricorn.strApplicationDataPath = Path.Combine(strApplicationDataPath, "MQ SolmeLor")
+            mdlCapricorn.strAppDataPath = Path.Combine(mdlCapricorn.strApplicationDataPath, "HpcMakerEx")
             mdlCapricorn.ProgramFilesPath = My.Computer.FileSystem.SpecialDirectories.ProgramFiles
         Catch ex As Exception
             ' The splash is closed first so it does not stay open alongside the error box.
@@ -247,8 +247,8 @@ Err_Renamed:
                 WriteFile()
                 MsgBox(strFileName & " を上書き保存しました.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "上書き保存確認")
             End If
-            ' The Yes path returns 0 whether or not a file was written.
-            CheckSaveFile = 0
+            ' WriteFile clears blnChanged once the file is written; a cancelled or failed save stops.
+            If blnChanged Then CheckSaveFile = 0 : Exit Function
             blnChanged = False
         ElseIf ret = System.Windows.Forms.DialogResult.Cancel Then
             'キャンセルがクリックされたとき
@@ -265,7 +265,7 @@ Err_Renamed:
     End Function
 
     ''' <summary>
-    ''' Returns 0 to stop the caller and 1 to continue. Only the No answer continues.
+    ''' Returns 0 to stop the caller and 1 to continue: No, or Yes once the CSV is written.
     ''' </summary>
     Private Function CheckSaveExcelAsCsv() As Short
         On Error GoTo Err_Renamed
@@ -287,13 +287,13 @@ Err_Renamed:
                 strFileName = SaveFileDialog1.FileName
                 Me.WriteFile()
             End If
-            ' The title and status bar are updated even when the save dialog was cancelled.
+            ' WriteFile clears blnBeExcel once the file is written; a cancelled or failed save stops.
+            If blnBeExcel Then CheckSaveExcelAsCsv = 0 : Exit Function
             Me.Text = "はいぱー値札作成 EX [" & Dir(strFileName) & "]"
             _StatusBar1_Panel2.Text = strFileName
             mnuSave.Enabled = True
             blnChanged = False
             blnBeExcel = False
-            CheckSaveExcelAsCsv = 0
         ElseIf intReturn = System.Windows.Forms.DialogResult.No Then
             'NOが押されたとき
             blnChanged = False
@@ -555,7 +555,7 @@ Err_Renamed:
         ListView1.Focus()
     End Sub
 
-    Private Sub すべてのチェックを解除ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub すべてのチェックを解除ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles すべてのチェックを解除ToolStripMenuItem.Click
         Cursor.Current = Cursors.WaitCursor
         ' ListView オブジェクトの再描画を停止します
         With Me.ListView1
@@ -571,7 +571,7 @@ Err_Renamed:
         Cursor.Current = Cursors.Default
     End Sub
 
-    Private Sub すべてにチェックToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub すべてにチェックToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles すべてにチェックToolStripMenuItem.Click
         Cursor.Current = Cursors.WaitCursor
         ' ListView オブジェクトの再描画を停止します
         With Me.ListView1
@@ -586,7 +586,7 @@ Err_Renamed:
         Cursor.Current = Cursors.Default
     End Sub
 
-    Private Sub txtBarCode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtBarCode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtBarCode.KeyPress
         ' Only digits and backspace are accepted.
         If ((e.KeyChar < "0" Or e.KeyChar > "9")) And e.KeyChar <> Chr(System.Windows.Forms.Keys.Back) Then
             e.Handled = True
@@ -594,7 +594,7 @@ Err_Renamed:
 
     End Sub
 
-    Private Sub txt価格_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txt価格_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt価格.KeyPress
         ' Blocks space through comma, slash and everything above 9. Digits, minus, period and
         ' control keys such as backspace get through.
         If (e.KeyChar >= " " And e.KeyChar < "-") Or (e.KeyChar > "9") Or (e.KeyChar = "/") Then
@@ -610,20 +610,20 @@ Err_Renamed:
     End Sub
 
 
-    Private Sub txt商品名_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txt商品名_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt商品名.KeyPress
         ' Comma and double quote are refused because the list is saved as CSV.
         If e.KeyChar = Chr(44) Or e.KeyChar = Chr(34) Then
             e.Handled = True
         End If
     End Sub
 
-    Private Sub txt品番_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txt品番_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt品番.KeyPress
         If e.KeyChar = Chr(44) Or e.KeyChar = Chr(34) Then
             e.Handled = True
         End If
     End Sub
 
-    Private Sub txt本体価格_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txt本体価格_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt本体価格.KeyPress
         If (e.KeyChar >= " " And e.KeyChar < "-") Or (e.KeyChar > "9") Or (e.KeyChar = "/") Then
             e.Handled = True
         End If
@@ -634,23 +634,23 @@ Err_Renamed:
         intWhichText = 1
     End Sub
 
-    Private Sub cmd新規_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmd新規_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd新規.Click
         NewData()
     End Sub
 
-    Private Sub cmdDelete_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdDelete_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
         DelData()
     End Sub
 
-    Private Sub cmdPutGrid_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdPutGrid_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPutGrid.Click
         PutData()
     End Sub
 
-    Private Sub cmdCalc_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdCalc_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCalc.Click
         CalcData()
     End Sub
 
-    Private Sub txt備考_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txt備考_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt備考.KeyPress
         If e.KeyChar = Chr(44) Or e.KeyChar = Chr(34) Then
             e.Handled = True
         End If
@@ -660,20 +660,20 @@ Err_Renamed:
     ''' <summary>
     ''' The maximum barcode length follows the selected barcode type.
     ''' </summary>
-    Private Sub _OptionType_0_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub _OptionType_0_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles _OptionType_0.CheckedChanged
         txtBarCode.MaxLength = 12
     End Sub
 
-    Private Sub _OptionType_1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub _OptionType_1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles _OptionType_1.CheckedChanged
         txtBarCode.MaxLength = 7
     End Sub
 
-    Private Sub cmdUp_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdUp_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdUp.Click
         ListMoveUp()
     End Sub
 
 
-    Private Sub cmdDown_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdDown_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDown.Click
         ListMoveDown()
     End Sub
 
