@@ -8,6 +8,9 @@ Friend Module Ui
     ''' <summary>Every box answered during the last Run: its title, then its message for a MsgBox.</summary>
     Friend ReadOnly Seen As New List(Of String)
 
+    ''' <summary>The boxes answered when the main window was first shown.</summary>
+    Friend StartSeen As String = ""
+
     Private ReadOnly Marshal As Control = StartUiThread()
 
     Private Function StartUiThread() As Control
@@ -55,6 +58,7 @@ Friend Module Ui
                                                          main = HpcMakerEx.My.MyProject.Forms.frmMain
                                                          If Not main.Visible Then main.Show()
                                                      End Sub, {Reply(DialogResult.OK)}, False)
+                                             If main.Visible AndAlso StartSeen = "" Then StartSeen = String.Join("|", Seen)
                                          End Sub))
         Return main
     End Function
