@@ -1,6 +1,7 @@
 ' Test helper: drives the program on one UI thread (My.Forms default instances belong to the thread
 ' that made them) and answers the modal boxes that it opens.
 Imports System.Reflection
+Imports System.Linq
 Imports System.Threading
 
 Friend Module Ui
@@ -57,6 +58,12 @@ Friend Module Ui
                                              RunHere(Sub()
                                                          main = HpcMakerEx.My.MyProject.Forms.frmMain
                                                          If Not main.Visible Then main.Show()
+                                                         ' The splash keeps the window disabled for its two seconds.
+                                                         Dim until As Date = Now.AddSeconds(10)
+                                                         Do While Not main.Enabled AndAlso Now < until
+                                                             Application.DoEvents()
+                                                             Thread.Sleep(20)
+                                                         Loop
                                                      End Sub, {Reply(DialogResult.OK)}, False)
                                              If main.Visible AndAlso StartSeen = "" Then StartSeen = String.Join("|", Seen)
                                          End Sub))
@@ -66,6 +73,7 @@ Friend Module Ui
     Private Sub RunHere(ByVal action As Action, ByVal answers() As Action(Of Form), Optional ByVal strict As Boolean = True)
         Dim queue As New Queue(Of Action(Of Form))(answers)
         Dim answered As New HashSet(Of Form)
+        Dim unexpected As String = Nothing
         Seen.Clear()
         Using timer As New System.Windows.Forms.Timer With {.Interval = 50}
             AddHandler timer.Tick,
@@ -76,10 +84,11 @@ Friend Module Ui
                             Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
                             Seen.Add(f.Text & If(text Is Nothing, "", ": " & CStr(text.GetValue(f))))
                             If queue.Count = 0 Then
+                                unexpected = Seen(Seen.Count - 1)
                                 f.DialogResult = DialogResult.Cancel
-                                Throw New InvalidOperationException("unexpected box: " & Seen(Seen.Count - 1))
+                            Else
+                                queue.Dequeue()(f)
                             End If
-                            queue.Dequeue()(f)
                             Exit For
                         End If
                     Next
@@ -87,8 +96,22 @@ Friend Module Ui
             timer.Start()
             action()
         End Using
+        If strict AndAlso unexpected IsNot Nothing Then Throw New InvalidOperationException("unexpected box: " & unexpected)
         If strict Then Assert.Empty(queue)
     End Sub
+
+    ''' <summary>An answer that works the box after the tick that found it, so the boxes it opens get answered too.</summary>
+    Friend Function Drive(ByVal work As Action(Of Form)) As Action(Of Form)
+        Return Sub(f) f.BeginInvoke(New MethodInvoker(Sub() work(f)))
+    End Function
+
+    ''' <summary>An answer to an open or save file dialog: types the path and presses its Open or Save button.</summary>
+    Friend Function ChooseFile(ByVal fileName As String) As Action(Of Form)
+        Return Drive(Sub(f)
+                         f.Controls.OfType(Of ComboBox)()(1).Text = fileName
+                         f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
+                     End Sub)
+    End Function
 
     ''' <summary>An answer that closes the box with this result (a MsgBox button, or OK/Cancel).</summary>
     Friend Function Reply(ByVal result As DialogResult) As Action(Of Form)
