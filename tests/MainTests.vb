@@ -1,4 +1,5 @@
 ' The main window (frmMain) as a user works it: start and trial, the product fields, the list, files, settings, help.
+Imports System.Drawing
 Imports System.Reflection
 
 Public Class MainTests
@@ -128,5 +129,168 @@ Public Class MainTests
         Ui.Run(Sub() main.mnuOpen.PerformClick(), Ui.Reply(DialogResult.No), Ui.ChooseFile(csv))
         Assert.Equal(0.08D, curTax)
         Assert.Equal("8%", main.ComboBoxTax.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ListFontAndPaletteColourReachTheirTargets()
+        Dim main = Ui.Start()
+        OpenCsv(main, Sample)
+        Ui.Run(Sub() main.mnuGridFont.PerformClick(), Ui.Drive(Sub(f)
+                                                                    DirectCast(f, dlgView).NUDFontSize.Value = 14
+                                                                    DirectCast(f, dlgView).OK_Button.PerformClick()
+                                                                End Sub))
+        Assert.Equal(14, intGridFontSize)
+        Assert.Equal(14.0F, main.ListView1.Font.Size)
+        Dim chosen, kept As Color
+        Ui.Run(Sub() main.cmdDaicyo.PerformClick(),
+               Ui.Drive(Sub(f)
+                            Dim d = DirectCast(f, frmDaicyo)
+                            d.cmdLineColor.PerformClick()
+                            chosen = d.picLineColor.BackColor
+                            d.cmdLineColor.PerformClick()
+                            kept = d.picLineColor.BackColor
+                            d.cmdQuit.PerformClick()
+                        End Sub),
+               Ui.Drive(Sub(f)
+                            Dim p = DirectCast(f, dlgPalete)
+                            Invoke(p.FlowLayoutPanel1.Controls(6), "OnClick", EventArgs.Empty)
+                            p.OK_Button.PerformClick()
+                        End Sub),
+               Ui.Reply(DialogResult.Cancel))
+        Assert.Equal(Color.FromArgb(0, 85, 170).ToArgb(), chosen.ToArgb())
+        Assert.Equal(chosen, kept)
+        Assert.Equal("#0055AA", strDCLineColor)
+    End Sub
+
+    <Fact>
+    Public Sub BarcodePreviewCheckDigitsAndTheirErrorPath()
+        Dim main = Ui.Start()
+        OpenCsv(main, """A"",""a"",1,"""",""490123456789B""", """B"",""b"",2,"""",""4912345B""", """C"",""c"",3,"""",""4901234567890B""")
+        Ui.Run(Sub()
+                   main.ListView1.Items(0).Selected = True
+                   Assert.Equal("4", main.lblCD.Text)
+                   Assert.NotNull(main._Image1_14.Image)
+                   main.ListView1.Items(1).Selected = True
+                   Assert.Equal("6", main.lblCD.Text)
+                   Assert.True(main._OptionType_1.Checked)
+                   Assert.NotNull(main._Image1_10.Image)
+               End Sub)
+        ' Mono may raise SelectedIndexChanged twice for one click, and each shows the box.
+        Ui.RunTolerant(Sub() main.ListView1.Items(2).Selected = True, Ui.Reply(DialogResult.OK), Ui.Reply(DialogResult.OK))
+        Assert.StartsWith("チェックデジット: バーコード・チェックデジット(最右桁)が違います.", Ui.Seen(0))
+        ' The selected row keeps its wrong digit, so the refresh at the end warns again.
+        Ui.RunTolerant(Sub() main.mnuMakeCD.PerformClick(), Ui.Reply(DialogResult.OK), Ui.Reply(DialogResult.OK), Ui.Reply(DialogResult.OK), Ui.Reply(DialogResult.OK))
+        Assert.Equal("チェックディジット一括挿入: 2 件のチェックディジットを付加しました.", Ui.Seen(1))
+        Assert.Equal("1,A,a,1,,4901234567894", Row(main, 0))
+        Assert.Equal("2,B,b,2,,49123456", Row(main, 1))
+        Assert.Equal("3,C,c,3,,4901234567890", Row(main, 2))
+    End Sub
+
+    <Fact>
+    Public Sub FindNextAndPreviousThroughTheSearchDialog()
+        Dim main = Ui.Start()
+        OpenCsv(main, Sample)
+        Ui.Run(Sub()
+                   main.mnuFind.PerformClick()
+                   Dim d = HpcMakerEx.My.MyProject.Forms.dlgSearch
+                   d.txtFind.Text = "ペン"
+                   d.btnFind.PerformClick()
+                   Assert.Equal(2, main.ListView1.SelectedItems(0).Index)
+                   d.txtFind.Text = "A-1"
+                   d.btnFindRev.PerformClick()
+                   Assert.Equal(0, main.ListView1.SelectedItems(0).Index)
+                   d.Close()
+                   Assert.True(main.mnuFind.Enabled)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TaxBasisSortAndCheckedCount()
+        Dim main = Ui.Start()
+        OpenCsv(main, Sample)
+        Ui.Run(Sub() main.mnuTax.PerformClick(), Ui.Drive(Sub(f)
+                                                              DirectCast(f, dlgTax)._Option基準_1.Checked = True
+                                                              DirectCast(f, dlgTax).OKButton.PerformClick()
+                                                          End Sub))
+        Assert.Equal("税込価格", main.ListView1.Columns(3).Text)
+        Assert.Equal(1, bytIndicate)
+        Ui.Run(Sub() main.mnuTax.PerformClick(), Ui.Drive(Sub(f)
+                                                              DirectCast(f, dlgTax)._Option基準_0.Checked = True
+                                                              DirectCast(f, dlgTax).OKButton.PerformClick()
+                                                          End Sub))
+        Assert.Equal("本体価格", main.ListView1.Columns(3).Text)
+        Ui.Run(Sub()
+                   Invoke(main.ListView1, "OnColumnClick", New ColumnClickEventArgs(2))
+                   Assert.Equal("ペン,みかん,りんご", String.Join(",", main.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(2).Text)))
+                   main.すべてにチェックToolStripMenuItem.PerformClick()
+                   main.ListView1.Items(0).Checked = False
+                   Assert.Equal("出力件数: 2", main.StatusBar1.Items(0).Text)
+                   main.すべてのチェックを解除ToolStripMenuItem.PerformClick()
+                   Assert.Equal("出力件数: 3", main.StatusBar1.Items(0).Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub QuitAsksToSaveAndKeepsTheBrowserChoice()
+        Dim main = Ui.Start()
+        Dim csv = OpenCsv(main, Sample)
+        Dim browser As String = Path.Combine(Path.GetDirectoryName(csv), "firefox.exe")
+        File.WriteAllText(browser, "")
+        Ui.Run(Sub() main.mnuBrowser.PerformClick(),
+               Ui.Drive(Sub(f)
+                            Dim d = DirectCast(f, dlgBrowser)
+                            d.cmdBR.PerformClick()
+                            d.RadioButton2.Checked = True
+                            d.OKButton.PerformClick()
+                        End Sub),
+               Ui.ChooseFile(browser))
+        Dim closing As New FormClosingEventArgs(CloseReason.UserClosing, False)
+        Ui.Run(Sub()
+                   main.ListView1.Items(0).SubItems(2).Text = "なし"
+                   blnChanged = True
+                   Invoke(main, "OnFormClosing", closing)
+               End Sub, Ui.Reply(DialogResult.Cancel))
+        Assert.True(closing.Cancel)
+        closing = New FormClosingEventArgs(CloseReason.UserClosing, False)
+        Ui.Run(Sub() Invoke(main, "OnFormClosing", closing), Ui.Reply(DialogResult.Yes), Ui.Reply(DialogResult.OK))
+        Assert.False(closing.Cancel)
+        Assert.Contains("""なし""", File.ReadAllText(csv))
+        Assert.Equal("1", GetIniFile(MyIniPath, "BR", "Used"))
+        Assert.Equal(browser, GetIniFile(MyIniPath, "BR", "Path"))
+        bytUsedBrowser = 0 : strBrowserPath = ""
+    End Sub
+
+    <Fact>
+    Public Sub NewAsksToSaveThenEmptiesTheList()
+        Dim main = Ui.Start()
+        OpenCsv(main, Sample)
+        Ui.Run(Sub()
+                   blnChanged = True
+                   main.mnuNew.PerformClick()
+               End Sub, Ui.Reply(DialogResult.Cancel))
+        Assert.Equal(3, main.ListView1.Items.Count)
+        Ui.Run(Sub() main.mnuNew.PerformClick(), Ui.Reply(DialogResult.No))
+        Assert.Equal(0, main.ListView1.Items.Count)
+        Assert.Equal("はいぱー値札作成 EX [新規]", main.Text)
+    End Sub
+
+    <Fact>
+    Public Sub HelpMenuReachesTheDesktopOpenerAndTheVersion()
+        Dim main = Ui.Start()
+        Dim out As New StringWriter
+        Dim saved = Console.Out
+        Console.SetOut(out)
+        Try
+            Ui.Run(Sub()
+                       main.mnuReadMe.PerformClick()
+                       main.mnuWebsite.PerformClick()
+                   End Sub)
+        Finally
+            Console.SetOut(saved)
+        End Try
+        Assert.Contains("ShellExecute: open " & HpcMakerEx.My.MyProject.Application.Info.DirectoryPath & "\readme.txt", out.ToString())
+        Assert.Contains("ShellExecute: Open http://www.pricetag-tools.example/", out.ToString())
+        Ui.Run(Sub() main.mnuVersion.PerformClick(), Ui.Reply(DialogResult.OK))
+        Assert.Equal("バージョン情報", Ui.Seen(0))
     End Sub
 End Class

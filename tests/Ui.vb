@@ -13,6 +13,7 @@ Friend Module Ui
     Friend StartSeen As String = ""
 
     Private ReadOnly Marshal As Control = StartUiThread()
+    Private driveFailure As Exception
 
     Private Function StartUiThread() As Control
         Dim made As Control = Nothing
@@ -48,6 +49,11 @@ Friend Module Ui
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
 
+    ''' <summary>As Run, for a box that Mono may raise more than once: the answers are used as far as boxes come.</summary>
+    Friend Sub RunTolerant(ByVal action As Action, ParamArray ByVal answers() As Action(Of Form))
+        Marshal.Invoke(New MethodInvoker(Sub() RunHere(action, answers, False)))
+    End Sub
+
     ''' <summary>Shows the main window as the program starts (the trial notice answered OK) and returns it.</summary>
     Friend Function Start() As frmMain
         Dim main As frmMain = Nothing
@@ -81,6 +87,14 @@ Friend Module Ui
                     For Each f As Form In Application.OpenForms
                         If f.Modal AndAlso f.Visible AndAlso Not answered.Contains(f) Then
                             answered.Add(f)
+                            ' A dialog shown again (ShowDialog keeps the instance) counts as a new box.
+                            Dim hidden As EventHandler = Nothing
+                            hidden = Sub()
+                                         If f.Visible Then Exit Sub
+                                         answered.Remove(f)
+                                         RemoveHandler f.VisibleChanged, hidden
+                                     End Sub
+                            AddHandler f.VisibleChanged, hidden
                             Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
                             Seen.Add(f.Text & If(text Is Nothing, "", ": " & CStr(text.GetValue(f))))
                             If queue.Count = 0 Then
@@ -96,13 +110,26 @@ Friend Module Ui
             timer.Start()
             action()
         End Using
+        If driveFailure IsNot Nothing Then
+            Dim ex As Exception = driveFailure
+            driveFailure = Nothing
+            Throw New Exception("in a dialog: " & ex.Message, ex)
+        End If
         If strict AndAlso unexpected IsNot Nothing Then Throw New InvalidOperationException("unexpected box: " & unexpected)
         If strict Then Assert.Empty(queue)
     End Sub
 
     ''' <summary>An answer that works the box after the tick that found it, so the boxes it opens get answered too.</summary>
     Friend Function Drive(ByVal work As Action(Of Form)) As Action(Of Form)
-        Return Sub(f) f.BeginInvoke(New MethodInvoker(Sub() work(f)))
+        Return Sub(f) f.BeginInvoke(New MethodInvoker(Sub()
+                                                          Try
+                                                              work(f)
+                                                          Catch ex As Exception
+                                                              ' Thrown here it would stop the UI thread; the Run reports it instead.
+                                                              driveFailure = ex
+                                                              f.Close()
+                                                          End Try
+                                                      End Sub))
     End Function
 
     ''' <summary>An answer to an open or save file dialog: types the path and presses its Open or Save button.</summary>
