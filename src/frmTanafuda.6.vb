@@ -428,7 +428,7 @@ Partial Friend Class frmTanafuda
 #End Region
 
 #Region "デザイン設定変更時"
-    Private Sub NUDBorderWidth_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NUDBorderWidth_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NUDBorderWidth.ValueChanged
         ' Only a design that already has a name is marked changed and offered for saving.
         If strDesignName <> "" Then  '新規でない部分
             blnDChanged = True
@@ -443,14 +443,14 @@ Partial Friend Class frmTanafuda
         End If
     End Sub
 
-    Private Sub NUDPaddingBottom_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NUDPaddingBottom_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NUDPaddingBottom.ValueChanged
         If strDesignName <> "" Then  '新規でない部分
             blnDChanged = True
             mnuDsgnSave.Enabled = True
         End If
     End Sub
 
-    Private Sub NUDPaddingLeft_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NUDPaddingLeft_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NUDPaddingLeft.ValueChanged
         If strDesignName <> "" Then  '新規でない部分
             blnDChanged = True
             mnuDsgnSave.Enabled = True
@@ -479,7 +479,7 @@ Partial Friend Class frmTanafuda
         End If
     End Sub
 
-    Private Sub NUDCardHeight_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NUDCardHeight_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NUDCardHeight.ValueChanged
         If strDesignName <> "" Then  '新規でない部分
             blnDChanged = True
             mnuDsgnSave.Enabled = True
@@ -500,7 +500,7 @@ Partial Friend Class frmTanafuda
         End If
     End Sub
 
-    Private Sub NUDCardWidth_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NUDCardWidth_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NUDCardWidth.ValueChanged
         If strDesignName <> "" Then  '新規でない部分
             blnDChanged = True
             mnuDsgnSave.Enabled = True

@@ -102,7 +102,7 @@ Partial Friend Class frmTanafuda
         End If
     End Sub
 
-    Private Sub ComboBox税込_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub ComboBox税込_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ComboBox税込.SelectedIndexChanged
         Try
             ' Index 1 shows Frame消費税表示 and hides GroupBox税表示. Every other index does the opposite,
             ' including -1 when nothing is selected.
