@@ -1,0 +1,157 @@
+' frmTanafuda (棚札) as a user drives it from the main window: the label sheet, preview, fonts, design file.
+Imports System.Reflection
+Imports HpcMakerEx
+
+Public Class TanafudaTests
+
+    Private Shared Sub Fill(ByVal main As frmMain, ByVal ParamArray checkedRows() As Integer)
+        HpcMakerEx.My.MyProject.Forms.frmTanafuda = Nothing ' each test opens a new form
+        main.ListView1.Items.Clear()
+        For i As Integer = 0 To 2
+            Dim it As ListViewItem = main.ListView1.Items.Add(CStr(i + 1))
+            it.SubItems.AddRange({"HB-" & i, "商品" & i, Format(1000 * (i + 1), "#,##0"), "備考" & i, "4901234567894"})
+            it.Checked = Array.IndexOf(checkedRows, i) >= 0
+        Next
+        blnExistData = True ' as the menu sets it
+    End Sub
+
+    <Fact>
+    Public Sub MakeShowAndPreviewFromTheMainWindow()
+        Dim main = Ui.Start()
+        Dim shown As Boolean
+        Dim html As String = Path.Combine(strAppDataPath, "temp.html")
+        Ui.Run(Sub()
+                   Fill(main, 0, 2)
+                   main.mnuTanafuda_Click(Nothing, Nothing)
+               End Sub,
+               Sub(f) f.BeginInvoke(New MethodInvoker(
+                   Sub()
+                       Dim t As frmTanafuda = DirectCast(f, frmTanafuda)
+                       t.cmbCountW.Text = "2"
+                       t.cmbCountH.Text = "3"
+                       t.CheckHeader.Checked = True
+                       t.txtSale.Text = "特価"
+                       t.ComboBox税込.SelectedIndex = 1
+                       t.Option税表示_1.Checked = True
+                       t.cmbYMark.Text = "「円」を付ける"
+                       t.cmd作成.PerformClick()
+                       t.TabControl1.SelectedIndex = 6
+                       t.cmdExplorer.PerformClick()
+                       shown = HpcMakerEx.My.MyProject.Forms.frmWebBrowser.Visible
+                       t.Close()
+                   End Sub)),
+               Ui.Reply(DialogResult.OK))
+        Assert.Contains("棚札を作成しました.", Ui.Seen(1))
+        Assert.True(shown)
+        Assert.False(HpcMakerEx.My.MyProject.Forms.frmWebBrowser.Visible)
+        Dim sheet As String = File.ReadAllText(html)
+        Assert.Contains("商品0", sheet)
+        Assert.Contains("商品2", sheet)
+        Assert.DoesNotContain("商品1", sheet)
+        Assert.Equal(2, CountOf(sheet, ">特価</td>"))
+        Assert.Equal(2, CountOf(sheet, "<td class=""area32"">円</td>"))
+        Assert.Contains("(税込 ", sheet)
+        Assert.Contains("BarCode/", sheet)
+        ' Two labels on a 2 x 3 grid fill one row.
+        Assert.Single(sheet.Split(ChrW(10)), Function(l) l.Trim() = "<tr>")
+        Assert.Contains("サンプル商品", File.ReadAllText(Path.Combine(strAppDataPath, "tempprev.html")))
+    End Sub
+
+    <Fact>
+    Public Sub StartPositionNeedsCardSizeAndLeavesBlankCells()
+        Dim main = Ui.Start()
+        Dim html As String = Path.Combine(strAppDataPath, "temp.html")
+        File.Delete(html)
+        Ui.Run(Sub()
+                   Fill(main)
+                   Dim t As frmTanafuda = HpcMakerEx.My.MyProject.Forms.frmTanafuda
+                   t.Show()
+                   t.cmdExplorer.PerformClick()
+                   t.cmbCountW.Text = "3"
+                   t.cmbStartPos.Text = "3"
+                   t.CheckCardHeight.Checked = False
+                   t.cmd作成.PerformClick()
+                   t.CheckCardHeight.Checked = True
+                   t.CheckCardWidth.Checked = True
+                   t.cmd作成.PerformClick()
+                   t.Close()
+               End Sub, Ui.Reply(DialogResult.OK), Ui.Reply(DialogResult.OK), Ui.Reply(DialogResult.OK))
+        Assert.Contains("表示するデータがまだありません.", Ui.Seen(0))
+        Assert.Contains("出力の開始位置を 1 以外に指定するときは", Ui.Seen(1))
+        Dim sheet As String = File.ReadAllText(html)
+        ' All rows when none is checked, after two blank cells; the rest of the last row is blank.
+        Assert.Equal(3, CountOf(sheet, "<div class=""dumm"">"))
+        Assert.True(sheet.IndexOf("<div class=""dumm"">") < sheet.IndexOf("商品0"))
+        Assert.Contains("商品2", sheet)
+    End Sub
+
+    <Fact>
+    Public Sub FontColourLogoAndDesignSaveThenOpen()
+        Dim main = Ui.Start()
+        Dim html As String = Path.Combine(strAppDataPath, "temp.html")
+        Dim dir As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(dir)
+        Dim logo As String = Path.Combine(dir, "logo.bmp"), design As String = Path.Combine(dir, "a.dsn")
+        Using b As New Drawing.Bitmap(40, 20) : b.Save(logo, Drawing.Imaging.ImageFormat.Bmp) : End Using
+        Dim t As frmTanafuda = Nothing
+        Ui.Run(Sub()
+                   Fill(main, 1)
+                   t = HpcMakerEx.My.MyProject.Forms.frmTanafuda
+                   t.Show()
+                   t.TabControl1.SelectedIndex = 2
+                   t.cmdFont_Kingaku.PerformClick()
+                   t.PicColorLine.BackColor = Drawing.Color.Blue
+                   t.TabControl1.SelectedIndex = 5
+                   t.CheckLogo.Checked = True
+                   t.cmdLogoName.PerformClick()
+                   t.cmd作成.PerformClick()
+                   GetType(frmTanafuda).GetField("strDesignName", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(t, design)
+                   t.txtSale.Text = "保存"
+                   t.cmbCountW.Text = "4"
+                   t.mnuDsgnSave.PerformClick()
+                   t.Close()
+               End Sub,
+               Sub(f)
+                   DirectCast(f, dlgFont).NUDFontSize.Value = 40
+                   DirectCast(f, dlgFont).OKButton.PerformClick()
+               End Sub, Choose(logo), Ui.Reply(DialogResult.OK))
+        ' A new form starts from the settings the last one left; its changes are undone by opening the design.
+        Ui.Run(Sub()
+                   t = HpcMakerEx.My.MyProject.Forms.frmTanafuda
+                   t.Show()
+                   t.txtSale.Text = "変更"
+                   t.TabControl1.SelectedIndex = 5
+                   t.cmdLogoClear.PerformClick()
+                   t.cmbCountW.Text = "1"
+                   t.NUDPaddingLeft.Value = 9
+                   t.PicColorLine.BackColor = Drawing.Color.Red
+                   t.mnuDsgnOpen.PerformClick()
+               End Sub, Choose(design))
+        Dim sheet As String = File.ReadAllText(html)
+        Assert.Matches("td\.area31 \{font:[^;]*40pt", sheet)
+        Assert.Contains("#0000FF", sheet)
+        Assert.Contains("<IMG SRC=""file://" & logo & """ width=""40"" height=""20"">", sheet)
+        Assert.Equal("保存", t.txtSale.Text)
+        Assert.EndsWith("logo.bmp", t.lblLogoName.Text)
+        Assert.NotNull(t.ImageLogo.Image)
+        Assert.Equal("4", t.cmbCountW.Text)
+        Assert.Equal(2D, t.NUDPaddingLeft.Value)
+        Assert.Equal("40pt", t.lblFontSize_Kingaku.Text)
+        Assert.Equal(Drawing.Color.Blue.ToArgb(), t.PicColorLine.BackColor.ToArgb())
+        Assert.False(t.mnuDsgnSave.Enabled)
+        Assert.Contains("a.dsn", t.Text)
+        Ui.Run(AddressOf t.Close)
+    End Sub
+
+    ''' <summary>Answers a file dialog by typing the name and pressing Open.</summary>
+    Private Shared Function Choose(ByVal file As String) As Action(Of Form)
+        Return Sub(f)
+                   f.Controls.OfType(Of ComboBox)().First(Function(c) c.Text = "").Text = file
+                   f.Controls.OfType(Of Button)().First(Function(c) c.Text = "Open").PerformClick()
+               End Sub
+    End Function
+
+    Private Shared Function CountOf(ByVal s As String, ByVal part As String) As Integer
+        Return (s.Length - s.Replace(part, "").Length) \ part.Length
+    End Function
+End Class
