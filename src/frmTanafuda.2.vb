@@ -294,8 +294,9 @@ Partial Friend Class frmTanafuda
             ' set earlier. An empty or non-numeric count throws here, and a product above 32767
             ' overflows Short.
             X = CShort(cmbCountH.Text) * CShort(cmbCountW.Text)
-            ' Items are appended without clearing the list first, so a second call on the same
-            ' form would duplicate every entry.
+            ' Setting the counts above has already filled the list through SetStartPos, so it is
+            ' cleared before it is filled again.
+            cmbStartPos.Items.Clear()
             For Y = 1 To X
                 cmbStartPos.Items.Add(CStr(Y))
             Next

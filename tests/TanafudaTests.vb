@@ -66,6 +66,7 @@ Public Class TanafudaTests
                    Fill(main)
                    Dim t As frmTanafuda = HpcMakerEx.My.MyProject.Forms.frmTanafuda
                    t.Show()
+                   Assert.Equal(12, t.cmbStartPos.Items.Count) ' one start position a cell of the 3 x 4 grid
                    t.cmdExplorer.PerformClick()
                    t.cmbCountW.Text = "3"
                    t.cmbStartPos.Text = "3"
