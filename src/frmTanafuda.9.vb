@@ -113,11 +113,12 @@ Partial Friend Class frmTanafuda
         End If
     End Sub
 
-    ' A font block is active (window colour, button on) or greyed, as GetDInitial shows it.
+    ' A font block is active (window colour, button on) or greyed, as GetDInitial shows it with
+    ' the OLE system colours &H80000005 and &H8000000F.
     Private Sub SetFontBlock(ByVal blnOn As Boolean, ByVal cmd As Button, ByVal ParamArray lbls() As Label)
         cmd.Enabled = blnOn
         For Each lbl As Label In lbls
-            lbl.BackColor = System.Drawing.ColorTranslator.FromOle(IIf(blnOn, &H80000005, &H8000000F))
+            lbl.BackColor = IIf(blnOn, SystemColors.Window, SystemColors.Control)
         Next
     End Sub
 
