@@ -163,7 +163,7 @@ Partial Friend Class frmMain
 
     End Sub
 
-    Private Sub mnuReadExcel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub mnuReadExcel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuReadExcel.Click
         Dim resCheckSave As Short
         ' A return value of 0 from either save check means the user cancelled, so the import stops
         ' before anything is cleared.
