@@ -1,0 +1,63 @@
+' File > Excelファイルのインポート from the menu, with workbooks made here.
+Imports System.Linq
+Imports ClosedXML.Excel
+
+Public Class ExcelTests
+
+    <Fact>
+    Public Sub ImportFillsListAndNextOpenSavesItAsCsv()
+        Dim main = Ui.Start()
+        Dim book As String = MakeBook({"A001", "りんご", 1500, "青森産", "4901234567894"}, {"A002", "みかん", 120, "", "4901234567801B"}, {"A003", "ぶどう", 2980, "山梨産", "49123456"})
+        Dim csv As String = Path.ChangeExtension(book, ".csv")
+        Dim imported() As String = Nothing
+        HpcMakerEx.blnChanged = False
+        Ui.Run(Sub()
+                   main.mnuReadExcel.PerformClick()
+                   imported = Rows(main)
+                   Assert.Equal({"1|A001|りんご|1,500|青森産|4901234567894", "2|A002|みかん|120||4901234567801", "3|A003|ぶどう|2,980|山梨産|49123456"}, imported)
+                   Assert.Equal("はいぱー値札作成 [" & Path.GetFileName(book) & "]", main.Text)
+                   Assert.Equal(book, main._StatusBar1_Panel2.Text)
+               End Sub, Ui.Reply(DialogResult.OK), Pick(book))
+        ' The next open first offers to keep the import as CSV; Yes writes it, then the open goes on.
+        Ui.Run(Sub()
+                   main.mnuOpen.PerformClick()
+                   Assert.Equal(imported, Rows(main))
+               End Sub, Ui.Reply(DialogResult.Yes), Pick(csv), Pick(csv))
+        Assert.Equal("CSVファイル保存の確認: ExcelファイルをCSV形式で保存しますか?", Ui.Seen(0))
+    End Sub
+
+    <Fact>
+    Public Sub SheetWithoutPriceShowsErrorAndEmptiesList()
+        Dim main = Ui.Start()
+        Dim book As String = MakeBook({"A001", "りんご", 1500, "", "4901234567894"}, {"A002", "みかん", Nothing, "", "4901234567801"})
+        HpcMakerEx.blnChanged = False
+        Ui.Run(Sub()
+                   main.mnuReadExcel.PerformClick()
+                   Assert.Empty(main.ListView1.Items)
+                   Assert.True(main.Enabled)
+                   Assert.Equal("はいぱー値札作成 EX [新規]", main.Text)
+               End Sub, Ui.Reply(DialogResult.OK), Pick(book), Ui.Reply(DialogResult.OK))
+        Assert.Contains("Excelファイルインポート時にエラーが発生しました", Ui.Seen(2))
+    End Sub
+
+    Private Shared Function MakeBook(ParamArray ByVal rows()() As Object) As String
+        Dim file As String = Path.Combine(Path.GetTempPath(), "hpc-" & Guid.NewGuid().ToString("N") & ".xlsx")
+        Using wb As New XLWorkbook()
+            wb.AddWorksheet("Sheet1").Cell(1, 1).InsertData(rows)
+            wb.SaveAs(file)
+        End Using
+        Return file
+    End Function
+
+    ''' <summary>Answers a file dialog as a user does: types the path into the file name box, clicks Open.</summary>
+    Private Shared Function Pick(ByVal file As String) As Action(Of Form)
+        Return Sub(f)
+                   f.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+                   CType(f.AcceptButton, Button).PerformClick()
+               End Sub
+    End Function
+
+    Private Shared Function Rows(ByVal main As frmMain) As String()
+        Return main.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))).ToArray()
+    End Function
+End Class
