@@ -50,6 +50,9 @@ Partial Friend Class frmMain
             With Me.ListView1
                 .BeginUpdate()
                 .Items.Clear() 'すべてのアイテムを削除する
+                ' A sort left by a column click would move each row as it is added, before its
+                ' columns are set; the import keeps the sheet's order.
+                .ListViewItemSorter = Nothing
                 ' Jumping to the label still runs EndUpdate, so BeginUpdate stays balanced when
                 ' the sheet has no data rows.
                 If i = 0 Then GoTo 1 'EXCELデータが1件もない

@@ -79,10 +79,7 @@ ErrorHandler:
         If ListView1.SelectedItems.Count Then
             lItem = ListView1.SelectedItems(0)
         Else
-            lItem = ListView1.Items.Add(CStr(ListView1.Items.Count + 1))
-            Do While lItem.SubItems.Count < 6
-                lItem.SubItems.Add("")
-            Loop
+            lItem = ListView1.Items.Add(New ListViewItem({CStr(ListView1.Items.Count + 1), "", "", "", "", ""}))
         End If
 
         ' The list keeps the price of the basis chosen in dlgTax, as ReadFile shows it.

@@ -275,6 +275,9 @@ Partial Class frmMain
             With ListView1
                 .BeginUpdate()
                 .Items.Clear()
+                ' A sort left by a column click would move each row as it is inserted, before its
+                ' columns are set; the list keeps the file's order.
+                .ListViewItemSorter = Nothing
                 FileNo = FreeFile() '空いているファイルNoを取得
                 iError = 0
                 Call FileOpen(FileNo, strFileName, OpenMode.Input) 'ファイルがオープン中の場合はエラー

@@ -228,6 +228,9 @@ Public Class MainTests
                    main.すべてのチェックを解除ToolStripMenuItem.PerformClick()
                    Assert.Equal("出力件数: 3", main.StatusBar1.Items(0).Text)
                End Sub)
+        ' A file opened after a sort keeps its own order.
+        OpenCsv(main, Sample)
+        Assert.Equal("1,A-1,りんご,1,000,赤,4901234567894", Row(main, 0))
     End Sub
 
     <Fact>

@@ -8,8 +8,7 @@ Public Class TanafudaTests
         HpcMakerEx.My.MyProject.Forms.frmTanafuda = Nothing ' each test opens a new form
         main.ListView1.Items.Clear()
         For i As Integer = 0 To 2
-            Dim it As ListViewItem = main.ListView1.Items.Add(CStr(i + 1))
-            it.SubItems.AddRange({"HB-" & i, "商品" & i, Format(1000 * (i + 1), "#,##0"), "備考" & i, "4901234567894"})
+            Dim it As ListViewItem = main.ListView1.Items.Add(New ListViewItem({CStr(i + 1), "HB-" & i, "商品" & i, Format(1000 * (i + 1), "#,##0"), "備考" & i, "4901234567894"}))
             it.Checked = Array.IndexOf(checkedRows, i) >= 0
         Next
         blnExistData = True ' as the menu sets it
