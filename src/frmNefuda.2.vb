@@ -53,7 +53,7 @@ Err_Renamed:
     End Sub
 
     'デザインメニューをクリックした時
-    Public Sub mnuC_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub mnuC_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuC.DropDownOpening
         '名前が無い場合－保存はできない
         If strCDesignName = "" Then
             ' This handler only turns Save off. A design with no file name has to go through Save
@@ -63,7 +63,7 @@ Err_Renamed:
     End Sub
 
     'デフォルトに戻す
-    Public Sub mnuDefaultA_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub mnuDefaultA_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuDefaultA.Click
 
         Dim ret As Short
 
@@ -227,7 +227,7 @@ Err_Renamed:
     ''' setting the border colour before the counts. Any change to shared defaults must be made in
     ''' both.
     ''' </summary>
-    Public Sub mnuDefaultB_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub mnuDefaultB_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuDefaultB.Click
 
         Dim ret As Short
 
@@ -367,7 +367,7 @@ Err_Renamed:
     End Sub
 
     'デザインを開く
-    Public Sub mnuCOpen_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub mnuCOpen_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuCOpen.Click
 
         Dim ret As Short
 
@@ -418,7 +418,7 @@ Err_Renamed:
     End Sub
 
     'デザインを保存
-    Public Sub mnuCSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub mnuCSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuCSave.Click
 
         '上書き保存する
         WriteCDesign()
@@ -433,7 +433,7 @@ Err_Renamed:
     End Sub
 
     'デザイン名を付けて保存
-    Public Sub mnuCSaveAs_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub mnuCSaveAs_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuCSaveAs.Click
 
         On Error GoTo Err_Renamed
 

@@ -44,7 +44,7 @@ Partial Friend Class frmNefuda
 	Public WithEvents lblHontai_0 As System.Windows.Forms.Label
 #End Region 
 	
-	Private Sub cmdExplorer_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub cmdExplorer_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdExplorer.Click
 		' Dir returns an empty string when the file is missing, so nothing has been built yet.
 		If Dir(strAppDataPath & "\ctemp.html") = "" Then
 			MsgBox("表示するデータがまだありません.", MsgBoxStyle.Information, "貼付用値札の表示")
@@ -54,7 +54,7 @@ Partial Friend Class frmNefuda
 		ShowExplorer() 'ブラウザ上に表示する
 	End Sub
 	
-	Private Sub cmdQuit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub cmdQuit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdQuit.Click
 		' A negative logo size blocks closing. The picture is reloaded and the current picture box
 		' size is copied back into both spinners, so the user can correct it before trying again.
 		If NUDLogoHeight.Value < 0 Or NUDLogoWidth.Value < 0 Then
@@ -69,7 +69,7 @@ Partial Friend Class frmNefuda
 		Me.Close()
 	End Sub
 	
-	Private Sub cmd作成_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub cmd作成_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd作成.Click
 		On Error GoTo ErrorHandler
 		
 		If NUDLogoHeight.Value < 0 Or NUDLogoWidth.Value < 0 Then
@@ -152,7 +152,7 @@ ErrorHandler:
 		Err.Clear()
 	End Sub
 	
-	Private Sub frmNefuda_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub frmNefuda_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		On Error GoTo ErrorHandler
 		Dim intCount As Short
 		
@@ -273,7 +273,7 @@ ErrorHandler:
 	End Sub
 	
 	'デザイン更新確認
-	Private Sub frmNefuda_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs)
+	Private Sub frmNefuda_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 		Dim Cancel As Boolean = eventArgs.Cancel
 		Dim UnloadMode As System.Windows.Forms.CloseReason = eventArgs.CloseReason
 		Dim response As Short
@@ -297,7 +297,7 @@ ErrorHandler:
 	End Sub
 	
 	
-	Private Sub frmNefuda_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs)
+	Private Sub frmNefuda_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 		Call SetCValues()
 		Call ClearList()
 	End Sub
