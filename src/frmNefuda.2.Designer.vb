@@ -2792,7 +2792,7 @@ Partial Class frmNefuda
         Me.cmbCLogoAlign.Cursor = System.Windows.Forms.Cursors.Default
         Me.cmbCLogoAlign.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbCLogoAlign.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.cmbCLogoAlign.Items.AddRange(New Object() {"右揃え", "中央", "左揃え"})
+        Me.cmbCLogoAlign.Items.AddRange(New Object() {"右", "中央", "左"})
         Me.cmbCLogoAlign.Location = New System.Drawing.Point(64, 72)
         Me.cmbCLogoAlign.Name = "cmbCLogoAlign"
         Me.cmbCLogoAlign.RightToLeft = System.Windows.Forms.RightToLeft.No

@@ -71,6 +71,17 @@ Partial Friend Class frmNefuda
             .lblCAlign_1.Text = GetIniFile(strCDesignName, "CFontAlign", 1)
             .picCFontColor_1.BackColor = ColorTranslator.FromOle(DecBGR(GetIniFile(strCDesignName, "CFontColor", 1)))
 
+            .lblCFontName_2.Text = GetIniFile(strCDesignName, "CFontName", 2)
+            tmp = GetIniFile(strCDesignName, "CFontSize", 2)
+            If InStr(1, tmp, "mm", 1) = 0 Then
+                .lblCFontSize_2.Text = tmp & "pt"
+            Else
+                .lblCFontSize_2.Text = tmp
+            End If
+            .lblCFontStyle_2.Text = GetIniFile(strCDesignName, "CFontStyle", 2)
+            .lblCAlign_2.Text = GetIniFile(strCDesignName, "CFontAlign", 2)
+            .picCFontColor_2.BackColor = ColorTranslator.FromOle(DecBGR(GetIniFile(strCDesignName, "CFontColor", 2)))
+
             '価格
             tmp = GetIniFile(strCDesignName, "CFontName", 3)
             ' Unlike the number and name sections, price and body-price entries fall back to fixed
