@@ -296,4 +296,21 @@ Public Class MainTests
         Ui.Run(Sub() main.mnuVersion.PerformClick(), Ui.Reply(DialogResult.OK))
         Assert.Equal("バージョン情報", Ui.Seen(0))
     End Sub
+
+    <Fact>
+    Public Sub TheThreeOutputButtonsOpenTheirForms()
+        Dim main = Ui.Start()
+        OpenCsv(main, Sample)
+        Dim opened As New List(Of String)
+        Dim close As Action(Of Form) = Sub(f)
+                                           opened.Add(f.GetType().Name)
+                                           f.Close()
+                                       End Sub
+        Ui.Run(Sub()
+                   main.cmdTanafuda.PerformClick()
+                   main.cmdCyofu.PerformClick()
+                   main.cmdDaicyo.PerformClick()
+               End Sub, Ui.Drive(close), Ui.Drive(close), Ui.Drive(close))
+        Assert.Equal({"frmTanafuda", "frmNefuda", "frmDaicyo"}, opened)
+    End Sub
 End Class
