@@ -307,6 +307,7 @@ Public Class MainTests
                                            f.Close()
                                        End Sub
         Ui.Run(Sub()
+                   main.ListView1.Items(0).Checked = True ' price tags are made for checked rows
                    main.cmdTanafuda.PerformClick()
                    main.cmdCyofu.PerformClick()
                    main.cmdDaicyo.PerformClick()
