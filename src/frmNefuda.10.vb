@@ -588,6 +588,15 @@ ErrorHandler:
 #End Region
 
 #Region "ロゴ"
+  ''' <summary>The size field the user enters is the one that drives the other.</summary>
+  Private Sub NUDLogoWidth_Enter(sender As Object, e As EventArgs) Handles NUDLogoWidth.Enter
+      bytWhichtxt = 0
+  End Sub
+
+  Private Sub NUDLogoHeight_Enter(sender As Object, e As EventArgs) Handles NUDLogoHeight.Enter
+      bytWhichtxt = 1
+  End Sub
+
   Private Sub NUDLogoWidth_ValueChanged(sender As Object, e As EventArgs) Handles NUDLogoWidth.ValueChanged
       On Error GoTo ErrorHandler
 

@@ -133,6 +133,9 @@ Public Class NefudaTests
                     Assert.Equal(120, n.Image1.Width)
                     n.cmbCLogoAlign.SelectedIndex = 0
                     n.cmd作成.PerformClick()
+                    GetType(Control).GetMethod("OnEnter", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(n.NUDLogoHeight, {EventArgs.Empty})
+                    n.NUDLogoHeight.Value = 40
+                    Assert.Equal(80D, n.NUDLogoWidth.Value)
                     Press(n.cmdCClear)
                     Assert.Equal("", n.lblCLogo.Text)
                     Assert.Null(n.Image1.Image)
