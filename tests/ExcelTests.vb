@@ -17,12 +17,12 @@ Public Class ExcelTests
                    Assert.Equal({"1|A001|りんご|1,500|青森産|4901234567894", "2|A002|みかん|120||4901234567801", "3|A003|ぶどう|2,980|山梨産|49123456"}, imported)
                    Assert.Equal("はいぱー値札作成 [" & Path.GetFileName(book) & "]", main.Text)
                    Assert.Equal(book, main._StatusBar1_Panel2.Text)
-               End Sub, Ui.Reply(DialogResult.OK), Pick(book))
+               End Sub, Ui.Reply(DialogResult.OK), Ui.ChooseFile(book))
         ' The next open first offers to keep the import as CSV; Yes writes it, then the open goes on.
         Ui.Run(Sub()
                    main.mnuOpen.PerformClick()
                    Assert.Equal(imported, Rows(main))
-               End Sub, Ui.Reply(DialogResult.Yes), Pick(csv), Pick(csv))
+               End Sub, Ui.Reply(DialogResult.Yes), Ui.ChooseFile(csv), Ui.ChooseFile(csv))
         Assert.Equal("CSVファイル保存の確認: ExcelファイルをCSV形式で保存しますか?", Ui.Seen(0))
     End Sub
 
@@ -36,7 +36,7 @@ Public Class ExcelTests
                    Assert.Empty(main.ListView1.Items)
                    Assert.True(main.Enabled)
                    Assert.Equal("はいぱー値札作成 EX [新規]", main.Text)
-               End Sub, Ui.Reply(DialogResult.OK), Pick(book), Ui.Reply(DialogResult.OK))
+               End Sub, Ui.Reply(DialogResult.OK), Ui.ChooseFile(book), Ui.Reply(DialogResult.OK))
         Assert.Contains("Excelファイルインポート時にエラーが発生しました", Ui.Seen(2))
     End Sub
 
@@ -49,13 +49,6 @@ Public Class ExcelTests
         Return file
     End Function
 
-    ''' <summary>Answers a file dialog as a user does: types the path into the file name box, clicks Open.</summary>
-    Private Shared Function Pick(ByVal file As String) As Action(Of Form)
-        Return Sub(f)
-                   f.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
-                   CType(f.AcceptButton, Button).PerformClick()
-               End Sub
-    End Function
 
     Private Shared Function Rows(ByVal main As frmMain) As String()
         Return main.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))).ToArray()

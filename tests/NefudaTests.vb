@@ -43,19 +43,6 @@ Public Class NefudaTests
         b.PerformClick()
     End Sub
 
-    ' Answers a file dialog with this file name.
-    Private Shared Function Pick(ByVal name As String) As Action(Of Form)
-        Return Sub(f)
-                   Dim all As New List(Of Control)
-                   Dim walk As Action(Of Control) = Sub(c)
-                                                        all.Add(c)
-                                                        For Each k As Control In c.Controls : walk(k) : Next
-                                                    End Sub
-                   walk(f)
-                   all.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = name
-                   CType(f.AcceptButton, Button).PerformClick()
-               End Sub
-    End Function
 
     Private Shared ReadOnly Made As Action(Of Form) = Ui.Reply(DialogResult.OK)
 
@@ -107,14 +94,22 @@ Public Class NefudaTests
     Public Sub PreviewTabWritesCprevWithTheFontFromDlgFont()
         Open(1, Sub(n)
                     Press(n.cmdCFont_2)
+                    Press(n.cmdCBorderColor_0)
                     n.TabControl1.SelectedIndex = 4
                 End Sub, Sub(f)
                              Dim d = CType(f, dlgFont)
                              d.NUDFontSize.Value = 20
                              d.cmbStyle.Text = "斜体"
                              d.OKButton.PerformClick()
+                         End Sub,
+                         Sub(f)
+                             ' The fourth swatch is pure blue (0, 0, 255).
+                             Dim swatch As Control = CType(f, dlgPalete).FlowLayoutPanel1.Controls(3)
+                             GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(swatch, {EventArgs.Empty})
+                             CType(f, dlgPalete).OK_Button.PerformClick()
                          End Sub)
         Assert.Contains("area31 {font:italic normal normal 20pt", Sheet("cprev.html"))
+        Assert.Contains("#0000FF", Sheet("cprev.html"))
     End Sub
 
     <Fact>
@@ -139,7 +134,7 @@ Public Class NefudaTests
                     Press(n.cmdCClear)
                     Assert.Equal("", n.lblCLogo.Text)
                     Assert.Null(n.Image1.Image)
-                End Sub, Pick(logo), Made)
+                End Sub, Ui.ChooseFile(logo), Made)
         Dim html = Sheet("ctemp.html")
         Assert.Contains("<td align=""right"" colspan=""2""><IMG SRC=""file://" & logo & """ width=""120"" height=""60"">", html)
     End Sub
@@ -176,7 +171,7 @@ Public Class NefudaTests
                     n.mnuCOpen.PerformClick()
                     Assert.Equal(saved, Design(n))
                     Assert.Equal("貼付用値札作成ツール [" & Path.GetFileName(cdn) & "]", n.Text)
-                End Sub, Pick(cdn), Pick(cdn))
+                End Sub, Ui.ChooseFile(cdn), Ui.ChooseFile(cdn))
         Assert.Equal("20", GetIniFile(cdn, "CFontSize", "2"))
     End Sub
 
@@ -193,7 +188,7 @@ Public Class NefudaTests
                     n.CheckCLine.Checked = True
                     n.Close()
                     stayed = n.Visible
-                End Sub, Pick(cdn), Ui.Reply(DialogResult.Cancel), Ui.Reply(DialogResult.Yes))
+                End Sub, Ui.ChooseFile(cdn), Ui.Reply(DialogResult.Cancel), Ui.Reply(DialogResult.Yes))
         Assert.True(stayed)
         Assert.Equal({"デザインの変更確認", "デザインの変更確認"}, Ui.Seen.Skip(2).Select(Function(t) t.Split(":"c)(0)))
         Assert.Equal("1", GetIniFile(cdn, "CMake", "Line"))

@@ -100,7 +100,8 @@ Public Class TanafudaTests
                    t.Show()
                    t.TabControl1.SelectedIndex = 2
                    t.cmdFont_Kingaku.PerformClick()
-                   t.PicColorLine.BackColor = Drawing.Color.Blue
+                   t.TabControl1.SelectedIndex = 0
+                   t.cmdColorLine.PerformClick()
                    t.TabControl1.SelectedIndex = 5
                    t.CheckLogo.Checked = True
                    t.cmdLogoName.PerformClick()
@@ -114,7 +115,13 @@ Public Class TanafudaTests
                Sub(f)
                    DirectCast(f, dlgFont).NUDFontSize.Value = 40
                    DirectCast(f, dlgFont).OKButton.PerformClick()
-               End Sub, Choose(logo), Ui.Reply(DialogResult.OK))
+               End Sub,
+               Sub(f)
+                   ' The fourth swatch is pure blue (0, 0, 255).
+                   Dim swatch As Control = DirectCast(f, dlgPalete).FlowLayoutPanel1.Controls(3)
+                   GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(swatch, {EventArgs.Empty})
+                   DirectCast(f, dlgPalete).OK_Button.PerformClick()
+               End Sub, Ui.ChooseFile(logo), Ui.Reply(DialogResult.OK))
         ' A new form starts from the settings the last one left; its changes are undone by opening the design.
         Ui.Run(Sub()
                    t = HpcMakerEx.My.MyProject.Forms.frmTanafuda
@@ -126,7 +133,7 @@ Public Class TanafudaTests
                    t.NUDPaddingLeft.Value = 9
                    t.PicColorLine.BackColor = Drawing.Color.Red
                    t.mnuDsgnOpen.PerformClick()
-               End Sub, Choose(design))
+               End Sub, Ui.ChooseFile(design))
         Dim sheet As String = File.ReadAllText(html)
         Assert.Matches("td\.area31 \{font:[^;]*40pt", sheet)
         Assert.Contains("#0000FF", sheet)
@@ -143,13 +150,6 @@ Public Class TanafudaTests
         Ui.Run(AddressOf t.Close)
     End Sub
 
-    ''' <summary>Answers a file dialog by typing the name and pressing Open.</summary>
-    Private Shared Function Choose(ByVal file As String) As Action(Of Form)
-        Return Sub(f)
-                   f.Controls.OfType(Of ComboBox)().First(Function(c) c.Text = "").Text = file
-                   f.Controls.OfType(Of Button)().First(Function(c) c.Text = "Open").PerformClick()
-               End Sub
-    End Function
 
     Private Shared Function CountOf(ByVal s As String, ByVal part As String) As Integer
         Return (s.Length - s.Replace(part, "").Length) \ part.Length
