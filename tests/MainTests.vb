@@ -4,10 +4,6 @@ Imports System.Reflection
 
 Public Class MainTests
 
-    Private Shared Sub Invoke(ByVal target As Object, ByVal name As String, ParamArray ByVal args() As Object)
-        target.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(target, args)
-    End Sub
-
     Private Shared Function Row(ByVal main As frmMain, ByVal i As Integer) As String
         Return String.Join(",", main.ListView1.Items(i).SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text))
     End Function
@@ -33,14 +29,14 @@ Public Class MainTests
         Assert.Equal(Date2String(Today), GetReg(HKEY_CURRENT_USER, key, "S"))
         Assert.True(File.Exists(Path.Combine(strAppDataPath, "hpcmaker-ex.ini")))
         Ui.Run(Sub()
-                   Invoke(main, "GetTrialDate")
+                   Ui.Raise(main, "GetTrialDate")
                    Assert.Contains("試用期間はあと7日です", main.Text)
                    SetReg(HKEY_CURRENT_USER, key, "S", Date2String(Today.AddDays(-3)))
-                   Invoke(main, "GetTrialDate")
+                   Ui.Raise(main, "GetTrialDate")
                    Assert.Contains("試用期間はあと4日です", main.Text)
                    SetReg(HKEY_CURRENT_USER, key, "S", Date2String(Today.AddDays(-8)))
                    ' Closing dlgReReg unregistered ends the program; hiding it only ends its modal loop.
-                   Invoke(main, "GetTrialDate")
+                   Ui.Raise(main, "GetTrialDate")
                End Sub, Sub(f) f.Hide())
         Assert.Equal("はいぱー値札作成 EX 試用期間終了", Ui.Seen(0))
         SetReg(HKEY_CURRENT_USER, key, "S", Date2String(Today))
@@ -70,11 +66,11 @@ Public Class MainTests
         Dim main = Ui.Start()
         Ui.Run(Sub()
                    curTax = 0.1D : bytKirisute = 2
-                   Invoke(main.txt本体価格, "OnKeyPress", New KeyPressEventArgs("5"c))
+                   Ui.Raise(main.txt本体価格, "OnKeyPress", New KeyPressEventArgs("5"c))
                    main.txt本体価格.Text = "1005"
                    main.cmdCalc.PerformClick()
                    Assert.Equal("1106 101", main.txt価格.Text & " " & main.lbl消費税.Text)
-                   Invoke(main.txt価格, "OnKeyPress", New KeyPressEventArgs("0"c))
+                   Ui.Raise(main.txt価格, "OnKeyPress", New KeyPressEventArgs("0"c))
                    Assert.Equal("", main.txt本体価格.Text)
                    main.txt価格.Text = "1100"
                    main.cmdCalc.PerformClick()
@@ -118,7 +114,7 @@ Public Class MainTests
                    Assert.Equal("1,A-1,りんご,1,000,赤,4901234567894", Row(main, 0))
                    Assert.Equal("3,C-3,ペン,300,黒,49123456", Row(main, 2))
                    main.ComboBoxTax.SelectedIndex = 0
-                   Invoke(main.ComboBoxTax, "OnSelectionChangeCommitted", EventArgs.Empty)
+                   Ui.Raise(main.ComboBoxTax, "OnSelectionChangeCommitted", EventArgs.Empty)
                    Assert.Equal("消費税率 8%", main.ToolStripStatusTax.Text)
                    main.mnuSave.PerformClick()
                End Sub)
@@ -151,11 +147,7 @@ Public Class MainTests
                             kept = d.picLineColor.BackColor
                             d.cmdQuit.PerformClick()
                         End Sub),
-               Ui.Drive(Sub(f)
-                            Dim p = DirectCast(f, dlgPalete)
-                            Invoke(p.FlowLayoutPanel1.Controls(6), "OnClick", EventArgs.Empty)
-                            p.OK_Button.PerformClick()
-                        End Sub),
+               Ui.PickSwatch(6),
                Ui.Reply(DialogResult.Cancel))
         Assert.Equal(Color.FromArgb(0, 85, 170).ToArgb(), chosen.ToArgb())
         Assert.Equal(chosen, kept)
@@ -220,7 +212,7 @@ Public Class MainTests
                                                           End Sub))
         Assert.Equal("本体価格", main.ListView1.Columns(3).Text)
         Ui.Run(Sub()
-                   Invoke(main.ListView1, "OnColumnClick", New ColumnClickEventArgs(2))
+                   Ui.Raise(main.ListView1, "OnColumnClick", New ColumnClickEventArgs(2))
                    Assert.Equal("ペン,みかん,りんご", String.Join(",", main.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(2).Text)))
                    main.すべてにチェックToolStripMenuItem.PerformClick()
                    main.ListView1.Items(0).Checked = False
@@ -251,11 +243,11 @@ Public Class MainTests
         Ui.Run(Sub()
                    main.ListView1.Items(0).SubItems(2).Text = "なし"
                    blnChanged = True
-                   Invoke(main, "OnFormClosing", closing)
+                   Ui.Raise(main, "OnFormClosing", closing)
                End Sub, Ui.Reply(DialogResult.Cancel))
         Assert.True(closing.Cancel)
         closing = New FormClosingEventArgs(CloseReason.UserClosing, False)
-        Ui.Run(Sub() Invoke(main, "OnFormClosing", closing), Ui.Reply(DialogResult.Yes), Ui.Reply(DialogResult.OK))
+        Ui.Run(Sub() Ui.Raise(main, "OnFormClosing", closing), Ui.Reply(DialogResult.Yes), Ui.Reply(DialogResult.OK))
         Assert.False(closing.Cancel)
         Assert.Contains("""なし""", File.ReadAllText(csv))
         Assert.Equal("1", GetIniFile(MyIniPath, "BR", "Used"))

@@ -102,12 +102,7 @@ Public Class NefudaTests
                              d.cmbStyle.Text = "斜体"
                              d.OKButton.PerformClick()
                          End Sub,
-                         Sub(f)
-                             ' The fourth swatch is pure blue (0, 0, 255).
-                             Dim swatch As Control = CType(f, dlgPalete).FlowLayoutPanel1.Controls(3)
-                             GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(swatch, {EventArgs.Empty})
-                             CType(f, dlgPalete).OK_Button.PerformClick()
-                         End Sub)
+                         Ui.PickSwatch(3)) ' pure blue (0, 0, 255)
         Assert.Contains("area31 {font:italic normal normal 20pt", Sheet("cprev.html"))
         Assert.Contains("#0000FF", Sheet("cprev.html"))
     End Sub
@@ -128,7 +123,7 @@ Public Class NefudaTests
                     Assert.Equal(120, n.Image1.Width)
                     n.cmbCLogoAlign.SelectedIndex = 0
                     n.cmd作成.PerformClick()
-                    GetType(Control).GetMethod("OnEnter", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(n.NUDLogoHeight, {EventArgs.Empty})
+                    Ui.Raise(n.NUDLogoHeight, "OnEnter", EventArgs.Empty)
                     n.NUDLogoHeight.Value = 40
                     Assert.Equal(80D, n.NUDLogoWidth.Value)
                     Press(n.cmdCClear)

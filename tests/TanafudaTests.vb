@@ -116,12 +116,7 @@ Public Class TanafudaTests
                    DirectCast(f, dlgFont).NUDFontSize.Value = 40
                    DirectCast(f, dlgFont).OKButton.PerformClick()
                End Sub,
-               Sub(f)
-                   ' The fourth swatch is pure blue (0, 0, 255).
-                   Dim swatch As Control = DirectCast(f, dlgPalete).FlowLayoutPanel1.Controls(3)
-                   GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(swatch, {EventArgs.Empty})
-                   DirectCast(f, dlgPalete).OK_Button.PerformClick()
-               End Sub, Ui.ChooseFile(logo), Ui.Reply(DialogResult.OK))
+               Ui.PickSwatch(3), Ui.ChooseFile(logo), Ui.Reply(DialogResult.OK)) ' swatch 3 is pure blue
         ' A new form starts from the settings the last one left; its changes are undone by opening the design.
         Ui.Run(Sub()
                    t = HpcMakerEx.My.MyProject.Forms.frmTanafuda

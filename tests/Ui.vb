@@ -140,6 +140,20 @@ Friend Module Ui
                      End Sub)
     End Function
 
+    ''' <summary>Calls a method the program or a control keeps to itself: an event raiser (OnClick, OnEnter, ...) or a routine like GetTrialDate.</summary>
+    Friend Sub Raise(ByVal target As Object, ByVal name As String, ParamArray ByVal args() As Object)
+        target.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(target, args)
+    End Sub
+
+    ''' <summary>An answer to dlgPalete: clicks swatch n (4 x 4 x 4 levels of red, green, blue in that order) and OK.</summary>
+    Friend Function PickSwatch(ByVal n As Integer) As Action(Of Form)
+        Return Sub(f)
+                   Dim p = DirectCast(f, dlgPalete)
+                   Raise(p.FlowLayoutPanel1.Controls(n), "OnClick", EventArgs.Empty)
+                   p.OK_Button.PerformClick()
+               End Sub
+    End Function
+
     ''' <summary>An answer that closes the box with this result (a MsgBox button, or OK/Cancel).</summary>
     Friend Function Reply(ByVal result As DialogResult) As Action(Of Form)
         Return Sub(f) f.DialogResult = result
