@@ -231,6 +231,9 @@ ErrorHandler:
     '印刷用ブラウザで表示
     Private Sub ShowOrgBrowser()
         Try
+            ' A hidden browser left by another form's closing is made anew: under Mono's engineless
+            ' WebBrowser it can no longer navigate once that form's own WebBrowser is gone.
+            If Not frmWebBrowser.Visible Then frmWebBrowser.Dispose()
             frmWebBrowser.WebBrowser1.Navigate(New Uri("file://" & strAppDataPath & "\dtemp.html"))
             frmWebBrowser.ToolStripStatusLabel1.Text = strAppDataPath & "\dtemp.html"
             frmWebBrowser.Text = "印刷用ブラウザ　[商品台帳]"

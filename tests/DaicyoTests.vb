@@ -10,11 +10,15 @@ Public Class DaicyoTests
     Public Sub LedgerOfThreeRowsMakesTwoNumberedPagesAndShowsThem()
         Dim main = Ui.Start()
         Dim shown As String = Nothing
+        ' Closing the shelf labels first leaves a hidden print browser behind, as a user's session may.
         Ui.Run(Sub()
                    main.ListView1.Items.Clear()
                    For n = 1 To 3
                        main.ListView1.Items.Add(New ListViewItem({CStr(n), "H-" & n, "品名" & n, Format(n * 1000, "#,##0"), "備考" & n, "4901234567894"}))
                    Next
+                   main.cmdTanafuda.PerformClick()
+               End Sub, Ui.Drive(Sub(f) f.Close()))
+        Ui.Run(Sub()
                    intDCLinesInPage = 2 : bytDCPageNum = 1 : strDCBackColor = "#FFFF00"
                    main.mnuDaicyo_Click(Nothing, Nothing)
                End Sub,
