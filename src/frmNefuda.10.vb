@@ -588,12 +588,14 @@ ErrorHandler:
 #End Region
 
 #Region "ロゴ"
-  ''' <summary>The size field the user enters is the one that drives the other.</summary>
-  Private Sub NUDLogoWidth_Enter(sender As Object, e As EventArgs) Handles NUDLogoWidth.Enter
+  ''' <summary>The size field the user enters is the one that drives the other. GotFocus, not Enter:
+  ''' under Mono the field left by Tab or a click commits its typed value after the next field's
+  ''' Enter, but before its GotFocus.</summary>
+  Private Sub NUDLogoWidth_GotFocus(sender As Object, e As EventArgs) Handles NUDLogoWidth.GotFocus
       bytWhichtxt = 0
   End Sub
 
-  Private Sub NUDLogoHeight_Enter(sender As Object, e As EventArgs) Handles NUDLogoHeight.Enter
+  Private Sub NUDLogoHeight_GotFocus(sender As Object, e As EventArgs) Handles NUDLogoHeight.GotFocus
       bytWhichtxt = 1
   End Sub
 
@@ -603,7 +605,9 @@ ErrorHandler:
       ' Only the field being edited drives the other (bytWhichtxt 0 means width). So the height
       ' set here does not recompute the width in turn, and the two handlers cannot loop.
       ' Example: width 101 with dblLogoComp 0.75 gives Int(75.75 + 0.5) = 76. A result outside
-      ' NUDLogoHeight's range raises an error that lands in ErrorHandler.
+      ' NUDLogoHeight's range raises an error that lands in ErrorHandler. Under Mono a spin arrow
+      ' does not focus its field, so a field changed under the pressed mouse is the one edited.
+      If MouseButtons <> MouseButtons.None AndAlso NUDLogoWidth.ClientRectangle.Contains(NUDLogoWidth.PointToClient(MousePosition)) Then bytWhichtxt = 0
       If Check比率.CheckState = CheckState.Checked And bytWhichtxt = 0 AndAlso boolPicLoaded Then
           '幅決定の際で 比率が守られる設定
           '高さの値を自動計算
@@ -631,6 +635,7 @@ ErrorHandler:
       ' This mirrors the width rule: bytWhichtxt 1 lets the height drive the width through
       ' dblLogoCompRev. Example: height 80 with 1.25 gives Int(100 + 0.5) = 100. The width
       ' handler skips its own recalculation while bytWhichtxt is 1, which stops the round trip.
+      If MouseButtons <> MouseButtons.None AndAlso NUDLogoHeight.ClientRectangle.Contains(NUDLogoHeight.PointToClient(MousePosition)) Then bytWhichtxt = 1
       If Check比率.CheckState = CheckState.Checked And bytWhichtxt = 1 AndAlso boolPicLoaded Then
           '高さ決定の際で 比率が守られる設定
           '幅の値を自動計算

@@ -621,8 +621,7 @@ Partial Friend Class frmTanafuda
 			End With
 			
 			' bytYMark 0 puts the yen sign before the price and 1 puts 円 after it. The unused mark
-			' becomes a full-width space rather than an empty string. Case 2 keeps both marks from
-			' any earlier call.
+			' becomes a full-width space rather than an empty string. Case 2 gives both cells the space.
 			Select Case bytYMark
 				Case 0
 					strYMark = "\"
@@ -631,7 +630,8 @@ Partial Friend Class frmTanafuda
 					strEnMark = "円"
 					strYMark = "　"
 				Case 2
-					
+					strYMark = "　"
+					strEnMark = "　"
 			End Select
 			
 			System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default

@@ -123,8 +123,10 @@ Public Class NefudaTests
                     Assert.Equal(120, n.Image1.Width)
                     n.cmbCLogoAlign.SelectedIndex = 0
                     n.cmd作成.PerformClick()
-                    Ui.Raise(n.NUDLogoHeight, "OnEnter", EventArgs.Empty)
-                    n.NUDLogoHeight.Value = 40
+                    ' Typed, then committed by moving on to the other field, as Tab or a click does.
+                    n.NUDLogoWidth.Focus() : n.NUDLogoWidth.Controls(1).Text = "90" : n.ActiveControl = n.NUDLogoHeight : Application.DoEvents()
+                    Assert.Equal(45D, n.NUDLogoHeight.Value)
+                    n.NUDLogoHeight.Controls(1).Text = "40" : n.ActiveControl = n.NUDLogoWidth : Application.DoEvents()
                     Assert.Equal(80D, n.NUDLogoWidth.Value)
                     Press(n.cmdCClear)
                     Assert.Equal("", n.lblCLogo.Text)

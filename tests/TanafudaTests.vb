@@ -18,6 +18,7 @@ Public Class TanafudaTests
     Public Sub MakeShowAndPreviewFromTheMainWindow()
         Dim main = Ui.Start()
         Dim shown As Boolean
+        Dim withYen As String = ""
         Dim html As String = Path.Combine(strAppDataPath, "temp.html")
         Ui.Run(Sub()
                    Fill(main, 0, 2)
@@ -34,13 +35,17 @@ Public Class TanafudaTests
                        t.Option税表示_1.Checked = True
                        t.cmbYMark.Text = "「円」を付ける"
                        t.cmd作成.PerformClick()
+                       withYen = File.ReadAllText(html)
+                       t.cmbYMark.Text = "何も付けない"
+                       t.cmd作成.PerformClick()
                        t.TabControl1.SelectedIndex = 6
                        t.cmdExplorer.PerformClick()
                        shown = HpcMakerEx.My.MyProject.Forms.frmWebBrowser.Visible
                        t.Close()
                    End Sub)),
-               Ui.Reply(DialogResult.OK))
+               Ui.Reply(DialogResult.OK), Ui.Reply(DialogResult.OK))
         Assert.Contains("棚札を作成しました.", Ui.Seen(1))
+        Assert.Equal(2, CountOf(withYen, "<td class=""area32"">円</td>"))
         Assert.True(shown)
         Assert.False(HpcMakerEx.My.MyProject.Forms.frmWebBrowser.Visible)
         Dim sheet As String = File.ReadAllText(html)
@@ -48,7 +53,7 @@ Public Class TanafudaTests
         Assert.Contains("商品2", sheet)
         Assert.DoesNotContain("商品1", sheet)
         Assert.Equal(2, CountOf(sheet, ">特価</td>"))
-        Assert.Equal(2, CountOf(sheet, "<td class=""area32"">円</td>"))
+        Assert.Equal(2, CountOf(sheet, "<td class=""area32"">　</td>")) ' 何も付けない after 円: no mark
         Assert.Contains("(税込 ", sheet)
         Assert.Contains("BarCode/", sheet)
         ' Two labels on a 2 x 3 grid fill one row.
