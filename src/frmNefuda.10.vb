@@ -735,8 +735,8 @@ ErrorHandler:
 
           '元サイズ表示のため なんとしてでも サイズ設定を初期化
           Image1.SizeMode = PictureBoxSizeMode.AutoSize
-          '画像を指定
-          Image1.Image = Image.FromFile(tempCLogoName)
+          '画像を指定 (a 32-bit copy: Mono draws no 24-bit picture, such as a JPEG, on screen)
+          Image1.Image = New Bitmap(Image.FromFile(tempCLogoName))
 
           '画像のサイズに基づき設定
           NUDLogoWidth.Value = Image1.Width

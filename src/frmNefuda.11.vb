@@ -11,7 +11,7 @@ Partial Friend Class frmNefuda
             ' On rejection the logo is reloaded unscaled, and the control's current width and
             ' height are written back into the two spinners.
             Image1.SizeMode = PictureBoxSizeMode.Normal
-            Image1.Image = System.Drawing.Image.FromFile(tempCLogoName)
+            Image1.Image = New Bitmap(System.Drawing.Image.FromFile(tempCLogoName))
             NUDLogoWidth.Value = Image1.Width
             NUDLogoHeight.Value = Image1.Height
             Exit Sub
@@ -20,7 +20,7 @@ Partial Friend Class frmNefuda
         If NUDLogoHeight.Value < 0 Or NUDLogoWidth.Value < 0 Then
             MsgBox("画像のサイズの値が不正です.", MsgBoxStyle.Critical, "画像の拡大/縮小")
             Image1.SizeMode = PictureBoxSizeMode.Normal
-            Image1.Image = System.Drawing.Image.FromFile(tempCLogoName)
+            Image1.Image = New Bitmap(System.Drawing.Image.FromFile(tempCLogoName))
             NUDLogoWidth.Value = Image1.Width
             NUDLogoHeight.Value = Image1.Height
             Exit Sub
@@ -33,7 +33,7 @@ Partial Friend Class frmNefuda
         Image1.Height = NUDLogoHeight.Value
         ' The logo is reloaded from tempCLogoName on every resize. A missing or unreadable file
         ' ends up in LocalError.
-        Image1.Image = System.Drawing.Image.FromFile(tempCLogoName)
+        Image1.Image = New Bitmap(System.Drawing.Image.FromFile(tempCLogoName))
         Exit Sub
 
 ' Any failure above shows the error number and text, clears Err and leaves the image as it was at

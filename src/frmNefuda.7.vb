@@ -222,7 +222,7 @@ Partial Friend Class frmNefuda
                     ' becomes 4.
                     .Image1.Width = Convert.ToInt32(NUDLogoWidth.Value)
                     .Image1.Height = Convert.ToInt32(NUDLogoHeight.Value)
-                    .Image1.Image = Image.FromFile(tempCLogoName)
+                    .Image1.Image = New Bitmap(Image.FromFile(tempCLogoName))
                 Else
                     .Image1.SizeMode = PictureBoxSizeMode.Normal
                     .Image1.Image = Nothing

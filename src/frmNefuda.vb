@@ -60,7 +60,7 @@ Partial Friend Class frmNefuda
 		If NUDLogoHeight.Value < 0 Or NUDLogoWidth.Value < 0 Then
 			MsgBox("画像のサイズの値が不正です.", MsgBoxStyle.Critical, "画像の拡大/縮小")
 			Image1.SizeMode = PictureBoxSizeMode.Normal
-			Image1.Image = Image.FromFile(strCLogoName)
+			Image1.Image = New Bitmap(Image.FromFile(strCLogoName))
 			NUDLogoWidth.Value = Image1.Width
 			NUDLogoHeight.Value = Image1.Height
 			Exit Sub
@@ -75,7 +75,7 @@ Partial Friend Class frmNefuda
 		If NUDLogoHeight.Value < 0 Or NUDLogoWidth.Value < 0 Then
 			MsgBox("画像のサイズの値が不正です.", MsgBoxStyle.Critical, "画像の拡大/縮小")
 			Image1.SizeMode = PictureBoxSizeMode.Normal
-			Image1.Image = Image.FromFile(tempCLogoName)
+			Image1.Image = New Bitmap(Image.FromFile(tempCLogoName))
 			NUDLogoWidth.Value = Image1.Width
 			NUDLogoHeight.Value = Image1.Height
 			Exit Sub
@@ -218,7 +218,7 @@ ErrorHandler:
 			Image1.SizeMode = PictureBoxSizeMode.StretchImage
 			Image1.Width = lngCLogoWidth
 			Image1.Height = lngCLogoHeight
-			Image1.Image = Image.FromFile(strCLogoName)
+			Image1.Image = New Bitmap(Image.FromFile(strCLogoName))
 			tempCLogoName = strCLogoName
 			SetComp()
 			boolPicLoaded = True

@@ -8,7 +8,7 @@ Partial Friend Class frmTanafuda
             If Not IsNumeric(NUDLogoWidth.Value) Or Not IsNumeric(NUDLogoHeight.Value) Then
                 MsgBox("画像のサイズの値が不正です.", MsgBoxStyle.Critical, "画像の拡大/縮小")
                 ImageLogo.SizeMode = PictureBoxSizeMode.Normal
-                ImageLogo.Image = Image.FromFile(tempLogoName)
+                ImageLogo.Image = New Bitmap(Image.FromFile(tempLogoName))
                 ' Assigning a value outside the NumericUpDown's Minimum or Maximum throws
                 ' ArgumentOutOfRangeException, which the Catch below reports.
                 NUDLogoWidth.Value = System.Convert.ToDecimal(ImageLogo.Width)
@@ -19,14 +19,14 @@ Partial Friend Class frmTanafuda
                 If NUDLogoHeight.Value < 0 Or NUDLogoWidth.Value < 0 Then
                     MsgBox("画像のサイズの値が不正です.", MsgBoxStyle.Critical, "画像の拡大/縮小")
                     ImageLogo.SizeMode = PictureBoxSizeMode.Normal
-                    ImageLogo.Image = Image.FromFile(tempLogoName)
+                    ImageLogo.Image = New Bitmap(Image.FromFile(tempLogoName))
                     NUDLogoWidth.Value = System.Convert.ToDecimal(ImageLogo.Width)
                     NUDLogoHeight.Value = System.Convert.ToDecimal(ImageLogo.Height)
                 Else
                     ImageLogo.SizeMode = PictureBoxSizeMode.StretchImage
                     ImageLogo.Width = System.Convert.ToInt32(NUDLogoWidth.Value)
                     ImageLogo.Height = System.Convert.ToInt32(NUDLogoHeight.Value)
-                    ImageLogo.Image = Image.FromFile(tempLogoName)
+                    ImageLogo.Image = New Bitmap(Image.FromFile(tempLogoName))
                 End If
             End If
         Catch ex As Exception

@@ -14,7 +14,7 @@ Partial Friend Class frmTanafuda
                 ImageLogo.SizeMode = PictureBoxSizeMode.StretchImage
                 ImageLogo.Width = lngLogoWidth
                 ImageLogo.Height = lngLogoHeight
-                ImageLogo.Image = Image.FromFile(strLogoName)
+                ImageLogo.Image = New Bitmap(Image.FromFile(strLogoName))
             Else
                 ImageLogo.SizeMode = PictureBoxSizeMode.Normal
                 ImageLogo.Image = Nothing
@@ -198,9 +198,10 @@ Partial Friend Class frmTanafuda
             If OpenFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                 tempLogoName = OpenFileDialog1.FileName
                 lblLogoName.Text = SetLogoString(tempLogoName)
-                ' AutoSize gives the picture's own size, which becomes the logo size.
+                ' AutoSize gives the picture's own size, which becomes the logo size. The picture is
+                ' a 32-bit copy: Mono draws no 24-bit picture, such as a JPEG, on screen.
                 ImageLogo.SizeMode = PictureBoxSizeMode.AutoSize
-                ImageLogo.Image = Image.FromFile(tempLogoName)
+                ImageLogo.Image = New Bitmap(Image.FromFile(tempLogoName))
                 NUDLogoWidth.Value = ImageLogo.Width
                 NUDLogoHeight.Value = ImageLogo.Height
                 DesignChanged()

@@ -280,7 +280,7 @@ Partial Friend Class frmTanafuda
                         ImageLogo.Height = Convert.ToInt32(NUDLogoHeight.Value)
                         ' Image.FromFile throws if the file is gone. It also keeps the file open
                         ' for as long as the image is in use.
-                        ImageLogo.Image = System.Drawing.Image.FromFile(tempLogoName)
+                        ImageLogo.Image = New Bitmap(System.Drawing.Image.FromFile(tempLogoName))
                     Else
                         ImageLogo.Image = Nothing
                     End If
