@@ -104,7 +104,7 @@ ErrorHandler:
             strHtml.Add("<!DOCTYPE HTML PUBLIC ""-//W3C//DTD HTML 4.01 Transitional//EN"">")
             strHtml.Add("<html>")
             strHtml.Add("<head>")
-            strHtml.Add("<meta http-equiv=""content-type"" content=""text/html; charset=shift_jis"">")
+            strHtml.Add("<meta http-equiv=""content-type"" content=""text/html; charset=" & strCharset & """>")
             strHtml.Add("<meta http-equiv=""content-style-type"" content=""text/css"">")
             strHtml.Add("<title>商品台帳</title>")
             strHtml.Add("<style type=""text/css""><!--")
@@ -202,7 +202,7 @@ ErrorHandler:
                 Case 1
                     If strBrowserPath <> "" And Dir(strBrowserPath) <> "" Then
                         Try
-                            PID = Shell("""" & strBrowserPath & """ """ & strAppDataPath & "\dtemp.html""", AppWinStyle.NormalFocus)
+                            PID = Shell("""" & strBrowserPath & """ """ & IO.Path.Combine(strAppDataPath, "dtemp.html") & """", AppWinStyle.NormalFocus)
                         Catch ex As System.Exception
                             MessageBox.Show("指定されたブラウザがが見つかりませんでした.", "表示", MessageBoxButtons.OK, MessageBoxIcon.Error)
                             ShowOrgBrowser()

@@ -137,9 +137,9 @@ Partial Friend Class frmNefuda
         buffer(lngLoop1) = "<meta http-equiv=""X-UA-Compatible"" content=""IE=EmulateIE7"">"
         lngLoop1 = lngLoop1 + 1
 
-        ' The declared charset has to match the encoding the file is written in, or the Japanese
-        ' text is misread.
-        buffer(lngLoop1) = "<meta http-equiv=""content-type"" content=""text/html; charset=shift_jis"">"
+        ' The declared charset (strCharset) is the encoding the file is written in, or the Japanese
+        ' text would be misread.
+        buffer(lngLoop1) = "<meta http-equiv=""content-type"" content=""text/html; charset=" & strCharset & """>"
         lngLoop1 = lngLoop1 + 1
 
         buffer(lngLoop1) = "<meta http-equiv=""content-style-type"" content=""text/css"">"

@@ -145,8 +145,7 @@ Partial Friend Class frmNefuda
                 End Select
                 Select Case bytCYMark
                     Case 0
-                        ' In Japanese fonts under the Shift_JIS charset declared below, the
-                        ' backslash is drawn as a yen sign.
+                        ' In Japanese fonts the backslash is drawn as a yen sign.
                         strSymbol = "\"
                         strCNum = ""
                     Case 1
@@ -253,9 +252,9 @@ Partial Friend Class frmNefuda
         ' This forces the WebBrowser control to render in IE7 mode, so the table layout does not
         ' depend on the installed IE version.
         ind = ind + 1: strCard(ind) = "<meta http-equiv=" & Chr(34) & "X-UA-Compatible" & Chr(34) & " content=" & Chr(34) & "IE=EmulateIE7" & Chr(34) & ">"
-        ' The declared charset has to match the bytes PrintLine writes, otherwise the Japanese
-        ' text in the page is misread.
-        ind = ind + 1: strCard(ind) = "<meta http-equiv=" & Chr(34) & "content-type" & Chr(34) & " content=" & Chr(34) & "text/html; charset=shift_jis" & Chr(34) & ">"
+        ' The declared charset (strCharset) is that of the bytes PrintLine writes, otherwise the
+        ' Japanese text in the page would be misread.
+        ind = ind + 1: strCard(ind) = "<meta http-equiv=" & Chr(34) & "content-type" & Chr(34) & " content=" & Chr(34) & "text/html; charset=" & strCharset & Chr(34) & ">"
         ind = ind + 1: strCard(ind) = "<meta http-equiv=" & Chr(34) & "content-style-type" & Chr(34) & " content=" & Chr(34) & "text/css" & Chr(34) & ">"
         ind = ind + 1: strCard(ind) = "<title>はいぱー値札作成 EX　貼付用値札</title>"
         ' The HTML comment marker hides the style text from browsers without CSS. It is closed on

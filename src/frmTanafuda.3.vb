@@ -417,11 +417,11 @@ Partial Friend Class frmTanafuda
             i = i + 1
             strHtmlLine(i) = "<head>"
             i = i + 1
-            ' Page text is Japanese, so the shift_jis declaration must match the encoding the file
-            ' is written in.
+            ' Page text is Japanese, so the declared charset (strCharset) is the encoding the file is
+            ' written in.
             strHtmlLine(i) = "<meta http-equiv=""X-UA-Compatible"" content=""IE=EmulateIE7"">"
             i = i + 1
-            strHtmlLine(i) = "<meta http-equiv=""content-type"" content=""text/html; charset=shift_jis"">"
+            strHtmlLine(i) = "<meta http-equiv=""content-type"" content=""text/html; charset=" & strCharset & """>"
             i = i + 1
             strHtmlLine(i) = "<meta http-equiv=""content-style-type"" content=""text/css"">"
             i = i + 1

@@ -141,9 +141,9 @@ Partial Friend Class frmTanafuda
             intHtmlRowCount = intHtmlRowCount + 1
             strArrHTML(intHtmlRowCount) = "<meta http-equiv=""X-UA-Compatible"" content=""IE=EmulateIE7"">"
             intHtmlRowCount = intHtmlRowCount + 1
-            ' The page declares shift_jis, so the file must be written in that encoding for the
-            ' Japanese text to read correctly.
-            strArrHTML(intHtmlRowCount) = "<meta http-equiv=""content-type"" content=""text/html; charset=shift_jis"">"
+            ' The page declares strCharset, the encoding the file is written in, so the Japanese
+            ' text reads correctly.
+            strArrHTML(intHtmlRowCount) = "<meta http-equiv=""content-type"" content=""text/html; charset=" & strCharset & """>"
             intHtmlRowCount = intHtmlRowCount + 1
             strArrHTML(intHtmlRowCount) = "<meta http-equiv=""content-style-type"" content=""text/css"">"
             intHtmlRowCount = intHtmlRowCount + 1
@@ -361,7 +361,7 @@ Partial Friend Class frmTanafuda
                             ' Both paths are quoted so that spaces in either reach the browser
                             ' intact. If Shell throws, the user is told and ShowOrgBrowser opens
                             ' the sheet instead.
-                            PID = Shell("""" & strBrowserPath & """ """ & strAppDataPath & "\temp.html""")
+                            PID = Shell("""" & strBrowserPath & """ """ & IO.Path.Combine(strAppDataPath, "temp.html") & """")
                         Catch ex As System.Exception
                             MessageBox.Show("指定されたブラウザがが見つかりませんでした.", "表示", MessageBoxButtons.OK, MessageBoxIcon.Error)
                             ShowOrgBrowser()

@@ -24,6 +24,9 @@ Module mdlCapricorn
     Public strAppDataPath As String            'AppData\Roaming\Pelrivik
     Public strMyDocumentPath As String         'Windows7以降\Users\[User]\Documents\HpMaker
     Public strMyDocPath As String           '        MyDocument\HpMaker
+    ' The charset the sheets declare: that of the bytes FileOpen and PrintLine write, the ANSI
+    ' code page on Windows (shift_jis on a Japanese one) and UTF-8 under Mono.
+    Public ReadOnly strCharset As String = If(Type.GetType("Mono.Runtime") Is Nothing, System.Text.Encoding.Default.WebName, "utf-8")
 
     Public blnRegisted As Boolean  '製品登録されてたら
 

@@ -33,7 +33,7 @@ Public Class DaicyoTests
                                     End Sub),
                Ui.Reply(DialogResult.OK))
         Assert.EndsWith("dtemp.html", shown)
-        Dim html As String = File.ReadAllText(strAppDataPath & "\dtemp.html")
+        Dim html As String = Ui.Sheet(strAppDataPath & "\dtemp.html")
         For n = 1 To 3
             Assert.Contains("<td>H-" & n & "</td><td>品名" & n & "</td><td class=""price"">" & Format(n * 1000, "#,##0") & "</td><td>備考" & n & "</td>", html)
         Next

@@ -2,7 +2,7 @@
 Public Class NefudaTests
 
     Private Shared Function Sheet(ByVal name As String) As String
-        Return File.ReadAllText(Path.Combine(strAppDataPath.Replace("\", "/"), name))
+        Return Ui.Sheet(Path.Combine(strAppDataPath.Replace("\", "/"), name))
     End Function
 
     ' Checked rows in the main list (No., 品番, 品名, price, 備考, barcode), then 貼付用値札 from the
@@ -58,6 +58,7 @@ Public Class NefudaTests
         Dim html = Sheet("ctemp.html")
         Assert.Equal(5, CountOf(html, "<td class=""top"">"))
         Assert.Equal(2, CountOf(html, "<div class=""card""></div>"))
+        Assert.Equal(2, CountOf(html, ">品1<"))
         ' 1,980 and 3,960 with 8% tax, rounded to nearest: 2,138.4 and 4,276.8.
         Assert.Equal(2, CountOf(html, ">\2,138<"))
         Assert.Equal(1, CountOf(html, ">\4,277<"))
@@ -88,6 +89,29 @@ Public Class NefudaTests
         Assert.Equal({"ページ設定", "プレビュー", "印刷"}, Ui.Seen.Skip(2).Select(Function(t) t.Split(":"c)(0)))
         Assert.False(b.Visible)
         Assert.Equal(900UI, HpcMakerEx.My.MySettings.Default.WB_Width)
+    End Sub
+
+    <Fact>
+    Public Sub TheChosenBrowserIsHandedTheSheetByItsRealPath()
+        Dim record As String = Path.Combine(Path.GetTempPath(), "browser-" & Guid.NewGuid().ToString("N"))
+        File.WriteAllText(record & ".sh", "#!/bin/sh" & vbLf & "printf %s ""$1"" > " & record & vbLf)
+        Process.Start("chmod", "+x " & record & ".sh").WaitForExit()
+        Ui.Start()
+        bytUsedBrowser = 1 : strBrowserPath = record & ".sh"
+        Try
+            Open(1, Sub(n)
+                        n.NUDCCount_0.Value = 1
+                        n.cmd作成.PerformClick()
+                        n.cmdExplorer.PerformClick()
+                    End Sub, Made)
+        Finally
+            bytUsedBrowser = 0
+        End Try
+        For i As Integer = 1 To 50
+            If File.Exists(record) Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.Equal(Path.Combine(strAppDataPath, "ctemp.html"), File.ReadAllText(record))
     End Sub
 
     <Fact>

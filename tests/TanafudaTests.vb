@@ -35,7 +35,7 @@ Public Class TanafudaTests
                        t.Option税表示_1.Checked = True
                        t.cmbYMark.Text = "「円」を付ける"
                        t.cmd作成.PerformClick()
-                       withYen = File.ReadAllText(html)
+                       withYen = Ui.Sheet(html)
                        t.cmbYMark.Text = "何も付けない"
                        t.cmd作成.PerformClick()
                        t.TabControl1.SelectedIndex = 6
@@ -48,7 +48,7 @@ Public Class TanafudaTests
         Assert.Equal(2, CountOf(withYen, "<td class=""area32"">円</td>"))
         Assert.True(shown)
         Assert.False(HpcMakerEx.My.MyProject.Forms.frmWebBrowser.Visible)
-        Dim sheet As String = File.ReadAllText(html)
+        Dim sheet As String = Ui.Sheet(html)
         Assert.Contains("商品0", sheet)
         Assert.Contains("商品2", sheet)
         Assert.DoesNotContain("商品1", sheet)
@@ -83,7 +83,7 @@ Public Class TanafudaTests
                End Sub, Ui.Reply(DialogResult.OK), Ui.Reply(DialogResult.OK), Ui.Reply(DialogResult.OK))
         Assert.Contains("表示するデータがまだありません.", Ui.Seen(0))
         Assert.Contains("出力の開始位置を 1 以外に指定するときは", Ui.Seen(1))
-        Dim sheet As String = File.ReadAllText(html)
+        Dim sheet As String = Ui.Sheet(html)
         ' All rows when none is checked, after two blank cells; the rest of the last row is blank.
         Assert.Equal(3, CountOf(sheet, "<div class=""dumm"">"))
         Assert.True(sheet.IndexOf("<div class=""dumm"">") < sheet.IndexOf("商品0"))
@@ -134,7 +134,7 @@ Public Class TanafudaTests
                    t.PicColorLine.BackColor = Drawing.Color.Red
                    t.mnuDsgnOpen.PerformClick()
                End Sub, Ui.ChooseFile(design))
-        Dim sheet As String = File.ReadAllText(html)
+        Dim sheet As String = Ui.Sheet(html)
         Assert.Matches("td\.area31 \{font:[^;]*40pt", sheet)
         Assert.Contains("#0000FF", sheet)
         Assert.Contains("<IMG SRC=""file://" & logo & """ width=""40"" height=""20"">", sheet)

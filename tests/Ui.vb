@@ -154,6 +154,13 @@ Friend Module Ui
                End Sub
     End Function
 
+    ''' <summary>A sheet as a browser reads it: its bytes decoded under the charset that it declares.</summary>
+    Friend Function Sheet(ByVal file As String) As String
+        Dim bytes() As Byte = IO.File.ReadAllBytes(file)
+        Dim charset As String = Text.RegularExpressions.Regex.Match(Text.Encoding.ASCII.GetString(bytes), "charset=([\w-]+)").Groups(1).Value
+        Return Text.Encoding.GetEncoding(charset).GetString(bytes)
+    End Function
+
     ''' <summary>An answer that closes the box with this result (a MsgBox button, or OK/Cancel).</summary>
     Friend Function Reply(ByVal result As DialogResult) As Action(Of Form)
         Return Sub(f) f.DialogResult = result
