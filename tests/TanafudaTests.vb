@@ -58,7 +58,7 @@ Public Class TanafudaTests
         Assert.Contains("BarCode/", sheet)
         ' Two labels on a 2 x 3 grid fill one row.
         Assert.Single(sheet.Split(ChrW(10)), Function(l) l.Trim() = "<tr>")
-        Assert.Contains("サンプル商品", File.ReadAllText(Path.Combine(strAppDataPath, "tempprev.html")))
+        Assert.Contains("サンプル商品", Ui.Sheet(Path.Combine(strAppDataPath, "tempprev.html")))
     End Sub
 
     <Fact>
