@@ -407,10 +407,10 @@ ErrorHandler:
               cmdCFont_0.Enabled = True
 
               '各labelの色を戻しておく
-              lblCFontName_0.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)    'vbWindowBackground
-              lblCFontSize_0.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-              lblCFontStyle_0.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-              lblCAlign_0.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+              lblCFontName_0.BackColor = System.Drawing.SystemColors.Window    'vbWindowBackground
+              lblCFontSize_0.BackColor = System.Drawing.SystemColors.Window
+              lblCFontStyle_0.BackColor = System.Drawing.SystemColors.Window
+              lblCAlign_0.BackColor = System.Drawing.SystemColors.Window
 
           Case Windows.Forms.CheckState.Unchecked
 
@@ -420,12 +420,12 @@ ErrorHandler:
               cmdCFont_0.Enabled = False
 
               '各labelの色を変えておく
-              lblCFontName_0.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-              ' &H8000000F is the OLE system color for button face, so the row's labels look
+              lblCFontName_0.BackColor = System.Drawing.SystemColors.Control
+              ' SystemColors.Control is the button face (VB6 &H8000000F), so the row's labels look
               ' disabled beside the window background used when checked.
-              lblCFontSize_0.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-              lblCFontStyle_0.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-              lblCAlign_0.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+              lblCFontSize_0.BackColor = System.Drawing.SystemColors.Control
+              lblCFontStyle_0.BackColor = System.Drawing.SystemColors.Control
+              lblCAlign_0.BackColor = System.Drawing.SystemColors.Control
 
       End Select
 
@@ -459,10 +459,10 @@ ErrorHandler:
               cmdCFont_1.Enabled = True
 
               '各labelの色を戻しておく
-              lblCFontName_1.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)    'vbWindowBackground
-              lblCFontSize_1.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-              lblCFontStyle_1.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-              lblCAlign_1.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+              lblCFontName_1.BackColor = System.Drawing.SystemColors.Window    'vbWindowBackground
+              lblCFontSize_1.BackColor = System.Drawing.SystemColors.Window
+              lblCFontStyle_1.BackColor = System.Drawing.SystemColors.Window
+              lblCAlign_1.BackColor = System.Drawing.SystemColors.Window
 
           Case Windows.Forms.CheckState.Unchecked
 
@@ -472,10 +472,10 @@ ErrorHandler:
               cmdCFont_1.Enabled = False
 
               '各labelの色を変えておく
-              lblCFontName_1.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-              lblCFontSize_1.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-              lblCFontStyle_1.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-              lblCAlign_1.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+              lblCFontName_1.BackColor = System.Drawing.SystemColors.Control
+              lblCFontSize_1.BackColor = System.Drawing.SystemColors.Control
+              lblCFontStyle_1.BackColor = System.Drawing.SystemColors.Control
+              lblCAlign_1.BackColor = System.Drawing.SystemColors.Control
 
       End Select
 
@@ -510,10 +510,10 @@ ErrorHandler:
               cmdCFont_3.Enabled = True
 
               '各labelの色を戻しておく
-              lblCFontName_3.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)    'vbWindowBackground
-              lblCFontSize_3.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-              lblCFontStyle_3.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-              lblCAlign_3.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+              lblCFontName_3.BackColor = System.Drawing.SystemColors.Window    'vbWindowBackground
+              lblCFontSize_3.BackColor = System.Drawing.SystemColors.Window
+              lblCFontStyle_3.BackColor = System.Drawing.SystemColors.Window
+              lblCAlign_3.BackColor = System.Drawing.SystemColors.Window
 
           Case Windows.Forms.CheckState.Unchecked
 
@@ -523,10 +523,10 @@ ErrorHandler:
               cmdCFont_3.Enabled = False
 
               '各labelの色を変えておく
-              lblCFontName_3.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-              lblCFontSize_3.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-              lblCFontStyle_3.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-              lblCAlign_3.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+              lblCFontName_3.BackColor = System.Drawing.SystemColors.Control
+              lblCFontSize_3.BackColor = System.Drawing.SystemColors.Control
+              lblCFontStyle_3.BackColor = System.Drawing.SystemColors.Control
+              lblCAlign_3.BackColor = System.Drawing.SystemColors.Control
 
       End Select
 

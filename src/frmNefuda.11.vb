@@ -106,18 +106,18 @@ LocalError:
                 ' This colour pairs with the enabled state, and the colour used in the Unchecked
                 ' case pairs with the disabled state. The price, base-price and tax handlers all
                 ' use the same two values.
-                lblCFontName_4.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                lblCFontSize_4.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                lblCFontStyle_4.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                lblCAlign_4.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                lblCFontName_4.BackColor = System.Drawing.SystemColors.Window
+                lblCFontSize_4.BackColor = System.Drawing.SystemColors.Window
+                lblCFontStyle_4.BackColor = System.Drawing.SystemColors.Window
+                lblCAlign_4.BackColor = System.Drawing.SystemColors.Window
 
             Case CheckState.Unchecked
                 bytCHontai = 0
                 cmdCFont_4.Enabled = False
-                lblCFontName_4.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                lblCFontSize_4.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                lblCFontStyle_4.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                lblCAlign_4.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+                lblCFontName_4.BackColor = System.Drawing.SystemColors.Control
+                lblCFontSize_4.BackColor = System.Drawing.SystemColors.Control
+                lblCFontStyle_4.BackColor = System.Drawing.SystemColors.Control
+                lblCAlign_4.BackColor = System.Drawing.SystemColors.Control
         End Select
 
         If strCDesignName <> "" Then
@@ -156,10 +156,10 @@ LocalError:
                 CheckCHontai.CheckState = CheckState.Unchecked
                 CheckCHontai.Enabled = False
                 cmdCFont_4.Enabled = False
-                lblCFontName_4.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                lblCFontSize_4.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                lblCFontStyle_4.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                lblCAlign_4.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+                lblCFontName_4.BackColor = System.Drawing.SystemColors.Control
+                lblCFontSize_4.BackColor = System.Drawing.SystemColors.Control
+                lblCFontStyle_4.BackColor = System.Drawing.SystemColors.Control
+                lblCAlign_4.BackColor = System.Drawing.SystemColors.Control
 
             End If
             If strCDesignName <> "" Then
@@ -189,10 +189,10 @@ LocalError:
                     ' it unchanged.
                     bytCPrice = 1
                     cmdCFont_2.Enabled = True
-                    lblCFontName_2.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                    lblCFontSize_2.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                    lblCFontStyle_2.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                    lblCAlign_2.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                    lblCFontName_2.BackColor = System.Drawing.SystemColors.Window
+                    lblCFontSize_2.BackColor = System.Drawing.SystemColors.Window
+                    lblCFontStyle_2.BackColor = System.Drawing.SystemColors.Window
+                    lblCAlign_2.BackColor = System.Drawing.SystemColors.Window
                     CheckBoxCZeihyuji.Enabled = True
                     CheckCZeikomi.Enabled = True
                     ' The base-price option is offered only while the tax combo is on index 1, the
@@ -206,10 +206,10 @@ LocalError:
                 Case CheckState.Unchecked
                     bytCPrice = 0
                     cmdCFont_2.Enabled = False
-                    lblCFontName_2.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                    lblCFontSize_2.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                    lblCFontStyle_2.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                    lblCAlign_2.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+                    lblCFontName_2.BackColor = System.Drawing.SystemColors.Control
+                    lblCFontSize_2.BackColor = System.Drawing.SystemColors.Control
+                    lblCFontStyle_2.BackColor = System.Drawing.SystemColors.Control
+                    lblCAlign_2.BackColor = System.Drawing.SystemColors.Control
                     ' Turning the price off clears and locks every price-related option in turn
                     ' and forces the JAN code field on.
                     CheckBoxCZeihyuji.CheckState = CheckState.Unchecked

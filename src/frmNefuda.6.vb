@@ -86,51 +86,51 @@ Partial Friend Class frmNefuda
         Select Case bytCGoodNum
             Case 1
                 cmdCFont_0.Enabled = True
-                ' FromOle values with the high bit set are system colours: &H80000005 is the
-                ' window background and &H8000000F the button face. Lines that are switched on
+                ' System colours (VB6 &H80000005 and &H8000000F): Window is the
+                ' window background and Control the button face. Lines that are switched on
                 ' look editable and lines that are off look greyed.
-                lblCFontName_0.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                lblCFontSize_0.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                lblCFontStyle_0.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                lblCAlign_0.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                lblCFontName_0.BackColor = System.Drawing.SystemColors.Window
+                lblCFontSize_0.BackColor = System.Drawing.SystemColors.Window
+                lblCFontStyle_0.BackColor = System.Drawing.SystemColors.Window
+                lblCAlign_0.BackColor = System.Drawing.SystemColors.Window
             Case 0
                 cmdCFont_0.Enabled = False
-                lblCFontName_0.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                lblCFontSize_0.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                lblCFontStyle_0.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                lblCAlign_0.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+                lblCFontName_0.BackColor = System.Drawing.SystemColors.Control
+                lblCFontSize_0.BackColor = System.Drawing.SystemColors.Control
+                lblCFontStyle_0.BackColor = System.Drawing.SystemColors.Control
+                lblCAlign_0.BackColor = System.Drawing.SystemColors.Control
         End Select
 
         Select Case bytCGoodName
             Case 1
                 cmdCFont_1.Enabled = True
-                lblCFontName_1.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                lblCFontSize_1.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                lblCFontStyle_1.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                lblCAlign_1.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                lblCFontName_1.BackColor = System.Drawing.SystemColors.Window
+                lblCFontSize_1.BackColor = System.Drawing.SystemColors.Window
+                lblCFontStyle_1.BackColor = System.Drawing.SystemColors.Window
+                lblCAlign_1.BackColor = System.Drawing.SystemColors.Window
             Case 0
                 cmdCFont_1.Enabled = False
-                lblCFontName_1.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                lblCFontSize_1.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                lblCFontStyle_1.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                lblCAlign_1.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+                lblCFontName_1.BackColor = System.Drawing.SystemColors.Control
+                lblCFontSize_1.BackColor = System.Drawing.SystemColors.Control
+                lblCFontStyle_1.BackColor = System.Drawing.SystemColors.Control
+                lblCAlign_1.BackColor = System.Drawing.SystemColors.Control
         End Select
 
         Select Case bytCPrice
             Case 1
                 cmdCFont_2.Enabled = True
-                lblCFontName_2.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                lblCFontSize_2.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                lblCFontStyle_2.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                lblCAlign_2.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                lblCFontName_2.BackColor = System.Drawing.SystemColors.Window
+                lblCFontSize_2.BackColor = System.Drawing.SystemColors.Window
+                lblCFontStyle_2.BackColor = System.Drawing.SystemColors.Window
+                lblCAlign_2.BackColor = System.Drawing.SystemColors.Window
                 cmbYMark.Enabled = True
                 CheckCZeikomi.Enabled = True
             Case 0
                 cmdCFont_2.Enabled = False
-                lblCFontName_2.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                lblCFontSize_2.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                lblCFontStyle_2.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                lblCAlign_2.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+                lblCFontName_2.BackColor = System.Drawing.SystemColors.Control
+                lblCFontSize_2.BackColor = System.Drawing.SystemColors.Control
+                lblCFontStyle_2.BackColor = System.Drawing.SystemColors.Control
+                lblCAlign_2.BackColor = System.Drawing.SystemColors.Control
                 cmbYMark.Enabled = False
                 CheckCZeikomi.Enabled = False
                 CheckBoxCZeihyuji.Enabled = False
@@ -141,18 +141,18 @@ Partial Friend Class frmNefuda
         Select Case bytCZeikomi
             Case 1
                 cmdCFont_3.Enabled = True
-                lblCFontName_3.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                lblCFontSize_3.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                lblCFontStyle_3.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                lblCAlign_3.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                lblCFontName_3.BackColor = System.Drawing.SystemColors.Window
+                lblCFontSize_3.BackColor = System.Drawing.SystemColors.Window
+                lblCFontStyle_3.BackColor = System.Drawing.SystemColors.Window
+                lblCAlign_3.BackColor = System.Drawing.SystemColors.Window
                 Check2Dan.Enabled = True
                 FrameTax.Enabled = True
             Case 0
                 cmdCFont_3.Enabled = False
-                lblCFontName_3.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                lblCFontSize_3.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                lblCFontStyle_3.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                lblCAlign_3.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+                lblCFontName_3.BackColor = System.Drawing.SystemColors.Control
+                lblCFontSize_3.BackColor = System.Drawing.SystemColors.Control
+                lblCFontStyle_3.BackColor = System.Drawing.SystemColors.Control
+                lblCAlign_3.BackColor = System.Drawing.SystemColors.Control
                 Check2Dan.Enabled = False
                 FrameTax.Enabled = False
         End Select
@@ -160,16 +160,16 @@ Partial Friend Class frmNefuda
         Select Case bytCHontai
             Case 1
                 cmdCFont_4.Enabled = True
-                lblCFontName_4.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                lblCFontSize_4.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                lblCFontStyle_4.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                lblCAlign_4.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                lblCFontName_4.BackColor = System.Drawing.SystemColors.Window
+                lblCFontSize_4.BackColor = System.Drawing.SystemColors.Window
+                lblCFontStyle_4.BackColor = System.Drawing.SystemColors.Window
+                lblCAlign_4.BackColor = System.Drawing.SystemColors.Window
             Case 0
                 cmdCFont_4.Enabled = False
-                lblCFontName_4.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                lblCFontSize_4.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                lblCFontStyle_4.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                lblCAlign_4.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+                lblCFontName_4.BackColor = System.Drawing.SystemColors.Control
+                lblCFontSize_4.BackColor = System.Drawing.SystemColors.Control
+                lblCFontStyle_4.BackColor = System.Drawing.SystemColors.Control
+                lblCAlign_4.BackColor = System.Drawing.SystemColors.Control
         End Select
 
         ' This reads the box just loaded from bytCBarCode, so the digit options follow the saved

@@ -243,48 +243,48 @@ Partial Friend Class frmNefuda
             Select Case .CheckHinban.CheckState
                 Case System.Windows.Forms.CheckState.Checked
                     .cmdCFont_0.Enabled = True
-                    .lblCFontName_0.BackColor = ColorTranslator.FromOle(-2147483643)
-                    .lblCFontSize_0.BackColor = ColorTranslator.FromOle(-2147483643)
-                    .lblCFontStyle_0.BackColor = ColorTranslator.FromOle(-2147483643)
-                    .lblCAlign_0.BackColor = ColorTranslator.FromOle(-2147483643)
+                    .lblCFontName_0.BackColor = SystemColors.Window
+                    .lblCFontSize_0.BackColor = SystemColors.Window
+                    .lblCFontStyle_0.BackColor = SystemColors.Window
+                    .lblCAlign_0.BackColor = SystemColors.Window
                 Case System.Windows.Forms.CheckState.Unchecked
                     .cmdCFont_0.Enabled = False
-                    .lblCFontName_0.BackColor = ColorTranslator.FromOle(-2147483633)
-                    .lblCFontSize_0.BackColor = ColorTranslator.FromOle(-2147483633)
-                    .lblCFontStyle_0.BackColor = ColorTranslator.FromOle(-2147483633)
-                    .lblCAlign_0.BackColor = ColorTranslator.FromOle(-2147483633)
+                    .lblCFontName_0.BackColor = SystemColors.Control
+                    .lblCFontSize_0.BackColor = SystemColors.Control
+                    .lblCFontStyle_0.BackColor = SystemColors.Control
+                    .lblCAlign_0.BackColor = SystemColors.Control
             End Select
             Select Case .CheckName.CheckState
                 Case System.Windows.Forms.CheckState.Checked
                     .cmdCFont_1.Enabled = True
-                    .lblCFontName_1.BackColor = ColorTranslator.FromOle(-2147483643)
-                    .lblCFontSize_1.BackColor = ColorTranslator.FromOle(-2147483643)
-                    .lblCFontStyle_1.BackColor = ColorTranslator.FromOle(-2147483643)
-                    .lblCAlign_1.BackColor = ColorTranslator.FromOle(-2147483643)
+                    .lblCFontName_1.BackColor = SystemColors.Window
+                    .lblCFontSize_1.BackColor = SystemColors.Window
+                    .lblCFontStyle_1.BackColor = SystemColors.Window
+                    .lblCAlign_1.BackColor = SystemColors.Window
                 Case System.Windows.Forms.CheckState.Unchecked
                     .cmdCFont_1.Enabled = False
-                    .lblCFontName_1.BackColor = ColorTranslator.FromOle(-2147483633)
-                    .lblCFontSize_1.BackColor = ColorTranslator.FromOle(-2147483633)
-                    .lblCFontStyle_1.BackColor = ColorTranslator.FromOle(-2147483633)
-                    .lblCAlign_1.BackColor = ColorTranslator.FromOle(-2147483633)
+                    .lblCFontName_1.BackColor = SystemColors.Control
+                    .lblCFontSize_1.BackColor = SystemColors.Control
+                    .lblCFontStyle_1.BackColor = SystemColors.Control
+                    .lblCAlign_1.BackColor = SystemColors.Control
             End Select
             ' The price checkbox also gates the yen mark choice and both tax checkboxes.
             Select Case .CheckBoxCKakaku.CheckState
                 Case System.Windows.Forms.CheckState.Checked
                     .cmdCFont_2.Enabled = True
-                    .lblCFontName_2.BackColor = ColorTranslator.FromOle(-2147483643)
-                    .lblCFontSize_2.BackColor = ColorTranslator.FromOle(-2147483643)
-                    .lblCFontStyle_2.BackColor = ColorTranslator.FromOle(-2147483643)
-                    .lblCAlign_2.BackColor = ColorTranslator.FromOle(-2147483643)
+                    .lblCFontName_2.BackColor = SystemColors.Window
+                    .lblCFontSize_2.BackColor = SystemColors.Window
+                    .lblCFontStyle_2.BackColor = SystemColors.Window
+                    .lblCAlign_2.BackColor = SystemColors.Window
                     .cmbYMark.Enabled = True
                     .CheckCZeikomi.Enabled = True
                     .CheckBoxCZeihyuji.Enabled = True
                 Case System.Windows.Forms.CheckState.Unchecked
                     .cmdCFont_2.Enabled = False
-                    .lblCFontName_2.BackColor = ColorTranslator.FromOle(-2147483633)
-                    .lblCFontSize_2.BackColor = ColorTranslator.FromOle(-2147483633)
-                    .lblCFontStyle_2.BackColor = ColorTranslator.FromOle(-2147483633)
-                    .lblCAlign_2.BackColor = ColorTranslator.FromOle(-2147483633)
+                    .lblCFontName_2.BackColor = SystemColors.Control
+                    .lblCFontSize_2.BackColor = SystemColors.Control
+                    .lblCFontStyle_2.BackColor = SystemColors.Control
+                    .lblCAlign_2.BackColor = SystemColors.Control
                     .cmbYMark.Enabled = False
                     .CheckCZeikomi.Enabled = False
                     .CheckBoxCZeihyuji.Enabled = False
@@ -293,31 +293,31 @@ Partial Friend Class frmNefuda
             Select Case .CheckCZeikomi.CheckState
                 Case System.Windows.Forms.CheckState.Checked
                     .cmdCFont_3.Enabled = True
-                    .lblCFontName_3.BackColor = ColorTranslator.FromOle(-2147483643)
-                    .lblCFontSize_3.BackColor = ColorTranslator.FromOle(-2147483643)
-                    .lblCFontStyle_3.BackColor = ColorTranslator.FromOle(-2147483643)
-                    .lblCAlign_3.BackColor = ColorTranslator.FromOle(-2147483643)
+                    .lblCFontName_3.BackColor = SystemColors.Window
+                    .lblCFontSize_3.BackColor = SystemColors.Window
+                    .lblCFontStyle_3.BackColor = SystemColors.Window
+                    .lblCAlign_3.BackColor = SystemColors.Window
                 Case System.Windows.Forms.CheckState.Unchecked
                     .cmdCFont_3.Enabled = False
-                    .lblCFontName_3.BackColor = ColorTranslator.FromOle(-2147483633)
-                    .lblCFontSize_3.BackColor = ColorTranslator.FromOle(-2147483633)
-                    .lblCFontStyle_3.BackColor = ColorTranslator.FromOle(-2147483633)
-                    .lblCAlign_3.BackColor = ColorTranslator.FromOle(-2147483633)
+                    .lblCFontName_3.BackColor = SystemColors.Control
+                    .lblCFontSize_3.BackColor = SystemColors.Control
+                    .lblCFontStyle_3.BackColor = SystemColors.Control
+                    .lblCAlign_3.BackColor = SystemColors.Control
             End Select
 
             Select Case .CheckCHontai.CheckState
                 Case System.Windows.Forms.CheckState.Checked
                     .cmdCFont_4.Enabled = True
-                    .lblCFontName_4.BackColor = ColorTranslator.FromOle(-2147483643)
-                    .lblCFontSize_4.BackColor = ColorTranslator.FromOle(-2147483643)
-                    .lblCFontStyle_4.BackColor = ColorTranslator.FromOle(-2147483643)
-                    .lblCAlign_4.BackColor = ColorTranslator.FromOle(-2147483643)
+                    .lblCFontName_4.BackColor = SystemColors.Window
+                    .lblCFontSize_4.BackColor = SystemColors.Window
+                    .lblCFontStyle_4.BackColor = SystemColors.Window
+                    .lblCAlign_4.BackColor = SystemColors.Window
                 Case System.Windows.Forms.CheckState.Unchecked
                     .cmdCFont_4.Enabled = False
-                    .lblCFontName_4.BackColor = ColorTranslator.FromOle(-2147483633)
-                    .lblCFontSize_4.BackColor = ColorTranslator.FromOle(-2147483633)
-                    .lblCFontStyle_4.BackColor = ColorTranslator.FromOle(-2147483633)
-                    .lblCAlign_4.BackColor = ColorTranslator.FromOle(-2147483633)
+                    .lblCFontName_4.BackColor = SystemColors.Control
+                    .lblCFontSize_4.BackColor = SystemColors.Control
+                    .lblCFontStyle_4.BackColor = SystemColors.Control
+                    .lblCAlign_4.BackColor = SystemColors.Control
             End Select
 
             ' The number options only apply when the JAN code is printed, so they follow its

@@ -91,25 +91,25 @@ Partial Friend Class frmTanafuda
                 Case 0
                     cmbYMark.Text = "「\」を付ける"
                     cmdFont_Ymark.Enabled = True
-                    ' FromOle maps &H80000005 to SystemColors.Window and &H8000000F to
-                    ' SystemColors.Control. This is how the code shows a font block as active or
+                    ' SystemColors.Window (VB6 &H80000005) and SystemColors.Control (&H8000000F). This
+                    ' is how the code shows a font block as active or
                     ' greyed.
-                    lblFontName_YMark.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                    lblFontSize_YMark.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                    lblFontStyle_Ymark.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                    lblFontName_YMark.BackColor = System.Drawing.SystemColors.Window
+                    lblFontSize_YMark.BackColor = System.Drawing.SystemColors.Window
+                    lblFontStyle_Ymark.BackColor = System.Drawing.SystemColors.Window
 
                 Case 1
                     cmbYMark.Text = "「円」を付ける"
                     cmdFont_Ymark.Enabled = True
-                    lblFontName_YMark.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                    lblFontSize_YMark.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                    lblFontStyle_Ymark.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                    lblFontName_YMark.BackColor = System.Drawing.SystemColors.Window
+                    lblFontSize_YMark.BackColor = System.Drawing.SystemColors.Window
+                    lblFontStyle_Ymark.BackColor = System.Drawing.SystemColors.Window
 
                 Case 2
                     cmbYMark.Text = "何も付けない"
-                    lblFontName_YMark.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                    lblFontSize_YMark.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                    lblFontStyle_Ymark.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+                    lblFontName_YMark.BackColor = System.Drawing.SystemColors.Control
+                    lblFontSize_YMark.BackColor = System.Drawing.SystemColors.Control
+                    lblFontStyle_Ymark.BackColor = System.Drawing.SystemColors.Control
                     cmdFont_Ymark.Enabled = False
             End Select
 
@@ -154,15 +154,15 @@ Partial Friend Class frmTanafuda
             Select Case bytHeader
                 Case 1
                     cmdFont_Header.Enabled = True
-                    lblFontName_Header.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                    lblFontSize_Header.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                    lblFontStyle_Header.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                    lblAlign_Header.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                    lblFontName_Header.BackColor = System.Drawing.SystemColors.Window
+                    lblFontSize_Header.BackColor = System.Drawing.SystemColors.Window
+                    lblFontStyle_Header.BackColor = System.Drawing.SystemColors.Window
+                    lblAlign_Header.BackColor = System.Drawing.SystemColors.Window
                 Case 0
-                    lblFontName_Header.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                    lblFontSize_Header.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                    lblFontStyle_Header.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                    lblAlign_Header.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+                    lblFontName_Header.BackColor = System.Drawing.SystemColors.Control
+                    lblFontSize_Header.BackColor = System.Drawing.SystemColors.Control
+                    lblFontStyle_Header.BackColor = System.Drawing.SystemColors.Control
+                    lblAlign_Header.BackColor = System.Drawing.SystemColors.Control
                     cmdFont_Header.Enabled = False
             End Select
 
@@ -183,15 +183,15 @@ Partial Friend Class frmTanafuda
             Select Case bytGoodNum
                 Case 1
                     cmdFont_Hinban.Enabled = True
-                    lblFontName_Hinban.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                    lblFontSize_Hinban.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                    lblFontStyle_Hinban.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                    lblAlign_Hinban.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                    lblFontName_Hinban.BackColor = System.Drawing.SystemColors.Window
+                    lblFontSize_Hinban.BackColor = System.Drawing.SystemColors.Window
+                    lblFontStyle_Hinban.BackColor = System.Drawing.SystemColors.Window
+                    lblAlign_Hinban.BackColor = System.Drawing.SystemColors.Window
                 Case 0
-                    lblFontName_Hinban.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                    lblFontSize_Hinban.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                    lblFontStyle_Hinban.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                    lblAlign_Hinban.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+                    lblFontName_Hinban.BackColor = System.Drawing.SystemColors.Control
+                    lblFontSize_Hinban.BackColor = System.Drawing.SystemColors.Control
+                    lblFontStyle_Hinban.BackColor = System.Drawing.SystemColors.Control
+                    lblAlign_Hinban.BackColor = System.Drawing.SystemColors.Control
                     cmdFont_Hinban.Enabled = False
             End Select
 
@@ -200,15 +200,15 @@ Partial Friend Class frmTanafuda
             Select Case bytAlt
                 Case 1
                     cmdFont_Alt.Enabled = True
-                    lblFontName_Alt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                    lblFontSize_Alt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                    lblFontStyle_Alt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-                    lblAlign_Alt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                    lblFontName_Alt.BackColor = System.Drawing.SystemColors.Window
+                    lblFontSize_Alt.BackColor = System.Drawing.SystemColors.Window
+                    lblFontStyle_Alt.BackColor = System.Drawing.SystemColors.Window
+                    lblAlign_Alt.BackColor = System.Drawing.SystemColors.Window
                 Case 0
-                    lblFontName_Alt.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                    lblFontSize_Alt.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                    lblFontStyle_Alt.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-                    lblAlign_Alt.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+                    lblFontName_Alt.BackColor = System.Drawing.SystemColors.Control
+                    lblFontSize_Alt.BackColor = System.Drawing.SystemColors.Control
+                    lblFontStyle_Alt.BackColor = System.Drawing.SystemColors.Control
+                    lblAlign_Alt.BackColor = System.Drawing.SystemColors.Control
                     cmdFont_Alt.Enabled = False
             End Select
 

@@ -114,7 +114,7 @@ Partial Friend Class frmTanafuda
     End Sub
 
     ' A font block is active (window colour, button on) or greyed, as GetDInitial shows it with
-    ' the OLE system colours &H80000005 and &H8000000F.
+    ' the system colours Window and Control.
     Private Sub SetFontBlock(ByVal blnOn As Boolean, ByVal cmd As Button, ByVal ParamArray lbls() As Label)
         cmd.Enabled = blnOn
         For Each lbl As Label In lbls

@@ -127,22 +127,22 @@ Partial Friend Class frmTanafuda
                     Case 0 '\マーク
                         .cmbYMark.Text = "「\」を付ける"
                         .cmdFont_Ymark.Enabled = True
-                        .lblFontName_YMark.BackColor = ColorTranslator.FromOle(&H80000005)
-                        .lblFontSize_YMark.BackColor = ColorTranslator.FromOle(&H80000005)
-                        .lblFontStyle_Ymark.BackColor = ColorTranslator.FromOle(&H80000005)
+                        .lblFontName_YMark.BackColor = SystemColors.Window
+                        .lblFontSize_YMark.BackColor = SystemColors.Window
+                        .lblFontStyle_Ymark.BackColor = SystemColors.Window
 
                     Case 1 '円マーク
                         .cmbYMark.Text = "「円」を付ける"
                         .cmdFont_Ymark.Enabled = True
-                        .lblFontName_YMark.BackColor = ColorTranslator.FromOle(&H80000005)
-                        .lblFontSize_YMark.BackColor = ColorTranslator.FromOle(&H80000005)
-                        .lblFontStyle_Ymark.BackColor = ColorTranslator.FromOle(&H80000005)
+                        .lblFontName_YMark.BackColor = SystemColors.Window
+                        .lblFontSize_YMark.BackColor = SystemColors.Window
+                        .lblFontStyle_Ymark.BackColor = SystemColors.Window
 
                     Case 2 'マークなし
                         .cmbYMark.Text = "何も付けない"
-                        .lblFontName_YMark.BackColor = ColorTranslator.FromOle(&H8000000F)
-                        .lblFontSize_YMark.BackColor = ColorTranslator.FromOle(&H8000000F)
-                        .lblFontStyle_Ymark.BackColor = ColorTranslator.FromOle(&H8000000F)
+                        .lblFontName_YMark.BackColor = SystemColors.Control
+                        .lblFontSize_YMark.BackColor = SystemColors.Control
+                        .lblFontStyle_Ymark.BackColor = SystemColors.Control
                         .cmdFont_Ymark.Enabled = False
                 End Select
 
@@ -190,18 +190,18 @@ Partial Friend Class frmTanafuda
                 Select Case .CheckHeader.CheckState
                     Case System.Windows.Forms.CheckState.Checked
                         .cmdFont_Header.Enabled = True
-                        ' FromOle maps values with the high bit set to system colors. &H80000005
-                        ' is the window background for an enabled field, and &H8000000F is the
+                        ' The system colors of VB6's &H80000005 and &H8000000F: Window
+                        ' is the window background for an enabled field, and Control is the
                         ' button-face gray for a disabled one.
-                        .lblFontName_Header.BackColor = ColorTranslator.FromOle(&H80000005)
-                        .lblFontSize_Header.BackColor = ColorTranslator.FromOle(&H80000005)
-                        .lblFontStyle_Header.BackColor = ColorTranslator.FromOle(&H80000005)
-                        .lblAlign_Header.BackColor = ColorTranslator.FromOle(&H80000005)
+                        .lblFontName_Header.BackColor = SystemColors.Window
+                        .lblFontSize_Header.BackColor = SystemColors.Window
+                        .lblFontStyle_Header.BackColor = SystemColors.Window
+                        .lblAlign_Header.BackColor = SystemColors.Window
                     Case System.Windows.Forms.CheckState.Unchecked
-                        .lblFontName_Header.BackColor = ColorTranslator.FromOle(&H8000000F)
-                        .lblFontSize_Header.BackColor = ColorTranslator.FromOle(&H8000000F)
-                        .lblFontStyle_Header.BackColor = ColorTranslator.FromOle(&H8000000F)
-                        .lblAlign_Header.BackColor = ColorTranslator.FromOle(&H8000000F)
+                        .lblFontName_Header.BackColor = SystemColors.Control
+                        .lblFontSize_Header.BackColor = SystemColors.Control
+                        .lblFontStyle_Header.BackColor = SystemColors.Control
+                        .lblAlign_Header.BackColor = SystemColors.Control
                         .cmdFont_Header.Enabled = False
                 End Select
 
@@ -221,15 +221,15 @@ Partial Friend Class frmTanafuda
                 Select Case .CheckGoodNum.CheckState
                     Case System.Windows.Forms.CheckState.Checked
                         .cmdFont_Hinban.Enabled = True
-                        .lblFontName_Hinban.BackColor = ColorTranslator.FromOle(&H80000005)
-                        .lblFontSize_Hinban.BackColor = ColorTranslator.FromOle(&H80000005)
-                        .lblFontStyle_Hinban.BackColor = ColorTranslator.FromOle(&H80000005)
-                        .lblAlign_Hinban.BackColor = ColorTranslator.FromOle(&H80000005)
+                        .lblFontName_Hinban.BackColor = SystemColors.Window
+                        .lblFontSize_Hinban.BackColor = SystemColors.Window
+                        .lblFontStyle_Hinban.BackColor = SystemColors.Window
+                        .lblAlign_Hinban.BackColor = SystemColors.Window
                     Case System.Windows.Forms.CheckState.Unchecked
-                        .lblFontName_Hinban.BackColor = ColorTranslator.FromOle(&H8000000F)
-                        .lblFontSize_Hinban.BackColor = ColorTranslator.FromOle(&H8000000F)
-                        .lblFontStyle_Hinban.BackColor = ColorTranslator.FromOle(&H8000000F)
-                        .lblAlign_Hinban.BackColor = ColorTranslator.FromOle(&H8000000F)
+                        .lblFontName_Hinban.BackColor = SystemColors.Control
+                        .lblFontSize_Hinban.BackColor = SystemColors.Control
+                        .lblFontStyle_Hinban.BackColor = SystemColors.Control
+                        .lblAlign_Hinban.BackColor = SystemColors.Control
                         .cmdFont_Hinban.Enabled = False
                 End Select
 
@@ -238,15 +238,15 @@ Partial Friend Class frmTanafuda
                 Select Case .CheckAlt.CheckState
                     Case System.Windows.Forms.CheckState.Checked
                         .cmdFont_Alt.Enabled = True
-                        .lblFontName_Alt.BackColor = ColorTranslator.FromOle(&H80000005)
-                        .lblFontSize_Alt.BackColor = ColorTranslator.FromOle(&H80000005)
-                        .lblFontStyle_Alt.BackColor = ColorTranslator.FromOle(&H80000005)
-                        .lblAlign_Alt.BackColor = ColorTranslator.FromOle(&H80000005)
+                        .lblFontName_Alt.BackColor = SystemColors.Window
+                        .lblFontSize_Alt.BackColor = SystemColors.Window
+                        .lblFontStyle_Alt.BackColor = SystemColors.Window
+                        .lblAlign_Alt.BackColor = SystemColors.Window
                     Case System.Windows.Forms.CheckState.Unchecked
-                        .lblFontName_Alt.BackColor = ColorTranslator.FromOle(&H8000000F)
-                        .lblFontSize_Alt.BackColor = ColorTranslator.FromOle(&H8000000F)
-                        .lblFontStyle_Alt.BackColor = ColorTranslator.FromOle(&H8000000F)
-                        .lblAlign_Alt.BackColor = ColorTranslator.FromOle(&H8000000F)
+                        .lblFontName_Alt.BackColor = SystemColors.Control
+                        .lblFontSize_Alt.BackColor = SystemColors.Control
+                        .lblFontStyle_Alt.BackColor = SystemColors.Control
+                        .lblAlign_Alt.BackColor = SystemColors.Control
                         .cmdFont_Alt.Enabled = False
                 End Select
 

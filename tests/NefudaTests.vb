@@ -1,4 +1,6 @@
 ' 貼付用値札 (frmNefuda) as the main window opens it, and the print browser it shows.
+Imports System.Drawing
+
 Public Class NefudaTests
 
     Private Shared Function Sheet(ByVal name As String) As String
@@ -129,6 +131,19 @@ Public Class NefudaTests
                          Ui.PickSwatch(3)) ' pure blue (0, 0, 255)
         Assert.Contains("area31 {font:italic normal normal 20pt", Sheet("cprev.html"))
         Assert.Contains("#0000FF", Sheet("cprev.html"))
+    End Sub
+
+    <Fact>
+    Public Sub TickingAnItemColoursItsFontBoxes()
+        Dim ticked, unticked As Color
+        Open(1, Sub(n)
+                    n.CheckHinban.Checked = True
+                    ticked = n.lblCAlign_0.BackColor
+                    n.CheckHinban.Checked = False
+                    unticked = n.lblCAlign_0.BackColor
+                End Sub)
+        Assert.Equal(SystemColors.Window.ToArgb(), ticked.ToArgb())
+        Assert.Equal(SystemColors.Control.ToArgb(), unticked.ToArgb())
     End Sub
 
     <Fact>

@@ -1,4 +1,5 @@
 ' frmTanafuda (棚札) as a user drives it from the main window: the label sheet, preview, fonts, design file.
+Imports System.Drawing
 Imports System.Reflection
 Imports HpcMakerEx
 
@@ -19,6 +20,7 @@ Public Class TanafudaTests
         Dim main = Ui.Start()
         Dim shown As Boolean
         Dim withYen As String = ""
+        Dim unticked As Color
         Dim html As String = Path.Combine(strAppDataPath, "temp.html")
         Ui.Run(Sub()
                    Fill(main, 0, 2)
@@ -27,6 +29,7 @@ Public Class TanafudaTests
                Sub(f) f.BeginInvoke(New MethodInvoker(
                    Sub()
                        Dim t As frmTanafuda = DirectCast(f, frmTanafuda)
+                       unticked = t.lblAlign_Hinban.BackColor ' 品番 is off in the design the form opens with
                        t.cmbCountW.Text = "2"
                        t.cmbCountH.Text = "3"
                        t.CheckHeader.Checked = True
@@ -45,6 +48,7 @@ Public Class TanafudaTests
                    End Sub)),
                Ui.Reply(DialogResult.OK), Ui.Reply(DialogResult.OK))
         Assert.Contains("棚札を作成しました.", Ui.Seen(1))
+        Assert.Equal(SystemColors.Control.ToArgb(), unticked.ToArgb())
         Assert.Equal(2, CountOf(withYen, "<td class=""area32"">円</td>"))
         Assert.True(shown)
         Assert.False(HpcMakerEx.My.MyProject.Forms.frmWebBrowser.Visible)
