@@ -73,6 +73,7 @@ Friend Class dlgFont
 	Private Sub dlgFont_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Dim FName As String
 		
+		ShowUpDownNumbers(Me)
 		'フォントのリストを取得
         Call SetList()
 

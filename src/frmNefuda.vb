@@ -158,6 +158,7 @@ ErrorHandler:
 		
 		
 		
+		ShowUpDownNumbers(Me)
 		NUDCCount_0.Value = 0 '作成枚数リセット
 		NUDCCount_1.Value = 0
 		NUDCCount_2.Value = 0

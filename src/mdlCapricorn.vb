@@ -680,4 +680,15 @@ ERROR_PROC:
             GetIEPath = ""
         End Try
     End Function
+
+    ''' <summary>
+    ''' Mono lays the edit box of a NumericUpDown over its spin buttons, so a right-aligned number
+    ''' stays hidden under them; brought in front, the box is laid out beside them. Windows places
+    ''' the two itself.
+    ''' </summary>
+    Public Sub ShowUpDownNumbers(ByVal parent As System.Windows.Forms.Control)
+        For Each c As System.Windows.Forms.Control In parent.Controls
+            If TypeOf c Is System.Windows.Forms.NumericUpDown Then c.Controls.OfType(Of System.Windows.Forms.TextBox)().First().BringToFront() Else ShowUpDownNumbers(c)
+        Next
+    End Sub
 End Module

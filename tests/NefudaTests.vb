@@ -48,6 +48,21 @@ Public Class NefudaTests
 
     Private Shared ReadOnly Made As Action(Of Form) = Ui.Reply(DialogResult.OK)
 
+    ' The edit box of a number field.
+    Private Shared Function Box(ByVal nud As NumericUpDown) As TextBox
+        Return nud.Controls.OfType(Of TextBox)().Single()
+    End Function
+
+    ' Whether a number field's number reaches the screen: a dark pixel across its middle, left of its spin buttons.
+    Private Shared Function ShowsNumber(ByVal nud As NumericUpDown) As Boolean
+        nud.Refresh() : Application.DoEvents() : Threading.Thread.Sleep(300) : Application.DoEvents()
+        Dim buttons As Integer = nud.Controls.Cast(Of Control)().Max(Function(c) c.Left)
+        Using shot As New Bitmap(buttons, nud.ClientSize.Height), g As Graphics = Graphics.FromImage(shot)
+            g.CopyFromScreen(nud.PointToScreen(Point.Empty), Point.Empty, shot.Size)
+            Return Enumerable.Range(2, buttons - 4).Any(Function(x) shot.GetPixel(x, shot.Height \ 2).GetBrightness() < 0.3)
+        End Using
+    End Function
+
     <Fact>
     Public Sub CreateWritesACardPerCountAfterBlankStartCells()
         Ui.Start()
@@ -134,6 +149,20 @@ Public Class NefudaTests
     End Sub
 
     <Fact>
+    Public Sub NumberFieldsShowTheirNumbersOnScreen()
+        Dim shown As New List(Of Boolean)
+        Open(1, Sub(n)
+                    n.TabControl1.SelectedIndex = 0
+                    shown.Add(ShowsNumber(n.NUDCCount_0))
+                    Press(n.cmdCFont_2)
+                End Sub, Sub(f)
+                             shown.Add(ShowsNumber(CType(f, dlgFont).NUDFontSize))
+                             f.DialogResult = DialogResult.Cancel
+                         End Sub)
+        Assert.Equal({True, True}, shown)
+    End Sub
+
+    <Fact>
     Public Sub TickingAnItemColoursItsFontBoxes()
         Dim ticked, unticked As Color
         Open(1, Sub(n)
@@ -163,9 +192,9 @@ Public Class NefudaTests
                     n.cmbCLogoAlign.SelectedIndex = 0
                     n.cmd作成.PerformClick()
                     ' Typed, then committed by moving on to the other field, as Tab or a click does.
-                    n.NUDLogoWidth.Focus() : n.NUDLogoWidth.Controls(1).Text = "90" : n.ActiveControl = n.NUDLogoHeight : Application.DoEvents()
+                    n.NUDLogoWidth.Focus() : Box(n.NUDLogoWidth).Text = "90" : n.ActiveControl = n.NUDLogoHeight : Application.DoEvents()
                     Assert.Equal(45D, n.NUDLogoHeight.Value)
-                    n.NUDLogoHeight.Controls(1).Text = "40" : n.ActiveControl = n.NUDLogoWidth : Application.DoEvents()
+                    Box(n.NUDLogoHeight).Text = "40" : n.ActiveControl = n.NUDLogoWidth : Application.DoEvents()
                     Assert.Equal(80D, n.NUDLogoWidth.Value)
                     Press(n.cmdCClear)
                     Assert.Equal("", n.lblCLogo.Text)
