@@ -162,10 +162,8 @@ Public Class MainTests
                    main.ListView1.Items(0).Selected = True
                    Assert.Equal("4", main.lblCD.Text)
                    Assert.NotNull(main._Image1_14.Image)
-                   ' The bars reach the screen (Mono draws no 24-bit picture there); X draws a moment later.
-                   main.picBarCode.Refresh() : Application.DoEvents() : Threading.Thread.Sleep(300) : Application.DoEvents()
-                   Using shot As New Bitmap(main.picBarCode.Width, main.picBarCode.Height), g As Graphics = Graphics.FromImage(shot)
-                       g.CopyFromScreen(main.picBarCode.PointToScreen(Point.Empty), Point.Empty, shot.Size)
+                   ' The bars reach the screen (Mono draws no 24-bit picture there).
+                   Using shot As Bitmap = Ui.Shot(main.picBarCode)
                        Assert.Contains(Enumerable.Range(0, shot.Width), Function(x) shot.GetPixel(x, 30).GetBrightness() < 0.3)
                    End Using
                    main.ListView1.Items(1).Selected = True

@@ -55,10 +55,8 @@ Public Class NefudaTests
 
     ' Whether a number field's number reaches the screen: a dark pixel across its middle, left of its spin buttons.
     Private Shared Function ShowsNumber(ByVal nud As NumericUpDown) As Boolean
-        nud.Refresh() : Application.DoEvents() : Threading.Thread.Sleep(300) : Application.DoEvents()
         Dim buttons As Integer = nud.Controls.Cast(Of Control)().Max(Function(c) c.Left)
-        Using shot As New Bitmap(buttons, nud.ClientSize.Height), g As Graphics = Graphics.FromImage(shot)
-            g.CopyFromScreen(nud.PointToScreen(Point.Empty), Point.Empty, shot.Size)
+        Using shot As Bitmap = Ui.Shot(nud)
             Return Enumerable.Range(2, buttons - 4).Any(Function(x) shot.GetPixel(x, shot.Height \ 2).GetBrightness() < 0.3)
         End Using
     End Function

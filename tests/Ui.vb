@@ -161,6 +161,16 @@ Friend Module Ui
         Return Text.Encoding.GetEncoding(charset).GetString(bytes)
     End Function
 
+    ''' <summary>What the control shows on the screen, after a refresh (X draws a moment later).</summary>
+    Friend Function Shot(ByVal c As Control) As Drawing.Bitmap
+        c.Refresh() : Application.DoEvents() : Thread.Sleep(300) : Application.DoEvents()
+        Dim b As New Drawing.Bitmap(c.ClientSize.Width, c.ClientSize.Height)
+        Using g As Drawing.Graphics = Drawing.Graphics.FromImage(b)
+            g.CopyFromScreen(c.PointToScreen(Drawing.Point.Empty), Drawing.Point.Empty, b.Size)
+        End Using
+        Return b
+    End Function
+
     ''' <summary>An answer that closes the box with this result (a MsgBox button, or OK/Cancel).</summary>
     Friend Function Reply(ByVal result As DialogResult) As Action(Of Form)
         Return Sub(f) f.DialogResult = result
