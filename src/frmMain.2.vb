@@ -86,8 +86,9 @@ Partial Friend Class frmMain
 
         strBarCodePath = IO.Path.Combine(strAppDataPath, "BarCode") & IO.Path.DirectorySeparatorChar
 
-        Me.Width = My.Settings.App_Width
-        Me.Height = My.Settings.App_Height
+        ' Mono scales the form to its larger default font before Load; a smaller saved size would lay the right-hand controls over the edit panel.
+        Me.Width = Math.Max(Me.Width, My.Settings.App_Width)
+        Me.Height = Math.Max(Me.Height, My.Settings.App_Height)
 
         If blnInTrial = False Then
             Me.Text = "はいぱー値札作成 EX [新規]"

@@ -45,6 +45,16 @@ Public Class MainTests
     End Sub
 
     <Fact>
+    Public Sub FirstStartLeavesTheEditPanelUncovered()
+        Dim main = Ui.Start()
+        Ui.Run(Sub()
+                   For Each c As Control In {main.GroupBox1, main.cmdTanafuda, main.cmdCyofu, main.cmdDaicyo, main.cmdQuit}
+                       Assert.False(c.Bounds.IntersectsWith(main.frameテキストボックス.Bounds), c.Name & " " & c.Bounds.ToString())
+                   Next
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub RegistrationRefusesTheKeyAndLeavesTheRegistry()
         Dim main = Ui.Start()
         Ui.Run(Sub() main.mnuReg.PerformClick(),
