@@ -19,22 +19,23 @@ Partial Friend Class frmMain
         'フォームをロック
         Me.Enabled = False
 
-        'Excelオートメーションオブジェクト作成
-        xlApp = CreateObject("Excel.Application")
-
-        'ワークブックコレクション操作オブジェクト作成
-        xlBooks = xlApp.Workbooks
-
-        'メソッドを実行してワークブックを開く
-        xlBook1 = xlBooks.Open(excelFileName)
-
-        'ワークシートコレクション操作オブジェクト作成
-        xlSheet1 = xlBook1.Worksheets(1)
-
-        'Excel非表示
-        xlApp.Visible = False
-
+        ' A workbook that cannot be opened ends in the Catch too, so the Finally unlocks the form.
         Try
+            'Excelオートメーションオブジェクト作成
+            xlApp = CreateObject("Excel.Application")
+
+            'ワークブックコレクション操作オブジェクト作成
+            xlBooks = xlApp.Workbooks
+
+            'メソッドを実行してワークブックを開く
+            xlBook1 = xlBooks.Open(excelFileName)
+
+            'ワークシートコレクション操作オブジェクト作成
+            xlSheet1 = xlBook1.Worksheets(1)
+
+            'Excel非表示
+            xlApp.Visible = False
+
             i = 0
             j = 1
 
@@ -72,6 +73,9 @@ Partial Friend Class frmMain
                                     Else
                                         .Items.Item(j - 1).SubItems.Insert(3, New System.Windows.Forms.ListViewItem.ListViewSubItem(Nothing, VB6.Format(xlSheet1.Cells(j, k).Value, "#,##0")))
                                     End If
+                                Else
+                                    ' An empty column 3 still gets its subitem, so column 4 goes in at index 4.
+                                    .Items.Item(j - 1).SubItems.Insert(3, New System.Windows.Forms.ListViewItem.ListViewSubItem(Nothing, ""))
                                 End If
                             Case 5
                                 If xlSheet1.Cells(j, k).Value <> Nothing Then
@@ -158,9 +162,10 @@ Partial Friend Class frmMain
             'ワークシートを解放する
             NAR(xlSheet1)
             'ワークブックを閉じる
-            xlBook1.Close(False)
+            If xlBook1 IsNot Nothing Then xlBook1.Close(False)
             NAR(xlBook1)
-            xlApp.Quit() 'Excel終了
+            NAR(xlBooks)
+            If xlApp IsNot Nothing Then xlApp.Quit() 'Excel終了
             NAR(xlApp)
         End Try
 

@@ -27,17 +27,22 @@ Public Class ExcelTests
     End Sub
 
     <Fact>
-    Public Sub SheetWithoutPriceShowsErrorAndEmptiesList()
+    Public Sub RowWithoutPriceIsImportedAndAnUnreadableBookShowsError()
         Dim main = Ui.Start()
-        Dim book As String = MakeBook({"A001", "りんご", 1500, "", "4901234567894"}, {"A002", "みかん", Nothing, "", "4901234567801"})
+        Dim book As String = MakeBook({"A001", "りんご", 1500, "", "4901234567894"}, {"A002", "みかん", Nothing, "箱", "4901234567801"})
         HpcMakerEx.blnChanged = False
+        Ui.Run(Sub() main.mnuReadExcel.PerformClick(), Ui.Reply(DialogResult.OK), Ui.ChooseFile(book))
+        Assert.Equal({"1|A001|りんご|1,500||4901234567894", "2|A002|みかん||箱|4901234567801"}, Rows(main))
+        ' A file that is no workbook: the error box, an empty list, and the window is usable again.
+        Dim bad As String = Path.ChangeExtension(book, ".xls")
+        File.WriteAllText(bad, "not a workbook")
         Ui.Run(Sub()
                    main.mnuReadExcel.PerformClick()
                    Assert.Empty(main.ListView1.Items)
                    Assert.True(main.Enabled)
                    Assert.Equal("はいぱー値札作成 EX [新規]", main.Text)
-               End Sub, Ui.Reply(DialogResult.OK), Ui.ChooseFile(book), Ui.Reply(DialogResult.OK))
-        Assert.Contains("Excelファイルインポート時にエラーが発生しました", Ui.Seen(2))
+               End Sub, Ui.Reply(DialogResult.No), Ui.Reply(DialogResult.OK), Ui.ChooseFile(bad), Ui.Reply(DialogResult.OK))
+        Assert.Contains("Excelファイルインポート時にエラーが発生しました", Ui.Seen(3))
     End Sub
 
     Private Shared Function MakeBook(ParamArray ByVal rows()() As Object) As String
