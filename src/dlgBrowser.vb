@@ -60,6 +60,7 @@ ErrorHandler:
             strBrowserPath = lblBRPath.Text
         Else
             strBrowserPath = ""
+            bytUsedBrowser = 0
             Me.RadioButton1.Checked = True
             RadioButton2.Text = "その他のブラウザ"
         End If

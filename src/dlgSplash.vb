@@ -59,10 +59,10 @@ Friend Class dlgSplash
         Catch ex As Exception
             Err.Clear()
 
-            ' frmMain is re-enabled here as well, since dlgSplash_FormClosed may not have run if
-            ' Close threw.
-            Me.Close()
+            ' frmMain is re-enabled here as well, before Close is tried again, since
+            ' dlgSplash_FormClosed may not have run if Close threw.
             frmMain.Enabled = True
+            Me.Close()
         End Try
     End Sub
 End Class

@@ -410,7 +410,11 @@ Partial Class frmMain
 
     End Sub
 
-    Private Sub WriteFile()
+    ''' <summary>
+    ''' Writes the list to strFileName. Returns True once the file is written; a failure is shown
+    ''' here and returns False.
+    ''' </summary>
+    Private Function WriteFile() As Boolean
 
         Dim i As Integer
         Dim FileNo As Short
@@ -458,6 +462,7 @@ Partial Class frmMain
             blnBeExcel = False
             blnChanged = False
             FocusListview()
+            WriteFile = True
         Catch ex As Exception
             Call FileClose(FileNo)
             Cursor.Current = Cursors.Default
@@ -476,7 +481,7 @@ Partial Class frmMain
             End If
         End Try
 
-    End Sub
+    End Function
 
     ''' <summary>
     ''' Commas become "・" and double and single quotes are removed, so one field cannot split the
@@ -512,6 +517,8 @@ Partial Class frmMain
 
         Try
             sc = ShellExecute(CInt(Me.Handle.ToInt32), "open", My.Application.Info.DirectoryPath & "\readme.txt", "", "", 1)
+            ' ShellExecute reports a missing file by a return value of 32 or less, not by an error.
+            If sc <= 32 Then Err.Raise(53)
 
         Catch ex As Exception
             MsgBox("readme.txt が存在しないか" & vbCrLf & _
@@ -531,8 +538,8 @@ Partial Class frmMain
 
     Public Sub mnuSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuSave.Click
         Call ClearTextBox()
-        Call WriteFile()
-        blnChanged = False
+        ' A failed write keeps the changes marked, so the save prompts still come.
+        If WriteFile() Then blnChanged = False
     End Sub
 
     Public Sub mnuSaveAs_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuSaveAs.Click
@@ -551,11 +558,13 @@ Partial Class frmMain
             End If
         End With
 
-        ' WriteFile saves to strFileName, so the chosen path must be stored before the call.
+        ' WriteFile saves to strFileName, so the chosen path must be stored before the call. A failed
+        ' write puts the previous name back and leaves the title and the changed flag as they were.
+        Dim strOldName As String = strFileName
         strFileName = SaveFileDialog1.FileName
 
         Call ClearTextBox()
-        Call WriteFile()
+        If Not WriteFile() Then strFileName = strOldName : Exit Sub
         Me.Text = "はいぱー値札作成 EX [" & Dir(strFileName) & "]"
 
         _StatusBar1_Panel2.Text = strFileName
@@ -583,10 +592,10 @@ ErrorHandler:
     End Sub
 
     Public Sub mnuTanafuda_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuTanafuda.Click, cmdTanafuda.Click
-        ' With data, the create button is left as it is. It is disabled only when the list is
-        ' empty.
+        ' The create button is enabled with data and disabled when the list is empty.
         If ListView1.Items.Count <> 0 Then
             blnExistData = True
+            frmTanafuda.cmd作成.Enabled = True
             frmTanafuda.ShowDialog()
         Else
             MsgBox("データリストにデータがありません.", MsgBoxStyle.Information, "棚札作成")

@@ -365,8 +365,9 @@ Partial Class frmMain
             strCLineColor = "#808080"
         End If
         wFile = GetIniFile(MyIniPath, "CLogo", "Name")
-        ' This clears the card logo flag read from CMake LG when the file is not found.
-        If Dir(wFile) <> "" Then
+        ' This clears the card logo flag read from CMake LG when the name is empty or the file is not
+        ' found.
+        If wFile <> "" AndAlso Dir(wFile) <> "" Then
             strCLogoName = wFile
         Else
             strCLogoName = ""
@@ -438,8 +439,9 @@ Partial Class frmMain
             bytUsedBrowser = 0
         End If
         wIni = GetIniFile(MyIniPath, "BR", "Path")
-        ' A browser path that is not found resets the browser choice to 0, whatever BR Used said.
-        If Dir(wIni) <> "" Then
+        ' An empty browser path, or one that is not found, resets the browser choice to 0, whatever
+        ' BR Used said.
+        If wIni <> "" AndAlso Dir(wIni) <> "" Then
             strBrowserPath = wIni
         Else
             strBrowserPath = ""

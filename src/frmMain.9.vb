@@ -243,8 +243,7 @@ Err_Renamed:
                     strFileName = SaveFileDialog1.FileName
                     Me.WriteFile()
                 End If
-            Else
-                WriteFile()
+            ElseIf WriteFile() Then
                 MsgBox(strFileName & " を上書き保存しました.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "上書き保存確認")
             End If
             ' WriteFile clears blnChanged once the file is written; a cancelled or failed save stops.
@@ -353,9 +352,8 @@ Err_Renamed:
     ''' the row above. Column 0 and the item objects stay in place.
     ''' </summary>
     Private Sub ListMoveUp()
-        ' SelectedItems(0) must exist here. The first row cannot move up, so only focus is
-        ' returned.
-        If ListView1.SelectedItems(0).Index = 0 Then
+        ' With no row selected, or on the first row, which cannot move up, only focus is returned.
+        If ListView1.SelectedItems.Count = 0 OrElse ListView1.SelectedItems(0).Index = 0 Then
             ListView1.Select()
             Exit Sub
         End If
@@ -402,7 +400,7 @@ Err_Renamed:
     ''' Mirror of ListMoveUp. The last row cannot move down.
     ''' </summary>
     Private Sub ListMoveDown()
-        If ListView1.SelectedItems(0).Index = ListView1.Items.Count - 1 Then
+        If ListView1.SelectedItems.Count = 0 OrElse ListView1.SelectedItems(0).Index = ListView1.Items.Count - 1 Then
             ListView1.Select()
             Exit Sub
         End If

@@ -74,9 +74,10 @@ Module Win32Api
         End Try
     End Function
 
-    ''' <summary>Opens the file or address with the desktop's opener (xdg-open); above 32 is success.</summary>
+    ''' <summary>Opens the file or address with the desktop's opener (xdg-open); above 32 is success, 2 a missing file.</summary>
     Public Function ShellExecute(ByVal hwnd As Integer, ByVal lpOperation As String, ByVal lpFile As String, ByVal lpParameters As String, ByVal lpDirectory As String, ByVal nShowCmd As Integer) As Integer
         Console.WriteLine("ShellExecute: " & lpOperation & " " & lpFile)
+        If Not lpFile.Contains("://") AndAlso Not File.Exists(IniPath(lpFile)) Then Return 2
         Try
             Process.Start(New ProcessStartInfo("xdg-open", """" & IniPath(lpFile) & """") With {.UseShellExecute = False})
             Return 42

@@ -108,6 +108,12 @@ Public Class MainTests
                    Assert.Equal("1,B-2,いよかん,200,,4901234567894", Row(main, 0))
                    main.cmdDown.PerformClick()
                    Assert.Equal("2,B-2,いよかん,200,,4901234567894", Row(main, 1))
+                   ' With the selection cleared (the buttons stay enabled), up and down move nothing.
+                   main.ListView1.SelectedItems.Clear()
+                   main.cmdUp.PerformClick()
+                   main.cmdDown.PerformClick()
+                   Assert.Equal("2,B-2,いよかん,200,,4901234567894", Row(main, 1))
+                   main.ListView1.Items(1).Selected = True
                End Sub)
         Ui.Run(Sub() main.cmdDelete.PerformClick(), Ui.Reply(DialogResult.Cancel))
         Assert.Equal(4, main.ListView1.Items.Count)
@@ -135,6 +141,34 @@ Public Class MainTests
         Ui.Run(Sub() main.mnuOpen.PerformClick(), Ui.Reply(DialogResult.No), Ui.ChooseFile(csv))
         Assert.Equal(0.08D, curTax)
         Assert.Equal("8%", main.ComboBoxTax.Text)
+    End Sub
+
+    <Fact>
+    Public Sub AFailedSaveKeepsTheChangesAndTheFileName()
+        Dim main = Ui.Start()
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "hpc-" & Guid.NewGuid().ToString("N"))
+        Dim csv As String = Path.Combine(dir, "x.csv")
+        Directory.CreateDirectory(dir)
+        File.WriteAllLines(csv, Sample)
+        Ui.Run(Sub()
+                   blnChanged = False
+                   main.mnuOpen.PerformClick()
+               End Sub, Ui.ChooseFile(csv))
+        ' The folder is gone: each save shows its error box, and the list stays unsaved under its name.
+        Directory.Delete(dir, True)
+        Ui.Run(Sub()
+                   blnChanged = True
+                   main.mnuSave.PerformClick()
+               End Sub, Ui.Reply(DialogResult.OK))
+        Assert.True(blnChanged)
+        Ui.Run(Sub() main.mnuSaveAs.PerformClick(), Ui.ChooseFile(Path.Combine(dir, "y.csv")), Ui.Reply(DialogResult.OK))
+        Assert.Equal({"エラー情報"}, Ui.Seen.Skip(1).Select(Function(t) t.Split(":"c)(0)))
+        Assert.True(blnChanged)
+        Assert.Equal("はいぱー値札作成 EX [x.csv]", main.Text)
+        Directory.CreateDirectory(dir)
+        Ui.Run(Sub() main.mnuSave.PerformClick())
+        Assert.Equal(Sample, File.ReadAllLines(csv).Select(Function(l) l.Replace("1,000", "1000")).ToArray())
+        Assert.False(blnChanged)
     End Sub
 
     <Fact>
@@ -266,6 +300,10 @@ Public Class MainTests
         Assert.Contains("""なし""", File.ReadAllText(csv))
         Assert.Equal("1", GetIniFile(MyIniPath, "BR", "Used"))
         Assert.Equal(browser, GetIniFile(MyIniPath, "BR", "Path"))
+        ' A browser choice saved without a path goes back to the default at the next start.
+        SetIniFile(MyIniPath, "BR", "Path", "")
+        Ui.Run(Sub() Ui.Raise(main, "GetInitial"))
+        Assert.Equal(0, CInt(bytUsedBrowser))
         bytUsedBrowser = 0 : strBrowserPath = ""
     End Sub
 
@@ -290,10 +328,11 @@ Public Class MainTests
         Dim saved = Console.Out
         Console.SetOut(out)
         Try
+            ' The application folder here is the test runner's, which holds no readme.txt: the box says so.
             Ui.Run(Sub()
                        main.mnuReadMe.PerformClick()
                        main.mnuWebsite.PerformClick()
-                   End Sub)
+                   End Sub, Ui.Reply(DialogResult.OK))
         Finally
             Console.SetOut(saved)
         End Try
