@@ -739,10 +739,11 @@ ErrorHandler:
           Image1.Image = New Bitmap(Image.FromFile(tempCLogoName))
 
           '画像のサイズに基づき設定
+          boolPicLoaded = False
           NUDLogoWidth.Value = Image1.Width
-          ' boolPicLoaded is set only after both sizes are assigned, so on a first load these
-          ' assignments do not start the ratio recalculation. SetComp then works out the ratio
-          ' for the new picture.
+          ' boolPicLoaded is set only after both sizes are assigned, so these assignments do not
+          ' start the ratio recalculation with the previous picture's ratio. SetComp then works
+          ' out the ratio for the new picture.
           NUDLogoHeight.Value = Image1.Height
           'boolPicLoaded（画像のロードフラグ）をtrueに
           boolPicLoaded = True
@@ -791,7 +792,7 @@ ErrorHandler:
       Check比率.Enabled = False
       cmdResize.Enabled = False
       cmbCLogoAlign.Enabled = False
-      strCLogoName = ""
+      tempCLogoName = ""
       Err.Clear()
   End Sub
 

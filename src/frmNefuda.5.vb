@@ -120,8 +120,9 @@ Partial Friend Class frmNefuda
         intFileNum = FreeFile()
 
         ' Index 0 is never used, and writing starts at 1. The size must cover about 33 header
-        ' lines, every cell slot, three extra slots per row and two per table.
-        ReDim buffer(lngCount * 5 + 256)
+        ' lines, every cell slot, three extra slots per row and two per table: six a tag on a
+        ' grid of one tag across and one down.
+        ReDim buffer(lngCount * 6 + 256)
 
         lngLoop1 = 1
         buffer(lngLoop1) = "<!DOCTYPE HTML PUBLIC ""-//W3C//DTD HTML 4.01 Transitional//EN"">"
@@ -231,15 +232,14 @@ Partial Friend Class frmNefuda
         ' pages and is never reset.
         lngLoop3 = 0
 
-        ' A 3×4 grid holds 12 tags, so 25 products give passes 0 to 2. When lngCount is an exact
-        ' multiple, such as 24, the last pass finds no products left and writes an empty table. A
-        ' grid size of zero makes the bound non-finite, and the conversion fails into the error
+        ' A 3×4 grid holds 12 tags, so 25 products give passes 0 to 2, and 24 give passes 0 and 1.
+        ' A grid size of zero makes the bound non-finite, and the conversion fails into the error
         ' handler.
-        For lngLoop2 = 0 To CInt(Int(lngCount / (intCBunkatuW * intCBunkatuH)))
+        For lngLoop2 = 0 To CInt(Int((lngCount - 1) / (intCBunkatuW * intCBunkatuH)))
 
-            ' Only a completely filled page gets page-break-after. The last, partial page gets no
+            ' Every page but the last gets page-break-after. The last page, full or not, gets no
             ' break, so no blank sheet follows it.
-            If (lngLoop2 + 1) * (intCBunkatuH * intCBunkatuW) <= lngCount Then
+            If (lngLoop2 + 1) * (intCBunkatuH * intCBunkatuW) < lngCount Then
                 buffer(lngLoop1) = "<table class=""pagebreak"" cellspacing=""0"">"
                 lngLoop1 = lngLoop1 + 1
             Else

@@ -79,6 +79,14 @@ Public Class NefudaTests
         Assert.Equal(1, CountOf(html, ">\4,277<"))
         Assert.Equal(3, CountOf(html, "<img src=""BarCode/RB.bmp"""))
         Assert.Contains("<img src=""BarCode/2_R.bmp""", html)
+        ' One tag a page: 300 tags, each on its own page.
+        Open(1, Sub(n)
+                    n.NUDCCount_0.Value = 300
+                    n.cmbCountW.Text = "1" : n.cmbCountH.Text = "1"
+                    n.cmd作成.PerformClick()
+                End Sub, Made)
+        html = Sheet("ctemp.html")
+        Assert.Equal(300, CountOf(html, "<td class=""top"">"))
     End Sub
 
     <Fact>
@@ -175,8 +183,9 @@ Public Class NefudaTests
 
     <Fact>
     Public Sub LogoIsChosenResizedAlignedAndCleared()
-        Dim logo As String = Path.Combine(Path.GetTempPath(), "nefuda-logo.bmp")
+        Dim logo As String = Path.Combine(Path.GetTempPath(), "nefuda-logo.bmp"), tall As String = Path.Combine(Path.GetTempPath(), "nefuda-tall.bmp")
         Using bmp As New Drawing.Bitmap(60, 30) : bmp.Save(logo) : End Using
+        Using bmp As New Drawing.Bitmap(30, 90) : bmp.Save(tall) : End Using
         Open(1, Sub(n)
                     n.NUDCCount_0.Value = 1
                     n.CheckLogo.Checked = True
@@ -194,10 +203,14 @@ Public Class NefudaTests
                     Assert.Equal(45D, n.NUDLogoHeight.Value)
                     Box(n.NUDLogoHeight).Text = "40" : n.ActiveControl = n.NUDLogoWidth : Application.DoEvents()
                     Assert.Equal(80D, n.NUDLogoWidth.Value)
+                    ' Another picture, with the ratio still fixed and the height edited last, comes in at its own size.
+                    n.ActiveControl = n.NUDLogoHeight
+                    Press(n.cmdCLogo)
+                    Assert.Equal("30x90", n.NUDLogoWidth.Value & "x" & n.NUDLogoHeight.Value)
                     Press(n.cmdCClear)
                     Assert.Equal("", n.lblCLogo.Text)
                     Assert.Null(n.Image1.Image)
-                End Sub, Ui.ChooseFile(logo), Made)
+                End Sub, Ui.ChooseFile(logo), Made, Ui.ChooseFile(tall))
         Dim html = Sheet("ctemp.html")
         Assert.Contains("<td align=""right"" colspan=""2""><IMG SRC=""file://" & logo & """ width=""120"" height=""60"">", html)
     End Sub
