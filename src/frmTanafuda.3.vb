@@ -228,9 +228,9 @@ Partial Friend Class frmTanafuda
                                 End If
 
                             Case 1 ''本体価格を表示し消費税を表示（本体価格-本体価格を包括した全体の価格）（計算結果）
-                                ' strGoodPrice here is the price already computed in the
-                                ' bytIndicate branch above, not 2350.
-                                strTaxLine = "＋消費税 " & VB.Format(mdlCapricorn.curTax * 100, "###,###,##0.##") & "% " & VB6.Format(CInt(strGoodPrice) - VB.Int(CInt(strGoodPrice) / (1 + mdlCapricorn.curTax) + 0.99), "#,##0") & "円"
+                                ' strGoodPrice here is the pre-tax price already computed in the
+                                ' bytIndicate branch above, so the tax is 2350 less that price.
+                                strTaxLine = "＋消費税 " & VB.Format(mdlCapricorn.curTax * 100, "###,###,##0.##") & "% " & VB6.Format(CInt("2350") - CInt(strGoodPrice), "#,##0") & "円"
 
                         End Select
                     ElseIf RadioButton2.Checked = True Then
@@ -249,7 +249,7 @@ Partial Friend Class frmTanafuda
                                 End If
 
                             Case 1 ''本体価格を表示し消費税を表示（本体価格-本体価格を包括した全体の価格）（計算結果）
-                                strTaxLine = "＋消費税 " & VB.Format(mdlCapricorn.curTax * 100, "###,###,##0.##") & "% \" & VB6.Format(CInt(strGoodPrice) - VB.Int(CInt(strGoodPrice) / (1 + mdlCapricorn.curTax) + 0.99), "#,##0")
+                                strTaxLine = "＋消費税 " & VB.Format(mdlCapricorn.curTax * 100, "###,###,##0.##") & "% \" & VB6.Format(CInt("2350") - CInt(strGoodPrice), "#,##0")
 
                         End Select
 

@@ -276,7 +276,7 @@ Partial Friend Class frmTanafuda
 																strZeihyouji(j) = "＋消費税 " & Format(curTax * 100, "###,###,##0.##") & "% " & VB6.Format(Int((CInt(.Items.Item(i).SubItems.Item(3).Text) * curTax) + 0.99), "#,##0") & "円"
 															End If
 														Case 1
-															strZeihyouji(j) = "＋消費税 " & Format(curTax * 100, "###,###,##0.##") & "% " & VB6.Format(CInt(strKakaku(j)) - Int(CInt(strKakaku(j)) / (1 + curTax) + 0.99), "#,##0") & "円"
+															strZeihyouji(j) = "＋消費税 " & Format(curTax * 100, "###,###,##0.##") & "% " & VB6.Format(CInt(.Items.Item(i).SubItems.Item(3).Text) - CInt(strKakaku(j)), "#,##0") & "円"
 													End Select
 												Else
 													strZeihyouji(j) = "＋消費税 0円"
@@ -297,7 +297,7 @@ Partial Friend Class frmTanafuda
 																strZeihyouji(j) = "＋消費税 " & Format(curTax * 100, "###,###,##0.##") & "% \" & VB6.Format(Int((CInt(.Items.Item(i).SubItems.Item(3).Text) * curTax) + 0.99), "#,##0")
 															End If
 														Case 1
-															strZeihyouji(j) = "＋消費税 " & Format(curTax * 100, "###,###,##0.##") & "% \" & VB6.Format(CInt(strKakaku(j)) - Int(CInt(strKakaku(j)) / (1 + curTax) + 0.99), "#,##0")
+															strZeihyouji(j) = "＋消費税 " & Format(curTax * 100, "###,###,##0.##") & "% \" & VB6.Format(CInt(.Items.Item(i).SubItems.Item(3).Text) - CInt(strKakaku(j)), "#,##0")
 													End Select
 												Else
 													strZeihyouji(j) = "＋消費税 \0"
@@ -319,9 +319,9 @@ Partial Friend Class frmTanafuda
 																strZeihyouji(j) = "税込価格  " & VB6.Format(Int(CInt(.Items.Item(i).SubItems.Item(3).Text) + ((CInt(.Items.Item(i).SubItems.Item(3).Text) * curTax) + 0.99)), "#,##0") & "円"
 															End If
 														Case 1
-															' This path always truncates, whatever bytKirisute
-															' is. Example: a base of 1,000 at 0.08 gives 1,080.
-															strZeihyouji(j) = "税込価格  " & VB6.Format(Int(CInt(strKakaku(j)) * (1 + curTax)), "#,##0") & "円"
+															' Column 3 already includes tax, so it is shown as
+															' it is, as the preview shows 2350.
+															strZeihyouji(j) = "税込価格  " & VB6.Format(CInt(.Items.Item(i).SubItems.Item(3).Text), "#,##0") & "円"
 													End Select
 												Else
 													strZeihyouji(j) = "税込価格 0円"
@@ -340,7 +340,7 @@ Partial Friend Class frmTanafuda
 																strZeihyouji(j) = "税込価格  \" & VB6.Format(Int(CInt(.Items.Item(i).SubItems.Item(3).Text) + ((CInt(.Items.Item(i).SubItems.Item(3).Text) * curTax) + 0.99)), "#,##0")
 															End If
 														Case 1
-															strZeihyouji(j) = "税込価格  \" & VB6.Format(Int(CInt(strKakaku(j)) * (1 + curTax)), "#,##0")
+															strZeihyouji(j) = "税込価格  \" & VB6.Format(CInt(.Items.Item(i).SubItems.Item(3).Text), "#,##0")
 													End Select
 												Else
 													strZeihyouji(j) = "税込価格 \0"
@@ -522,7 +522,7 @@ Partial Friend Class frmTanafuda
 															strZeihyouji(j) = "＋消費税 " & Format(curTax * 100, "###,###,##0.##") & "% " & VB6.Format(Int((CInt(.Items.Item(i).SubItems.Item(3).Text) * curTax) + 0.99), "#,##0") & "円"
 														End If
 													Case 1
-														strZeihyouji(j) = "＋消費税 " & Format(curTax * 100, "###,###,##0.##") & "% " & VB6.Format(CInt(strKakaku(j)) - Int(CInt(strKakaku(j)) / (1 + curTax) + 0.99), "#,##0") & "円"
+														strZeihyouji(j) = "＋消費税 " & Format(curTax * 100, "###,###,##0.##") & "% " & VB6.Format(CInt(.Items.Item(i).SubItems.Item(3).Text) - CInt(strKakaku(j)), "#,##0") & "円"
 												End Select
 											Else
 												strZeihyouji(j) = "＋消費税 0円"
@@ -541,7 +541,7 @@ Partial Friend Class frmTanafuda
 															strZeihyouji(j) = "＋消費税 " & Format(curTax * 100, "###,###,##0.##") & "% \" & VB6.Format(Int((CInt(.Items.Item(i).SubItems.Item(3).Text) * curTax) + 0.99), "#,##0")
 														End If
 													Case 1
-														strZeihyouji(j) = "＋消費税 " & Format(curTax * 100, "###,###,##0.##") & "% \" & VB6.Format(CInt(strKakaku(j)) - Int(CInt(strKakaku(j)) / (1 + curTax) + 0.99), "#,##0")
+														strZeihyouji(j) = "＋消費税 " & Format(curTax * 100, "###,###,##0.##") & "% \" & VB6.Format(CInt(.Items.Item(i).SubItems.Item(3).Text) - CInt(strKakaku(j)), "#,##0")
 												End Select
 											Else
 												strZeihyouji(j) = "＋消費税 \0"
@@ -560,7 +560,7 @@ Partial Friend Class frmTanafuda
 															strZeihyouji(j) = "税込価格  " & VB6.Format(Int(CInt(.Items.Item(i).SubItems.Item(3).Text) + ((CInt(.Items.Item(i).SubItems.Item(3).Text) * curTax) + 0.99)), "#,##0") & "円"
 														End If
 													Case 1
-														strZeihyouji(j) = "税込価格  " & VB6.Format(Int(CInt(strKakaku(j)) * (1 + curTax)), "#,##0") & "円"
+														strZeihyouji(j) = "税込価格  " & VB6.Format(CInt(.Items.Item(i).SubItems.Item(3).Text), "#,##0") & "円"
 												End Select
 											Else
 												strZeihyouji(j) = "税込価格 0円"
@@ -579,7 +579,7 @@ Partial Friend Class frmTanafuda
 															strZeihyouji(j) = "税込価格  \" & VB6.Format(Int(CInt(.Items.Item(i).SubItems.Item(3).Text) + ((CInt(.Items.Item(i).SubItems.Item(3).Text) * curTax) + 0.99)), "#,##0")
 														End If
 													Case 1
-														strZeihyouji(j) = "税込価格  \" & VB6.Format(Int(CInt(strKakaku(j)) * (1 + curTax)), "#,##0")
+														strZeihyouji(j) = "税込価格  \" & VB6.Format(CInt(.Items.Item(i).SubItems.Item(3).Text), "#,##0")
 												End Select
 											Else
 												strZeihyouji(j) = "税込価格 \0"

@@ -124,11 +124,10 @@ Partial Friend Class frmTanafuda
 
             shtPreFN = FreeFile()
 
-            ' Sized at five slots per item plus 256 for the head and closing lines, and index 0 is
+            ' Sized at six slots per item plus 256 for the head and closing lines, and index 0 is
             ' never used. Each grid row takes intBunkatsuW + 3 slots and each page two more, so a
-            ' grid with few tags per row uses more than five slots per item and must still fit
-            ' here.
-            ReDim strArrHTML(lngCount * 5 + 256)
+            ' grid of one tag across and one down uses six slots per item.
+            ReDim strArrHTML(lngCount * 6 + 256)
 
             '------------------------------------------------------------------------------------
             'HTMLの最初の部分を記載
@@ -241,13 +240,12 @@ Partial Friend Class frmTanafuda
             intHtmlRowCount = intHtmlRowCount + 1
             j = 0
             ' One pass per page. Int floors the quotient, so 14 tags on a 3 x 2 grid give passes 0
-            ' to 2. When lngCount is an exact multiple, such as 12 on that grid, the last pass
-            ' writes an empty nobreak table.
-            For i = 0 To Int(lngCount / (intBunkatsuW * intBunkatsuH))
-                ' Only a completely filled page gets page-break-after, and the last, partial page
-                ' uses nobreak. With 14 tags at 6 per page, pages 0 and 1 break (6 and 12 are
-                ' within 14) and page 2 holds the last two.
-                If (i + 1) * (intBunkatsuH * intBunkatsuW) <= lngCount Then
+            ' to 2, and 12 give passes 0 and 1.
+            For i = 0 To Int((lngCount - 1) / (intBunkatsuW * intBunkatsuH))
+                ' Every page but the last gets page-break-after, and the last page uses nobreak.
+                ' With 14 tags at 6 per page, pages 0 and 1 break (6 and 12 are below 14) and
+                ' page 2 holds the last two.
+                If (i + 1) * (intBunkatsuH * intBunkatsuW) < lngCount Then
                     strArrHTML(intHtmlRowCount) = "<table class=""pagebreak"" cellspacing=""0"">"
                     intHtmlRowCount = intHtmlRowCount + 1
                 Else
@@ -512,6 +510,10 @@ Partial Friend Class frmTanafuda
             NUDCardWidth.Enabled = True
         Else
             NUDCardWidth.Enabled = False
+        End If
+        If strDesignName <> "" Then  '新規でない部分
+            blnDChanged = True
+            mnuDsgnSave.Enabled = True
         End If
     End Sub
 

@@ -66,6 +66,54 @@ Public Class TanafudaTests
     End Sub
 
     <Fact>
+    Public Sub TaxInclusivePricesShownWithoutTaxSplitOffTheTax()
+        Dim main = Ui.Start()
+        Dim html As String = Path.Combine(strAppDataPath, "temp.html")
+        Dim plus, inclusive As String
+        Ui.Run(Sub()
+                   Fill(main)
+                   bytIndicate = 1 : curTax = 0.1D ' list prices include 10% tax
+                   Dim t As frmTanafuda = HpcMakerEx.My.MyProject.Forms.frmTanafuda
+                   t.Show()
+                   t.ComboBox税込.SelectedIndex = 0
+                   t.RadioButton1.Checked = True
+                   t.cmd作成.PerformClick()
+                   plus = Ui.Sheet(html)
+                   t.TabControl1.SelectedIndex = 6
+                   t.RadioButton4.Checked = True
+                   t.cmd作成.PerformClick()
+                   inclusive = Ui.Sheet(html)
+                   t.Close()
+               End Sub, Ui.Reply(DialogResult.OK), Ui.Reply(DialogResult.OK))
+        bytIndicate = 0
+        ' 1,000 with tax is 910 before it, so the tax is 90; the sample 2,350 is 2,137 and 213.
+        Assert.Contains(">910<", plus)
+        Assert.Contains("＋消費税 10% 90円", plus)
+        Assert.Contains("＋消費税 10% 213円", Ui.Sheet(Path.Combine(strAppDataPath, "tempprev.html")))
+        Assert.Contains("税込価格  1,000円", inclusive)
+    End Sub
+
+    <Fact>
+    Public Sub OneLabelAPageForManyRows()
+        Dim main = Ui.Start()
+        Ui.Run(Sub()
+                   Fill(main)
+                   For i As Integer = 4 To 230
+                       main.ListView1.Items.Add(New ListViewItem({CStr(i), "HB", "商品", "100", "", "4901234567894"}))
+                   Next
+                   Dim t As frmTanafuda = HpcMakerEx.My.MyProject.Forms.frmTanafuda
+                   t.Show()
+                   Dim grid() As String = {t.cmbCountW.Text, t.cmbCountH.Text}
+                   t.cmbCountW.Text = "1" : t.cmbCountH.Text = "1"
+                   t.cmd作成.PerformClick()
+                   t.cmbCountW.Text = grid(0) : t.cmbCountH.Text = grid(1) ' the grid the next form starts from
+                   t.Close()
+               End Sub, Ui.Reply(DialogResult.OK))
+        Assert.Contains("棚札を作成しました.", Ui.Seen(0))
+        Assert.Equal(230, CountOf(Ui.Sheet(Path.Combine(strAppDataPath, "temp.html")), "<td class=""top"">"))
+    End Sub
+
+    <Fact>
     Public Sub StartPositionNeedsCardSizeAndLeavesBlankCells()
         Dim main = Ui.Start()
         Dim html As String = Path.Combine(strAppDataPath, "temp.html")
@@ -151,7 +199,9 @@ Public Class TanafudaTests
         Assert.Equal(Drawing.Color.Blue.ToArgb(), t.PicColorLine.BackColor.ToArgb())
         Assert.False(t.mnuDsgnSave.Enabled)
         Assert.Contains("a.dsn", t.Text)
-        Ui.Run(AddressOf t.Close)
+        Ui.Run(Sub() t.CheckCardWidth.Checked = Not t.CheckCardWidth.Checked)
+        Assert.True(t.mnuDsgnSave.Enabled)
+        Ui.Run(AddressOf t.Close, Ui.Reply(DialogResult.No))
     End Sub
 
 
