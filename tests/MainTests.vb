@@ -146,26 +146,20 @@ Public Class MainTests
     <Fact>
     Public Sub AFailedSaveKeepsTheChangesAndTheFileName()
         Dim main = Ui.Start()
-        Dim dir As String = Path.Combine(Path.GetTempPath(), "hpc-" & Guid.NewGuid().ToString("N"))
-        Dim csv As String = Path.Combine(dir, "x.csv")
-        Directory.CreateDirectory(dir)
-        File.WriteAllLines(csv, Sample)
-        Ui.Run(Sub()
-                   blnChanged = False
-                   main.mnuOpen.PerformClick()
-               End Sub, Ui.ChooseFile(csv))
-        ' The folder is gone: each save shows its error box, and the list stays unsaved under its name.
-        Directory.Delete(dir, True)
+        Dim csv = OpenCsv(main, Sample)
+        ' A folder stands where the file was, and Save As goes to a folder that is missing: each save
+        ' shows its error box, and the list stays unsaved under its name.
+        File.Delete(csv) : Directory.CreateDirectory(csv)
         Ui.Run(Sub()
                    blnChanged = True
                    main.mnuSave.PerformClick()
                End Sub, Ui.Reply(DialogResult.OK))
         Assert.True(blnChanged)
-        Ui.Run(Sub() main.mnuSaveAs.PerformClick(), Ui.ChooseFile(Path.Combine(dir, "y.csv")), Ui.Reply(DialogResult.OK))
+        Ui.Run(Sub() main.mnuSaveAs.PerformClick(), Ui.ChooseFile(Path.Combine(csv & "-gone", "y.csv")), Ui.Reply(DialogResult.OK))
         Assert.Equal({"エラー情報"}, Ui.Seen.Skip(1).Select(Function(t) t.Split(":"c)(0)))
         Assert.True(blnChanged)
-        Assert.Equal("はいぱー値札作成 EX [x.csv]", main.Text)
-        Directory.CreateDirectory(dir)
+        Assert.Equal("はいぱー値札作成 EX [" & Path.GetFileName(csv) & "]", main.Text)
+        Directory.Delete(csv)
         Ui.Run(Sub() main.mnuSave.PerformClick())
         Assert.Equal(Sample, File.ReadAllLines(csv).Select(Function(l) l.Replace("1,000", "1000")).ToArray())
         Assert.False(blnChanged)
