@@ -238,20 +238,18 @@ Partial Friend Class frmMain
     End Sub
 
     Private Sub ComboBoxTax_SelectedIndexChanged_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBoxTax.SelectedIndexChanged
-        Dim cur As Decimal
+        Dim curOldTax As Decimal
 
         ' 一時退避
-        cur = mdlCapricorn.curTax
+        curOldTax = mdlCapricorn.curTax
 
         Try
             Dim strTemp As String
-            Dim decTemp As Decimal
             strTemp = ComboBoxTax.Text
             ' The text is parsed after removing "%", e.g. "8%" gives 8, which is stored as the
             ' rate 0.08.
             strTemp = strTemp.Replace("%", "")
-            decTemp = Decimal.Parse(strTemp)
-            mdlCapricorn.curTax = decTemp * 0.01
+            mdlCapricorn.curTax = Decimal.Parse(strTemp) * 0.01
 
         Catch ex As Exception
 
@@ -260,7 +258,7 @@ Partial Friend Class frmMain
           "内容: " & Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "エラー情報")
             ' On a parse failure the previous rate is restored, so the status text and prices keep
             ' the old rate.
-            mdlCapricorn.curTax = cur
+            mdlCapricorn.curTax = curOldTax
 
         End Try
 

@@ -177,9 +177,9 @@ Partial Class frmMain
         End If
 
         'Logo
-        Dim wBool As String = GetIniFile(MyIniPath, "Make", "LG")
-        If IsNumeric(wBool) Then
-            bytLogo = CByte(wBool)
+        Dim wLogo As String = GetIniFile(MyIniPath, "Make", "LG")
+        If IsNumeric(wLogo) Then
+            bytLogo = CByte(wLogo)
         Else
             bytLogo = 0
         End If
@@ -197,21 +197,21 @@ Partial Class frmMain
             strLogoName = ""
             bytLogo = 0
         End If
-        wBool = GetIniFile(MyIniPath, "Logo", "W")
-        If IsNumeric(wBool) Then
-            lngLogoWidth = CType(wBool, Integer)
+        wLogo = GetIniFile(MyIniPath, "Logo", "W")
+        If IsNumeric(wLogo) Then
+            lngLogoWidth = CType(wLogo, Integer)
         Else
             lngLogoWidth = 0
         End If
-        wBool = GetIniFile(MyIniPath, "Logo", "H")
-        If IsNumeric(wBool) Then
-            lngLogoHeight = CType(wBool, Integer)
+        wLogo = GetIniFile(MyIniPath, "Logo", "H")
+        If IsNumeric(wLogo) Then
+            lngLogoHeight = CType(wLogo, Integer)
         Else
             lngLogoHeight = 0
         End If
-        wBool = GetIniFile(MyIniPath, "Logo", "Align")
-        If wBool <> "" Then
-            strLogoAlign = wBool
+        wLogo = GetIniFile(MyIniPath, "Logo", "Align")
+        If wLogo <> "" Then
+            strLogoAlign = wLogo
         Else
             strLogoAlign = "中央"
         End If

@@ -313,9 +313,9 @@ Err2:
         RetValue = SetIniFile(MyIniPath, "DC", "LC", strDCLineColor)
         RetValue = SetIniFile(MyIniPath, "DC", "BC", strDCBackColor)
         RetValue = SetIniFile(MyIniPath, "DC", "PN", CStr(bytDCPageNum))
-        RetValue = SetIniFile(MyIniPath, "DC", "FN", CStr(strDCFontName))
-        RetValue = SetIniFile(MyIniPath, "DC", "FS", CStr(strDCFontSize))
-        RetValue = SetIniFile(MyIniPath, "DC", "PD", CStr(strDCPadding))
+        RetValue = SetIniFile(MyIniPath, "DC", "FN", strDCFontName)
+        RetValue = SetIniFile(MyIniPath, "DC", "FS", strDCFontSize)
+        RetValue = SetIniFile(MyIniPath, "DC", "PD", strDCPadding)
 
         ' Column widths are saved only in the Normal window state. When the window is minimized or
         ' maximized, the widths already in the file are kept.

@@ -11,7 +11,7 @@ Partial Friend Class frmMain
 	''' or not the key already exists.
 	''' </summary>
 	Private Sub Plus130MyIni(ByVal sIniPath As String)
-        On Error GoTo Err_Renamed
+        On Error GoTo ErrorHandler
 
 		Dim i As Short
 		Dim ret As Integer
@@ -56,13 +56,13 @@ Partial Friend Class frmMain
 		Exit Sub
 		
 ' A failed write jumps here, so every key after it in the list is left unwritten.
-Err_Renamed: 
+ErrorHandler: 
 		MsgBox("エラーが発生しました(Plus130MyIni)" & vbCrLf & "エラー番号: " & Str(Err.Number) & vbCrLf & "内容: " & Err.Description, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly + MsgBoxStyle.MsgBoxSetForeground, "エラー情報")
 		Err.Clear()
 	End Sub
 	
 	Private Sub Plus132ini(ByVal sIniPath As String)
-        On Error GoTo Err_Renamed
+        On Error GoTo ErrorHandler
 
 		Dim ret As Integer
 		ret = SetIniFile(sIniPath, "Border", "S", "none")
@@ -71,13 +71,13 @@ Err_Renamed:
 		
 		Exit Sub
 		
-Err_Renamed: 
+ErrorHandler: 
 		MsgBox("エラーが発生しました(Plus132ini)" & vbCrLf & "エラー番号: " & Str(Err.Number) & vbCrLf & "内容: " & Err.Description, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly + MsgBoxStyle.MsgBoxSetForeground, "エラー情報")
 		Err.Clear()
 	End Sub
 
     Private Sub Plus142ini(ByVal sIniPath As String)
-        On Error GoTo Err_Renamed
+        On Error GoTo ErrorHandler
 
         Dim ret As Integer
         ret = SetIniFile(sIniPath, "CHeight", "S", "1")
@@ -88,7 +88,7 @@ Err_Renamed:
 
         Exit Sub
 
-Err_Renamed:
+ErrorHandler:
         MsgBox("エラーが発生しました(Plus142ini)" & vbCrLf & "エラー番号: " & Str(Err.Number) & vbCrLf & "内容: " & Err.Description, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly + MsgBoxStyle.MsgBoxSetForeground, "エラー情報")
         Err.Clear()
     End Sub
@@ -217,17 +217,13 @@ Err_Renamed:
     ''' <returns>続行なら 1/停止なら 0</returns>
 
     Private Function CheckSaveFile() As Short
-        On Error GoTo Err_Renamed
+        On Error GoTo ErrorHandler
 
         ' Default is 1, continue. This covers the No answer, which leaves blnChanged unchanged.
         CheckSaveFile = 1
-        ' OkCancel (1) Or AbortRetryIgnore (2) is 3, the same value as YesNoCancel, so the box
-        ' offers Yes, No and Cancel.
-        Dim ret As Short = MsgBox("価格表の変更を保存しますか?", CType((MsgBoxStyle.OkCancel Or MsgBoxStyle.AbortRetryIgnore) Or MsgBoxStyle.Question, MsgBoxStyle), "変更保存の確認")
+        Dim ret As Short = MsgBox("価格表の変更を保存しますか?", MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question, "変更保存の確認")
 
-        ' MsgBoxResult.Yes and DialogResult.Yes share the value 6, so this comparison works across
-        ' the two enums.
-        If ret = System.Windows.Forms.DialogResult.Yes Then
+        If ret = MsgBoxResult.Yes Then
             'はいをクリックされたとき
 
             If strFileName = "" Then
@@ -249,7 +245,7 @@ Err_Renamed:
             ' WriteFile clears blnChanged once the file is written; a cancelled or failed save stops.
             If blnChanged Then CheckSaveFile = 0 : Exit Function
             blnChanged = False
-        ElseIf ret = System.Windows.Forms.DialogResult.Cancel Then
+        ElseIf ret = MsgBoxResult.Cancel Then
             'キャンセルがクリックされたとき
             CheckSaveFile = 0
             Exit Function
@@ -257,7 +253,7 @@ Err_Renamed:
 
         Exit Function
 
-Err_Renamed:
+ErrorHandler:
         ' Any error returns 0, so the caller stops.
         CheckSaveFile = 0
         Err.Clear()
@@ -267,12 +263,11 @@ Err_Renamed:
     ''' Returns 0 to stop the caller and 1 to continue: No, or Yes once the CSV is written.
     ''' </summary>
     Private Function CheckSaveExcelAsCsv() As Short
-        On Error GoTo Err_Renamed
+        On Error GoTo ErrorHandler
 
         CheckSaveExcelAsCsv = 1
-        ' 1 Or 2 gives 3, so this box also shows Yes, No and Cancel.
-        Dim intReturn As Short = MsgBox("ExcelファイルをCSV形式で保存しますか?", CType((MsgBoxStyle.OkCancel Or MsgBoxStyle.AbortRetryIgnore) Or MsgBoxStyle.Question, MsgBoxStyle), "CSVファイル保存の確認")
-        If intReturn = System.Windows.Forms.DialogResult.Yes Then
+        Dim intReturn As Short = MsgBox("ExcelファイルをCSV形式で保存しますか?", MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question, "CSVファイル保存の確認")
+        If intReturn = MsgBoxResult.Yes Then
             'はいをクリックされたとき
             With SaveFileDialog1
                 .InitialDirectory = mdlCapricorn.strMyDocPath
@@ -293,7 +288,7 @@ Err_Renamed:
             mnuSave.Enabled = True
             blnChanged = False
             blnBeExcel = False
-        ElseIf intReturn = System.Windows.Forms.DialogResult.No Then
+        ElseIf intReturn = MsgBoxResult.No Then
             'NOが押されたとき
             blnChanged = False
             blnBeExcel = False
@@ -304,7 +299,7 @@ Err_Renamed:
         End If
         Exit Function
 
-Err_Renamed:
+ErrorHandler:
         CheckSaveExcelAsCsv = 0
         Err.Clear()
     End Function
@@ -313,7 +308,7 @@ Err_Renamed:
     ''' Shows how many rows will be output. With no row checked, every row counts.
     ''' </summary>
     Friend Sub CountCheckedData()
-        On Error GoTo Err_Renamed
+        On Error GoTo ErrorHandler
 
         Dim i As Integer
         Dim ck As Integer
@@ -338,7 +333,7 @@ Err_Renamed:
         End With
         Exit Sub
 
-Err_Renamed:
+ErrorHandler:
         MsgBox("ご迷惑をおかけしています.(Main.CountCheckedData)" & vbCrLf &
                "想定外の事象が発生しました。" & vbCrLf &
                "番号: " & Str(Err.Number) & vbCrLf &
@@ -586,7 +581,7 @@ Err_Renamed:
 
     Private Sub txtBarCode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtBarCode.KeyPress
         ' Only digits and backspace are accepted.
-        If ((e.KeyChar < "0" Or e.KeyChar > "9")) And e.KeyChar <> Chr(System.Windows.Forms.Keys.Back) Then
+        If ((e.KeyChar < "0" Or e.KeyChar > "9")) And e.KeyChar <> ControlChars.Back Then
             e.Handled = True
         End If
 

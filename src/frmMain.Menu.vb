@@ -127,9 +127,9 @@ Partial Class frmMain
     Public Sub mnuMakeCD_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuMakeCD.Click
         Dim i As Integer
         Dim s As Short
-        Dim ss As String
+        Dim strCD As String
 
-        Dim blnFlag As Boolean
+        Dim blnAdded As Boolean
         s = MsgBox("JANコードにチェックディジットが無い場合(桁数が12もしくは７)" & vbCrLf & _
                     "リスト上のデータにチェックディジットを付加します." & vbCrLf & _
                     "よろしいですか?", MsgBoxStyle.OkCancel + MsgBoxStyle.Information, _
@@ -140,7 +140,7 @@ Partial Class frmMain
         Try
             ' The counter is reset before each pass, and its value is shown in the result message.
             lngCDCount = 0
-            blnFlag = False
+            blnAdded = False
 
             With ListView1
                 '計算実行
@@ -149,17 +149,17 @@ Partial Class frmMain
                     ' an empty string when no digit should be added, and such rows are left as
                     ' they are.
                     If IsNumeric(.Items.Item(i).SubItems(5).Text) Then
-                        ss = GetCheckDigit(.Items.Item(i).SubItems(5).Text)
-                        If ss <> "" Then
+                        strCD = GetCheckDigit(.Items.Item(i).SubItems(5).Text)
+                        If strCD <> "" Then
                             '  計算終了
 
                             If .Items(i).SubItems.Count > 5 Then
-                                .Items.Item(i).SubItems(5).Text = .Items.Item(i).SubItems(5).Text & ss
+                                .Items.Item(i).SubItems(5).Text = .Items.Item(i).SubItems(5).Text & strCD
                             Else
                                 .Items.Item(i).SubItems.Insert(5, _
-                                    New ListViewItem.ListViewSubItem(Nothing, .Items.Item(i).SubItems(5).Text & ss))
+                                    New ListViewItem.ListViewSubItem(Nothing, .Items.Item(i).SubItems(5).Text & strCD))
                             End If
-                            blnFlag = True
+                            blnAdded = True
                         End If
                     End If
                     ' DoEvents keeps the window responsive while many rows are processed.
@@ -168,7 +168,7 @@ Partial Class frmMain
             End With
             ' blnChanged is set only if at least one barcode got a digit, so a pass that finds
             ' nothing does not ask to save.
-            If blnFlag Then
+            If blnAdded Then
                 blnChanged = True
                 MsgBox(lngCDCount & " 件のチェックディジットを付加しました.", MsgBoxStyle.Information, "チェックディジット一括挿入")
             Else
@@ -261,17 +261,17 @@ Partial Class frmMain
     End Sub
 
     Private Sub ReadFile()
-        Dim iError As Short
-        Dim I As Integer
-        Dim sx As String = ""
-        Dim isx As String = ""
+        Dim intRow As Short
+        Dim intPrice As Integer
+        Dim strHinban As String = ""
+        Dim strHinmei As String = ""
         Dim FileNo As Short
-        Dim otome As String = ""
+        Dim strBikou As String = ""
         Dim strCD As String = ""
 
         Try
             Enabled = False
-            iError = 0
+            intRow = 0
             With ListView1
                 .BeginUpdate()
                 .Items.Clear()
@@ -279,52 +279,52 @@ Partial Class frmMain
                 ' columns are set; the list keeps the file's order.
                 .ListViewItemSorter = Nothing
                 FileNo = FreeFile() '空いているファイルNoを取得
-                iError = 0
+                intRow = 0
                 Call FileOpen(FileNo, strFileName, OpenMode.Input) 'ファイルがオープン中の場合はエラー
 
-                ' Each record is five comma-separated fields read in order: name, reading, price,
+                ' Each record is five comma-separated fields read in order: code, name, price,
                 ' note and barcode. A price that is not a whole number raises error 13, which the
                 ' handler below reports as a data-format problem.
                 Do While Not EOF(FileNo)
 
-                    Input(FileNo, sx)
-                    Input(FileNo, isx)
-                    Input(FileNo, I)
-                    Input(FileNo, otome)
+                    Input(FileNo, strHinban)
+                    Input(FileNo, strHinmei)
+                    Input(FileNo, intPrice)
+                    Input(FileNo, strBikou)
                     Input(FileNo, strCD)
 
-                    ' iError is both the insert position and the row number shown in column 0,
-                    ' e.g. iError 0 becomes row "1".
-                    .Items.Insert(iError, VB6.Format(iError + 1, "##0"))
+                    ' intRow is both the insert position and the row number shown in column 0,
+                    ' e.g. intRow 0 becomes row "1".
+                    .Items.Insert(intRow, VB6.Format(intRow + 1, "##0"))
 
-                    If .Items(iError).SubItems.Count > 1 Then
-                        .Items(iError).SubItems(1).Text = sx
+                    If .Items(intRow).SubItems.Count > 1 Then
+                        .Items(intRow).SubItems(1).Text = strHinban
                     Else
-                        .Items(iError).SubItems.Insert(1, _
-                            New ListViewItem.ListViewSubItem(Nothing, sx))
+                        .Items(intRow).SubItems.Insert(1, _
+                            New ListViewItem.ListViewSubItem(Nothing, strHinban))
                     End If
 
-                    If .Items(iError).SubItems.Count > 2 Then
-                        .Items(iError).SubItems(2).Text = isx
+                    If .Items(intRow).SubItems.Count > 2 Then
+                        .Items(intRow).SubItems(2).Text = strHinmei
                     Else
-                        .Items(iError).SubItems.Insert(2, _
-                            New ListViewItem.ListViewSubItem(Nothing, isx))
+                        .Items(intRow).SubItems.Insert(2, _
+                            New ListViewItem.ListViewSubItem(Nothing, strHinmei))
                     End If
 
-                    If .Items(iError).SubItems.Count > 3 Then
+                    If .Items(intRow).SubItems.Count > 3 Then
                         ' The price is shown with thousands separators, e.g. 1234 becomes "1,234".
                         ' WriteFile removes the commas again before checking the price.
-                        .Items(iError).SubItems(3).Text = VB6.Format(I, "#,##0")
+                        .Items(intRow).SubItems(3).Text = VB6.Format(intPrice, "#,##0")
                     Else
-                        .Items(iError).SubItems.Insert(3, _
-                            New ListViewItem.ListViewSubItem(Nothing, VB6.Format(I, "#,##0")))
+                        .Items(intRow).SubItems.Insert(3, _
+                            New ListViewItem.ListViewSubItem(Nothing, VB6.Format(intPrice, "#,##0")))
                     End If
 
-                    If .Items(iError).SubItems.Count > 4 Then
-                        .Items(iError).SubItems(4).Text = otome
+                    If .Items(intRow).SubItems.Count > 4 Then
+                        .Items(intRow).SubItems(4).Text = strBikou
                     Else
-                        .Items(iError).SubItems.Insert(4, _
-                            New ListViewItem.ListViewSubItem(Nothing, otome))
+                        .Items(intRow).SubItems.Insert(4, _
+                            New ListViewItem.ListViewSubItem(Nothing, strBikou))
                     End If
 
                     ' WriteFile always appends "B" to the barcode, so a trailing non-digit is
@@ -332,31 +332,31 @@ Partial Class frmMain
                     ' without the suffix loads as the same barcode.
                     If strCD <> "" Then
                         If Not IsNumeric(Microsoft.VisualBasic.Right(strCD, 1)) Then
-                            If .Items(iError).SubItems.Count > 5 Then
-                                .Items(iError).SubItems(5).Text = Mid(strCD, 1, Len(strCD) - 1)
+                            If .Items(intRow).SubItems.Count > 5 Then
+                                .Items(intRow).SubItems(5).Text = Mid(strCD, 1, Len(strCD) - 1)
                             Else
-                                .Items(iError).SubItems.Insert(5, _
+                                .Items(intRow).SubItems.Insert(5, _
                                     New ListViewItem.ListViewSubItem(Nothing, Mid(strCD, 1, Len(strCD) - 1)))
                             End If
                         Else
-                            If .Items(iError).SubItems.Count > 5 Then
-                                .Items(iError).SubItems(5).Text = strCD
+                            If .Items(intRow).SubItems.Count > 5 Then
+                                .Items(intRow).SubItems(5).Text = strCD
                             Else
-                                .Items(iError).SubItems.Insert(5, _
+                                .Items(intRow).SubItems.Insert(5, _
                                              New ListViewItem.ListViewSubItem(Nothing, strCD))
                             End If
                         End If
                     Else
-                        If .Items(iError).SubItems.Count > 5 Then
-                            .Items(iError).SubItems(5).Text = ""
+                        If .Items(intRow).SubItems.Count > 5 Then
+                            .Items(intRow).SubItems(5).Text = ""
                         Else
-                            .Items(iError).SubItems.Insert(5, _
+                            .Items(intRow).SubItems.Insert(5, _
                                          New ListViewItem.ListViewSubItem(Nothing, ""))
                         End If
                         blnChanged = True
                     End If
 
-                    iError = iError + 1
+                    intRow = intRow + 1
                     ' DoEvents keeps the window painting during long loads, while Enabled = False
                     ' above blocks user input until the load ends.
                     System.Windows.Forms.Application.DoEvents()
@@ -419,9 +419,9 @@ Partial Class frmMain
         Dim i As Integer
         Dim FileNo As Short
         Dim intPrice As Integer
-        Dim sx As String
-        Dim isx As String
-        Dim otome As String
+        Dim strHinban As String
+        Dim strHinmei As String
+        Dim strBikou As String
         Dim strCD As String
 
         ' The file number is taken before the Try block so the handler can always close it.
@@ -434,19 +434,19 @@ Partial Class frmMain
             Call FileOpen(FileNo, strFileName, OpenMode.Output)
             With ListView1
                 For i = 0 To .Items.Count - 1
-                    sx = ReplaceComma(.Items.Item(i).SubItems(1).Text)
-                    isx = ReplaceComma(.Items.Item(i).SubItems(2).Text)
+                    strHinban = ReplaceComma(.Items.Item(i).SubItems(1).Text)
+                    strHinmei = ReplaceComma(.Items.Item(i).SubItems(2).Text)
                     ' A price that is not numeric once its commas are removed is saved as 0.
                     If IsNumeric(Replace(.Items.Item(i).SubItems(3).Text, ",", "")) Then
                         intPrice = CInt(.Items.Item(i).SubItems(3).Text)
                     Else
                         intPrice = 0
                     End If
-                    otome = ReplaceComma(.Items.Item(i).SubItems(4).Text)
+                    strBikou = ReplaceComma(.Items.Item(i).SubItems(4).Text)
                     ' The "B" suffix is stripped again by ReadFile. An empty barcode is saved as
                     ' just "B", which reads back as empty.
                     strCD = ReplaceComma(.Items.Item(i).SubItems(5).Text & "B")
-                    WriteLine(FileNo, sx, isx, intPrice, otome, strCD)
+                    WriteLine(FileNo, strHinban, strHinmei, intPrice, strBikou, strCD)
                     System.Windows.Forms.Application.DoEvents()
                 Next
             End With
@@ -516,7 +516,7 @@ Partial Class frmMain
         Dim sc As Integer
 
         Try
-            sc = ShellExecute(CInt(Me.Handle.ToInt32), "open", My.Application.Info.DirectoryPath & "\readme.txt", "", "", 1)
+            sc = ShellExecute(Me.Handle.ToInt32, "open", My.Application.Info.DirectoryPath & "\readme.txt", "", "", SW_SHOWNORMAL)
             ' ShellExecute reports a missing file by a return value of 32 or less, not by an error.
             If sc <= 32 Then Err.Raise(53)
 
@@ -637,8 +637,7 @@ ErrorHandler:
     Public Sub mnuWebsite_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuWebsite.Click
         On Error GoTo ErrorHandler
 
-        Dim sc As String = "http://www.pricetag-tools.example/"
-        Dim flag As Boolean = f_OpenUrl(sc, Me)
+        Call f_OpenUrl("http://www.pricetag-tools.example/", Me)
         Exit Sub
 
 ErrorHandler:

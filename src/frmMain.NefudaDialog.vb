@@ -18,31 +18,31 @@ Partial Friend Class frmMain
 		Dim iSelected As Integer
 		Dim iTop(9) As Integer
 		Dim bOver As Boolean
-		Dim iCount2 As Integer
+		Dim iSlot As Integer
 
 		Try
 			iSelected = 0
 			bOver = False
-			For iCount2 = 0 To 9
+			For iSlot = 0 To 9
 				' -1 marks an empty slot. Slots fill from 0 upward with no gaps, so every used
 				' slot comes before every unused one.
-				iTop(iCount2) = -1
-			Next iCount2
+				iTop(iSlot) = -1
+			Next iSlot
 
 			With ListView1
-				iCount2 = 0
+				iSlot = 0
 				For iCount = 0 To .Items.Count - 1
 					If .Items.Item(iCount).Checked = True Then
 						' An eleventh checked row sets bOver and stops the scan. The whole dialog
 						' is then cancelled rather than printing the first ten.
-						If iCount2 > 9 Then
+						If iSlot > 9 Then
 							bOver = True
 							Exit For
 						Else
-							iTop(iCount2) = iCount
-							' iSelected always equals iCount2 here, so it counts the slots filled.
+							iTop(iSlot) = iCount
+							' iSelected always equals iSlot here, so it counts the slots filled.
 							iSelected = iSelected + 1
-							iCount2 = iCount2 + 1
+							iSlot = iSlot + 1
 						End If
 					End If
 				Next iCount

@@ -328,21 +328,21 @@ ErrHandl:
     ''' </summary>
     Private Function GetCheckDigit(ByRef t As String) As String
         Dim i As Short
-        Dim str(12) As String
+        Dim strDigit(12) As String
 
         On Error GoTo ErrHandl
         Select Case Len(t)
             Case 12
-                str(0) = Strings.Left(t, 1)
+                strDigit(0) = Strings.Left(t, 1)
                 For i = 1 To 11 Step 1
-                    str(i) = Mid(t, i + 1, 1)
+                    strDigit(i) = Mid(t, i + 1, 1)
                 Next
                 Dim shtAdd As Short = 0
                 For i = 0 To 11 Step 1
                     If i Mod 2 = 0 Then
-                        shtAdd = shtAdd + CShort(str(i))
+                        shtAdd = shtAdd + CShort(strDigit(i))
                     Else
-                        shtAdd = shtAdd + CShort(str(i)) * 3
+                        shtAdd = shtAdd + CShort(strDigit(i)) * 3
                     End If
                 Next
                 If shtAdd Mod 10 = 0 Then
@@ -354,14 +354,14 @@ ErrHandl:
                 lngCDCount = lngCDCount + 1
             Case 7
                 For i = 0 To 6 Step 1
-                    str(i) = Mid(t, i + 1, 1)
+                    strDigit(i) = Mid(t, i + 1, 1)
                 Next
                 Dim shtAdd As Short = 0
                 For i = 0 To 6 Step 1
                     If i Mod 2 = 0 Then
-                        shtAdd = shtAdd + CShort(str(i)) * 3
+                        shtAdd = shtAdd + CShort(strDigit(i)) * 3
                     Else
-                        shtAdd = shtAdd + CShort(str(i))
+                        shtAdd = shtAdd + CShort(strDigit(i))
                     End If
                 Next
                 If shtAdd Mod 10 = 0 Then

@@ -10,15 +10,15 @@ Module mdlCapricorn
 	'関数
 
     '抗菌カード
-    Public bytUsedBrowser As Byte 'AppDataCapri.ini のTXT -> [BrowserPath] -> UsedBrowser
-    Public strBrowserPath As String 'AppDataCapri.ini のTXT -> [BrowserPath] -> BrowserPath
+    Public bytUsedBrowser As Byte 'hpcmaker-ex.ini -> [BR] -> Used
+    Public strBrowserPath As String 'hpcmaker-ex.ini -> [BR] -> Path
     Public bytCTaxDouble As Byte
 
     Public WinPath As String ' Windows Path As String
 
-    Public MyIniPath As String 'hpmakerC.iniのパス
+    Public MyIniPath As String 'hpcmaker-ex.iniのパス
     Public ProgramFilesPath As String '\ProgramFilesのパス
-    Public strTaxIniPath As String '\updata\tax.iniのパス
+    Public strTaxIniPath As String 'hpcmaker-tax.iniのパス
     Public curTax As Decimal
     Public strApplicationDataPath As String  'Windows7以降\Users\[User]\AppData\Roaming\Pelrivik
     Public strAppDataPath As String            'AppData\Roaming\Pelrivik
@@ -157,7 +157,7 @@ Module mdlCapricorn
     Public Const vbWQ As String = """"
 
     'LongInteger型
-    Private Const SW_SHOWNORMAL As Short = 1
+    Public Const SW_SHOWNORMAL As Short = 1
     Private Const SW_SHOWMINIMIZED As Short = 2
     Private Const SW_SHOWMAXIMIZED As Short = 3
 
@@ -255,10 +255,7 @@ Module mdlCapricorn
 
 
     Public Function SetIniFile(ByVal sFileName As String, ByVal sSection As String, ByVal sKeyName As String, ByVal sValue As String) As Integer
-        Dim lRetCode As Integer
-
-        lRetCode = WritePrivateProfileString(sSection, sKeyName, sValue, sFileName)
-        SetIniFile = lRetCode
+        SetIniFile = WritePrivateProfileString(sSection, sKeyName, sValue, sFileName)
     End Function
 
     ''' <summary>
@@ -468,7 +465,7 @@ ERROR_PROC:
     ''' </summary>
     Public Function Pixel2PicW(ByRef p As Integer) As Integer
         On Error GoTo ERROR_PROC
-        Pixel2PicW = CSng(p * VB6.TwipsPerPixelX)
+        Pixel2PicW = p * VB6.TwipsPerPixelX
         Exit Function
 ERROR_PROC:
         Pixel2PicW = 0
@@ -476,7 +473,7 @@ ERROR_PROC:
 
     Public Function Pixel2PicH(ByRef p As Integer) As Integer
         On Error GoTo ERROR_PROC
-        Pixel2PicH = CSng(p * VB6.TwipsPerPixelY)
+        Pixel2PicH = p * VB6.TwipsPerPixelY
         Exit Function
 ERROR_PROC:
         Pixel2PicH = 0
@@ -489,7 +486,6 @@ ERROR_PROC:
     ''' </summary>
     Public Function GetBarCodeIMG(ByVal t As String, ByVal h As Short) As String
         Dim i As Short
-        Dim strF As String
         Dim strS(12) As String
 
         On Error GoTo ERROR_PROC
@@ -506,11 +502,9 @@ ERROR_PROC:
             strBarName(0) = "BarCode/LB.bmp"
 
 
-            strF = strS(0)
-
             ' The first digit is not drawn. It only chooses which of the _L1 and _L2 images each
             ' of the six left digits uses. Each Case below lists that pattern in order.
-            Select Case strF
+            Select Case strS(0)
                 Case "0"
                     For i = 1 To 6
                         strBarName(i) = "BarCode/" & strS(i) & "_L1.bmp"
