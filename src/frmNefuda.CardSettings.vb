@@ -174,7 +174,7 @@ ErrorHandler:
       ' The target number is set before ShowForm opens the palette. The design is marked as
       ' changed whatever the dialog returns, because no result is checked here.
       intWhichColor = 6
-      Call ShowForm(dlgPalete, 1, Me)
+      Call ShowForm(dlgPalete, FormShowConstants.Modal, Me)
 
       'フラグの設定
       If strCDesignName <> "" Then
@@ -206,7 +206,7 @@ ErrorHandler:
           ' intWhichFont 10 is font row 0, and 11 to 13 are rows 1 to 3; it must be in place
           ' before ShowForm opens the dialog. The design is marked as changed whatever the
           ' dialog returns.
-          Call ShowForm(dlgFont, 1, Me)
+          Call ShowForm(dlgFont, FormShowConstants.Modal, Me)
 
           Cursor.Current = Cursors.Default
 
@@ -234,7 +234,7 @@ ErrorHandler:
           'フォントテキストボックスが１番目
           intWhichFont = 11
 
-          Call ShowForm(dlgFont, 1, Me)
+          Call ShowForm(dlgFont, FormShowConstants.Modal, Me)
 
           Cursor.Current = Cursors.Default
 
@@ -261,7 +261,7 @@ ErrorHandler:
           'フォントテキストボックスが２番目
           intWhichFont = 12
 
-          Call ShowForm(dlgFont, 1, Me)
+          Call ShowForm(dlgFont, FormShowConstants.Modal, Me)
 
           Cursor.Current = Cursors.Default
 
@@ -288,7 +288,7 @@ ErrorHandler:
           'フォントテキストボックスが３番目
           intWhichFont = 13
 
-          Call ShowForm(dlgFont, 1, Me)
+          Call ShowForm(dlgFont, FormShowConstants.Modal, Me)
 
           Cursor.Current = Cursors.Default
 

@@ -23,7 +23,7 @@ Partial Friend Class frmNefuda
 
         ' Any error below shows the message box and ends the procedure, so the controls after the
         ' failing line keep their old state.
-        On Error GoTo Err_Renamed
+        On Error GoTo ErrorHandler
 
         'ロゴに関連するコントロールの有効化
         If lblCLogo.Text = "" Then
@@ -47,7 +47,7 @@ Partial Friend Class frmNefuda
         End If
 
         Exit Sub
-Err_Renamed:
+ErrorHandler:
         MsgBox("エラーが発生しました(lblCLogo.Change)" & vbCrLf & "エラー番号: " & Str(Err.Number) & vbCrLf & "内容: " & Err.Description, MsgBoxStyle.Critical, "エラー情報")
         Err.Clear()
     End Sub
@@ -67,7 +67,7 @@ Err_Renamed:
 
         Dim ret As Short
 
-        On Error GoTo Err_Renamed
+        On Error GoTo ErrorHandler
 
         '途中でしたら、一度保存依頼
         If (strCDesignName <> "") And (blnDChanged = True) Then
@@ -217,7 +217,7 @@ Err_Renamed:
         Exit Sub
 ' The handler clears the error and ends without resuming. Every step after the failing one is
 ' skipped.
-Err_Renamed:
+ErrorHandler:
         MsgBox("エラーが発生しました(mnuCDefault)" & vbCrLf & "エラー番号: " & Str(Err.Number) & vbCrLf & "内容: " & Err.Description, MsgBoxStyle.Critical, "エラー情報")
         Err.Clear()
     End Sub
@@ -231,7 +231,7 @@ Err_Renamed:
 
         Dim ret As Short
 
-        On Error GoTo Err_Renamed
+        On Error GoTo ErrorHandler
 
         '途中でしたら、一度保存依頼
         If (strCDesignName <> "") And (blnDChanged = True) Then
@@ -359,7 +359,7 @@ Err_Renamed:
         ComboBox消費税.SelectedIndex = 1
 
         Exit Sub
-Err_Renamed:
+ErrorHandler:
         ' The message names mnuCDefault for both presets, so the text does not tell which one
         ' failed.
         MsgBox("エラーが発生しました(mnuCDefault)" & vbCrLf & "エラー番号: " & Str(Err.Number) & vbCrLf & "内容: " & Err.Description, MsgBoxStyle.Critical, "エラー情報")
@@ -371,7 +371,7 @@ Err_Renamed:
 
         Dim ret As Short
 
-        On Error GoTo Err_Renamed
+        On Error GoTo ErrorHandler
 
         '途中でしたら、一度保存依頼
         If (strCDesignName <> "") And (blnDChanged = True) Then
@@ -412,7 +412,7 @@ Err_Renamed:
         End If
 
         Exit Sub
-Err_Renamed:
+ErrorHandler:
         MsgBox("エラーが発生しました(mnuCOpen)" & vbCrLf & "エラー番号: " & Str(Err.Number) & vbCrLf & "内容: " & Err.Description, MsgBoxStyle.Critical, "エラー情報")
         Err.Clear()
     End Sub
@@ -435,7 +435,7 @@ Err_Renamed:
     'デザイン名を付けて保存
     Public Sub mnuCSaveAs_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuCSaveAs.Click
 
-        On Error GoTo Err_Renamed
+        On Error GoTo ErrorHandler
 
         '設定ファイルの保存
         With SaveFileDialog1
@@ -467,7 +467,7 @@ Err_Renamed:
         End If
 
         Exit Sub
-Err_Renamed:
+ErrorHandler:
         MsgBox("エラーが発生しました(mnuCSaveAs)" & vbCrLf & "エラー番号: " & Str(Err.Number) & vbCrLf & "内容: " & Err.Description, MsgBoxStyle.Critical, "エラー情報")
         Err.Clear()
     End Sub
@@ -475,7 +475,7 @@ Err_Renamed:
     '画像の比率を設定
     Private Sub SetComp()
 
-        On Error GoTo Err_Renamed
+        On Error GoTo ErrorHandler
 
         '入力が無効ならば値を返さない
         If NUDLogoWidth.Value = 0 Or NUDLogoHeight.Value = 0 Then
@@ -496,7 +496,7 @@ Err_Renamed:
         End If
 
         Exit Sub
-Err_Renamed:
+ErrorHandler:
         MsgBox("エラーが発生しました(CMain.SetComp)" & vbCrLf & "エラー番号: " & Str(Err.Number) & vbCrLf & "内容: " & Err.Description, MsgBoxStyle.Critical, "エラー情報")
         Err.Clear()
     End Sub

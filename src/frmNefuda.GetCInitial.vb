@@ -174,7 +174,7 @@ Partial Friend Class frmNefuda
 
         ' This reads the box just loaded from bytCBarCode, so the digit options follow the saved
         ' barcode setting. Only Checked (1) enables them; Indeterminate disables them as well.
-        If CheckJanCode.CheckState = 1 Then
+        If CheckJanCode.CheckState = CheckState.Checked Then
             OptionNum_0.Enabled = True
             OptionNum_1.Enabled = True
         Else

@@ -34,13 +34,13 @@ Partial Friend Class frmNefuda
         Dim strFilePath As String
         Dim intFileNum As Short
         Dim intCount As Integer
-        Dim intLogoAlign As String
+        Dim strLogoAlign As String
 
-        intLogoAlign = ""
+        strLogoAlign = ""
 
         System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
 
-        On Error GoTo ERR_Renamed
+        On Error GoTo ErrorHandler
 
         'CSS テーブル
         For intLoop1 = 0 To 4
@@ -78,11 +78,11 @@ Partial Friend Class frmNefuda
         ' An unmatched value leaves the logo cell's align attribute empty.
         Select Case strCLogoAlign
             Case "右"
-                intLogoAlign = "right"
+                strLogoAlign = "right"
             Case "中央"
-                intLogoAlign = "center"
+                strLogoAlign = "center"
             Case "左"
-                intLogoAlign = "left"
+                strLogoAlign = "left"
         End Select
 
         ' A fixed height clips text that does not fit. Otherwise the card grows with its content.
@@ -275,9 +275,9 @@ Partial Friend Class frmNefuda
                                                 ' but left empty, so the rows line up the same as
                                                 ' when a price is shown.
                                                 Case 1
-                                                    buffer(lngLoop1) = "<td class=""top""><div class=""card""><table width=""100%"" border=""0"" cellpadding=""0""><tr><td align=""" & intLogoAlign & """ colspan=""2"">" & strCLogoString & "</td></tr><tr><td class=""area1"" colspan=""2"">" & strCHinban(lngLoop3) & "</td></tr><tr><td class=""area2"" colspan=""2"">" & strCHinmei(lngLoop3) & "</td></tr><tr><td class=""area31"">" & strCYMark & strCPrice(lngLoop3) & strCEnMark & "</td><td class=""area33"">" & strCZeikomi & "</td></tr><tr><td colspan=""2""><div align=""center"">" & strCJanCode(lngLoop3) & "</div></td></tr><tr><td class=""area6"" colspan=""2"">" & strCJanNum(lngLoop3) & "</td></tr></table></div></td>"
+                                                    buffer(lngLoop1) = "<td class=""top""><div class=""card""><table width=""100%"" border=""0"" cellpadding=""0""><tr><td align=""" & strLogoAlign & """ colspan=""2"">" & strCLogoString & "</td></tr><tr><td class=""area1"" colspan=""2"">" & strCHinban(lngLoop3) & "</td></tr><tr><td class=""area2"" colspan=""2"">" & strCHinmei(lngLoop3) & "</td></tr><tr><td class=""area31"">" & strCYMark & strCPrice(lngLoop3) & strCEnMark & "</td><td class=""area33"">" & strCZeikomi & "</td></tr><tr><td colspan=""2""><div align=""center"">" & strCJanCode(lngLoop3) & "</div></td></tr><tr><td class=""area6"" colspan=""2"">" & strCJanNum(lngLoop3) & "</td></tr></table></div></td>"
                                                 Case 0
-                                                    buffer(lngLoop1) = "<td class=""top""><div class=""card""><table width=""100%"" border=""0"" cellpadding=""0""><tr><td align=""" & intLogoAlign & """ colspan=""2"">" & strCLogoString & "</td></tr><tr><td class=""area1"" colspan=""2"">" & strCHinban(lngLoop3) & "</td></tr><tr><td class=""area2"" colspan=""2"">" & strCHinmei(lngLoop3) & "</td></tr><tr><td class=""area31""></td><td class=""area33""></td></tr><tr><td colspan=""2""><div align=""center"">" & strCJanCode(lngLoop3) & "</div></td></tr><tr><td class=""area6"" colspan=""2"">" & strCJanNum(lngLoop3) & "</td></tr></table></div></td>"
+                                                    buffer(lngLoop1) = "<td class=""top""><div class=""card""><table width=""100%"" border=""0"" cellpadding=""0""><tr><td align=""" & strLogoAlign & """ colspan=""2"">" & strCLogoString & "</td></tr><tr><td class=""area1"" colspan=""2"">" & strCHinban(lngLoop3) & "</td></tr><tr><td class=""area2"" colspan=""2"">" & strCHinmei(lngLoop3) & "</td></tr><tr><td class=""area31""></td><td class=""area33""></td></tr><tr><td colspan=""2""><div align=""center"">" & strCJanCode(lngLoop3) & "</div></td></tr><tr><td class=""area6"" colspan=""2"">" & strCJanNum(lngLoop3) & "</td></tr></table></div></td>"
                                             End Select
                                         Else
                                             buffer(lngLoop1) = "<td class=""top""><div class=""card""></div></td>"
@@ -290,9 +290,9 @@ Partial Friend Class frmNefuda
                                                     ' column. Its rowspan must equal the number of text
                                                     ' rows below the logo (code, name and price here),
                                                     ' and the logo colspan covers every column.
-                                                    buffer(lngLoop1) = "<td class=""top""><div class=""card""><table width=""100%"" border=""0"" cellpadding=""0""><tr><td align=""" & intLogoAlign & """ colspan=""3"">" & strCLogoString & "</td></tr><tr><td class=""area1"" colspan=""2"">" & strCHinban(lngLoop3) & "</td><td rowspan=""3""><table border=""0"" cellspacing=""0"" width=""100%""><tr><td><div align=""center"">" & strCJanCode(lngLoop3) & "</div></td></tr><tr><td class=""area6"">" & strCJanNum(lngLoop3) & "</td></tr></table></td></tr><tr><td class=""area2"" colspan=""2"">" & strCHinmei(lngLoop3) & "</td></tr><tr><td class=""area31"">" & strCYMark & strCPrice(lngLoop3) & strCEnMark & "</td><td class=""area33"">" & strCZeikomi & "</td></tr></table></div></td>"
+                                                    buffer(lngLoop1) = "<td class=""top""><div class=""card""><table width=""100%"" border=""0"" cellpadding=""0""><tr><td align=""" & strLogoAlign & """ colspan=""3"">" & strCLogoString & "</td></tr><tr><td class=""area1"" colspan=""2"">" & strCHinban(lngLoop3) & "</td><td rowspan=""3""><table border=""0"" cellspacing=""0"" width=""100%""><tr><td><div align=""center"">" & strCJanCode(lngLoop3) & "</div></td></tr><tr><td class=""area6"">" & strCJanNum(lngLoop3) & "</td></tr></table></td></tr><tr><td class=""area2"" colspan=""2"">" & strCHinmei(lngLoop3) & "</td></tr><tr><td class=""area31"">" & strCYMark & strCPrice(lngLoop3) & strCEnMark & "</td><td class=""area33"">" & strCZeikomi & "</td></tr></table></div></td>"
                                                 Case 0
-                                                    buffer(lngLoop1) = "<td class=""top""><div class=""card""><table width=""100%"" border=""0"" cellpadding=""0""><tr><td align=""" & intLogoAlign & """ colspan=""3"">" & strCLogoString & "</td></tr><tr><td class=""area1"" colspan=""2"">" & strCHinban(lngLoop3) & "</td><td rowspan=""3""><table border=""0"" cellspacing=""0"" width=""100%""><tr><td><div align=""center"">" & strCJanCode(lngLoop3) & "</div></td></tr><tr><td class=""area6"">" & strCJanNum(lngLoop3) & "</td></tr></table></td></tr><tr><td class=""area2"" colspan=""2"">" & strCHinmei(lngLoop3) & "</td></tr><tr><td class=""area31""></td><td class=""area33""></td></tr></table></div></td>"
+                                                    buffer(lngLoop1) = "<td class=""top""><div class=""card""><table width=""100%"" border=""0"" cellpadding=""0""><tr><td align=""" & strLogoAlign & """ colspan=""3"">" & strCLogoString & "</td></tr><tr><td class=""area1"" colspan=""2"">" & strCHinban(lngLoop3) & "</td><td rowspan=""3""><table border=""0"" cellspacing=""0"" width=""100%""><tr><td><div align=""center"">" & strCJanCode(lngLoop3) & "</div></td></tr><tr><td class=""area6"">" & strCJanNum(lngLoop3) & "</td></tr></table></td></tr><tr><td class=""area2"" colspan=""2"">" & strCHinmei(lngLoop3) & "</td></tr><tr><td class=""area31""></td><td class=""area33""></td></tr></table></div></td>"
                                             End Select
                                         Else
                                             buffer(lngLoop1) = "<td class=""top""><div class=""card""></div></td>"
@@ -304,9 +304,9 @@ Partial Friend Class frmNefuda
                                         If IsNumeric(strCPrice(lngLoop3)) = True Then
                                             Select Case bytCPrice
                                                 Case 1
-                                                    buffer(lngLoop1) = "<td class=""top""><div class=""card""><table width=""100%"" border=""0"" cellpadding=""0""><tr><td align=""" & intLogoAlign & """>" & strCLogoString & "</td></tr><tr><td class=""area1"">" & strCHinban(lngLoop3) & "</td></tr><tr><td class=""area2"">" & strCHinmei(lngLoop3) & "</td></tr><tr><td class=""area31"">" & strCYMark & strCPrice(lngLoop3) & strCEnMark & "</td></tr><tr><td class=""area33"">" & strCZeikomi & "</td></tr><tr><td><div align=""center"">" & strCJanCode(lngLoop3) & "</div></td></tr><tr><td class=""area6"">" & strCJanNum(lngLoop3) & "</td></tr></table></div></td>"
+                                                    buffer(lngLoop1) = "<td class=""top""><div class=""card""><table width=""100%"" border=""0"" cellpadding=""0""><tr><td align=""" & strLogoAlign & """>" & strCLogoString & "</td></tr><tr><td class=""area1"">" & strCHinban(lngLoop3) & "</td></tr><tr><td class=""area2"">" & strCHinmei(lngLoop3) & "</td></tr><tr><td class=""area31"">" & strCYMark & strCPrice(lngLoop3) & strCEnMark & "</td></tr><tr><td class=""area33"">" & strCZeikomi & "</td></tr><tr><td><div align=""center"">" & strCJanCode(lngLoop3) & "</div></td></tr><tr><td class=""area6"">" & strCJanNum(lngLoop3) & "</td></tr></table></div></td>"
                                                 Case 0
-                                                    buffer(lngLoop1) = "<td class=""top""><div class=""card""><table width=""100%"" border=""0"" cellpadding=""0""><tr><td align=""" & intLogoAlign & """>" & strCLogoString & "</td></tr><tr><td class=""area1"">" & strCHinban(lngLoop3) & "</td></tr><tr><td class=""area2"">" & strCHinmei(lngLoop3) & "</td></tr><tr><td class=""area31""></td></tr><tr><td class=""area33""></td></tr><tr><td><div align=""center"">" & strCJanCode(lngLoop3) & "</div></td></tr><tr><td class=""area6"">" & strCJanNum(lngLoop3) & "</td></tr></table></div></td>"
+                                                    buffer(lngLoop1) = "<td class=""top""><div class=""card""><table width=""100%"" border=""0"" cellpadding=""0""><tr><td align=""" & strLogoAlign & """>" & strCLogoString & "</td></tr><tr><td class=""area1"">" & strCHinban(lngLoop3) & "</td></tr><tr><td class=""area2"">" & strCHinmei(lngLoop3) & "</td></tr><tr><td class=""area31""></td></tr><tr><td class=""area33""></td></tr><tr><td><div align=""center"">" & strCJanCode(lngLoop3) & "</div></td></tr><tr><td class=""area6"">" & strCJanNum(lngLoop3) & "</td></tr></table></div></td>"
                                             End Select
                                         Else
                                             buffer(lngLoop1) = "<td class=""top""><div class=""card""></div></td>"
@@ -317,9 +317,9 @@ Partial Friend Class frmNefuda
                                                 Case 1
                                                     ' rowspan 4 covers the code, name, price and tax
                                                     ' note rows.
-                                                    buffer(lngLoop1) = "<td class=""top""><div class=""card""><table width=""100%"" border=""0"" cellpadding=""0""><tr><td align=""" & intLogoAlign & """ colspan=""2"">" & strCLogoString & "</td></tr><tr><td class=""area1"">" & strCHinban(lngLoop3) & "</td><td rowspan=""4""><table border=""0"" cellspacing=""0"" width=""100%""><tr><td><div align=""center"">" & strCJanCode(lngLoop3) & "</div></td></tr><tr><td class=""area6"">" & strCJanNum(lngLoop3) & "</td></tr></table></td></tr><tr><td class=""area2"">" & strCHinmei(lngLoop3) & "</td></tr><tr><td class=""area31"">" & strCYMark & strCPrice(lngLoop3) & strCEnMark & "</td></tr><tr><td class=""area33"">" & strCZeikomi & "</td></tr></table></div></td>"
+                                                    buffer(lngLoop1) = "<td class=""top""><div class=""card""><table width=""100%"" border=""0"" cellpadding=""0""><tr><td align=""" & strLogoAlign & """ colspan=""2"">" & strCLogoString & "</td></tr><tr><td class=""area1"">" & strCHinban(lngLoop3) & "</td><td rowspan=""4""><table border=""0"" cellspacing=""0"" width=""100%""><tr><td><div align=""center"">" & strCJanCode(lngLoop3) & "</div></td></tr><tr><td class=""area6"">" & strCJanNum(lngLoop3) & "</td></tr></table></td></tr><tr><td class=""area2"">" & strCHinmei(lngLoop3) & "</td></tr><tr><td class=""area31"">" & strCYMark & strCPrice(lngLoop3) & strCEnMark & "</td></tr><tr><td class=""area33"">" & strCZeikomi & "</td></tr></table></div></td>"
                                                 Case 0
-                                                    buffer(lngLoop1) = "<td class=""top""><div class=""card""><table width=""100%"" border=""0"" cellpadding=""0""><tr><td align=""" & intLogoAlign & """ colspan=""2"">" & strCLogoString & "</td></tr><tr><td class=""area1"">" & strCHinban(lngLoop3) & "</td><td rowspan=""4""><table border=""0"" cellspacing=""0"" width=""100%""><tr><td><div align=""center"">" & strCJanCode(lngLoop3) & "</div></td></tr><tr><td class=""area6"">" & strCJanNum(lngLoop3) & "</td></tr></table></td></tr><tr><td class=""area2"">" & strCHinmei(lngLoop3) & "</td></tr><tr><td class=""area31""></td></tr><tr><td class=""area33""></td></tr></table></div></td>"
+                                                    buffer(lngLoop1) = "<td class=""top""><div class=""card""><table width=""100%"" border=""0"" cellpadding=""0""><tr><td align=""" & strLogoAlign & """ colspan=""2"">" & strCLogoString & "</td></tr><tr><td class=""area1"">" & strCHinban(lngLoop3) & "</td><td rowspan=""4""><table border=""0"" cellspacing=""0"" width=""100%""><tr><td><div align=""center"">" & strCJanCode(lngLoop3) & "</div></td></tr><tr><td class=""area6"">" & strCJanNum(lngLoop3) & "</td></tr></table></td></tr><tr><td class=""area2"">" & strCHinmei(lngLoop3) & "</td></tr><tr><td class=""area31""></td></tr><tr><td class=""area33""></td></tr></table></div></td>"
                                             End Select
                                         Else
                                             buffer(lngLoop1) = "<td class=""top""><div class=""card""></div></td>"
@@ -334,7 +334,7 @@ Partial Friend Class frmNefuda
                                 Case 0
                                     If bytCStyle = 0 Then
                                         If IsNumeric(strCPrice(lngLoop3)) = True Then
-                                            buffer(lngLoop1) = "<td class=""top""><div class=""card""><table width=""100%"" border=""0"" cellpadding=""0""><tr><td align=""" & intLogoAlign & """ colspan=""2"">" & strCLogoString & "</td></tr><tr><td class=""area1"" colspan=""2"">" & strCHinban(lngLoop3) & "</td></tr><tr><td class=""area2"" colspan=""2"">" & strCHinmei(lngLoop3) & "</td></tr><tr><td class=""area31"">" & strCYMark & strCPrice(lngLoop3) & strCEnMark & "</td><td class=""area33"">" & strCZeikomi & "</td></tr><tr><td class=""area4"" colspan=""2"">(本体価格:" & strCHontai(lngLoop3) & "円)</td></tr><tr><td colspan=""2""><div align=""center"">" & strCJanCode(lngLoop3) & "</div></td></tr><tr><td class=""area6"" colspan=""2"">" & strCJanNum(lngLoop3) & "</td></tr></table></div></td>"
+                                            buffer(lngLoop1) = "<td class=""top""><div class=""card""><table width=""100%"" border=""0"" cellpadding=""0""><tr><td align=""" & strLogoAlign & """ colspan=""2"">" & strCLogoString & "</td></tr><tr><td class=""area1"" colspan=""2"">" & strCHinban(lngLoop3) & "</td></tr><tr><td class=""area2"" colspan=""2"">" & strCHinmei(lngLoop3) & "</td></tr><tr><td class=""area31"">" & strCYMark & strCPrice(lngLoop3) & strCEnMark & "</td><td class=""area33"">" & strCZeikomi & "</td></tr><tr><td class=""area4"" colspan=""2"">(本体価格:" & strCHontai(lngLoop3) & "円)</td></tr><tr><td colspan=""2""><div align=""center"">" & strCJanCode(lngLoop3) & "</div></td></tr><tr><td class=""area6"" colspan=""2"">" & strCJanNum(lngLoop3) & "</td></tr></table></div></td>"
                                         Else
                                             buffer(lngLoop1) = "<td class=""top""><div class=""card""></div></td>"
                                         End If
@@ -342,7 +342,7 @@ Partial Friend Class frmNefuda
                                         If IsNumeric(strCPrice(lngLoop3)) = True Then
                                             ' rowspan 4 covers the code, name, price and pre-tax
                                             ' rows.
-                                            buffer(lngLoop1) = "<td class=""top""><div class=""card""><table width=""100%"" border=""0"" cellpadding=""0""><tr><td align=""" & intLogoAlign & """ colspan=""3"">" & strCLogoString & "</td></tr><tr><td class=""area1"" colspan=""2"">" & strCHinban(lngLoop3) & "</td><td rowspan=""4""><table border=""0"" cellspacing=""0"" width=""100%""><tr><td><div align=""center"">" & strCJanCode(lngLoop3) & "</div></td></tr><tr><td class=""area6"">" & strCJanNum(lngLoop3) & "</td></tr></table></td></tr><tr><td class=""area2"" colspan=""2"">" & strCHinmei(lngLoop3) & "</td></tr><tr><td class=""area31"">" & strCYMark & strCPrice(lngLoop3) & strCEnMark & "</td><td class=""area33"">" & strCZeikomi & "</td></tr><tr><td class=""area4"" colspan=""2"">(本体価格:" & strCHontai(lngLoop3) & "円)</td></tr></table></div></td>"
+                                            buffer(lngLoop1) = "<td class=""top""><div class=""card""><table width=""100%"" border=""0"" cellpadding=""0""><tr><td align=""" & strLogoAlign & """ colspan=""3"">" & strCLogoString & "</td></tr><tr><td class=""area1"" colspan=""2"">" & strCHinban(lngLoop3) & "</td><td rowspan=""4""><table border=""0"" cellspacing=""0"" width=""100%""><tr><td><div align=""center"">" & strCJanCode(lngLoop3) & "</div></td></tr><tr><td class=""area6"">" & strCJanNum(lngLoop3) & "</td></tr></table></td></tr><tr><td class=""area2"" colspan=""2"">" & strCHinmei(lngLoop3) & "</td></tr><tr><td class=""area31"">" & strCYMark & strCPrice(lngLoop3) & strCEnMark & "</td><td class=""area33"">" & strCZeikomi & "</td></tr><tr><td class=""area4"" colspan=""2"">(本体価格:" & strCHontai(lngLoop3) & "円)</td></tr></table></div></td>"
                                         Else
                                             buffer(lngLoop1) = "<td class=""top""><div class=""card""></div></td>"
                                         End If
@@ -350,7 +350,7 @@ Partial Friend Class frmNefuda
                                 Case 1
                                     If bytCStyle = 0 Then
                                         If IsNumeric(strCPrice(lngLoop3)) = True Then
-                                            buffer(lngLoop1) = "<td class=""top""><div class=""card""><table width=""100%"" border=""0"" cellpadding=""0""><tr><td align=""" & intLogoAlign & """>" & strCLogoString & "</td></tr><tr><td class=""area1"">" & strCHinban(lngLoop3) & "</td></tr><tr><td class=""area2"">" & strCHinmei(lngLoop3) & "</td></tr><tr><td class=""area31"">" & strCYMark & strCPrice(lngLoop3) & strCEnMark & "</td></tr><tr><td class=""area33"">" & strCZeikomi & "</td></tr><tr><td class=""area4"">(本体価格:" & strCHontai(lngLoop3) & "円)</td></tr><tr><td><div align=""center"">" & strCJanCode(lngLoop3) & "</div></td></tr><tr><td class=""area6"">" & strCJanNum(lngLoop3) & "</td></tr></table></div></td>"
+                                            buffer(lngLoop1) = "<td class=""top""><div class=""card""><table width=""100%"" border=""0"" cellpadding=""0""><tr><td align=""" & strLogoAlign & """>" & strCLogoString & "</td></tr><tr><td class=""area1"">" & strCHinban(lngLoop3) & "</td></tr><tr><td class=""area2"">" & strCHinmei(lngLoop3) & "</td></tr><tr><td class=""area31"">" & strCYMark & strCPrice(lngLoop3) & strCEnMark & "</td></tr><tr><td class=""area33"">" & strCZeikomi & "</td></tr><tr><td class=""area4"">(本体価格:" & strCHontai(lngLoop3) & "円)</td></tr><tr><td><div align=""center"">" & strCJanCode(lngLoop3) & "</div></td></tr><tr><td class=""area6"">" & strCJanNum(lngLoop3) & "</td></tr></table></div></td>"
                                         Else
                                             buffer(lngLoop1) = "<td class=""top""><div class=""card""></div></td>"
                                         End If
@@ -358,7 +358,7 @@ Partial Friend Class frmNefuda
                                         If IsNumeric(strCPrice(lngLoop3)) = True Then
                                             ' rowspan 5 covers the code, name, price, tax note and
                                             ' pre-tax rows.
-                                            buffer(lngLoop1) = "<td class=""top""><div class=""card""><table width=""100%"" border=""0"" cellpadding=""0""><tr><td align=""" & intLogoAlign & """ colspan=""2"">" & strCLogoString & "</td></tr><tr><td class=""area1"">" & strCHinban(lngLoop3) & "</td><td rowspan=""5""><table border=""0"" cellspacing=""0"" width=""100%""><tr><td><div align=""center"">" & strCJanCode(lngLoop3) & "</div></td></tr><tr><td class=""area6"">" & strCJanNum(lngLoop3) & "</td></tr></table></td></tr><tr><td class=""area2"">" & strCHinmei(lngLoop3) & "</td></tr><tr><td class=""area31"">" & strCYMark & strCPrice(lngLoop3) & strCEnMark & "</td></tr><tr><td class=""area33"">" & strCZeikomi & "</td></tr><tr><td class=""area4"">(本体価格:" & strCHontai(lngLoop3) & "円)</td></tr></table></div></td>"
+                                            buffer(lngLoop1) = "<td class=""top""><div class=""card""><table width=""100%"" border=""0"" cellpadding=""0""><tr><td align=""" & strLogoAlign & """ colspan=""2"">" & strCLogoString & "</td></tr><tr><td class=""area1"">" & strCHinban(lngLoop3) & "</td><td rowspan=""5""><table border=""0"" cellspacing=""0"" width=""100%""><tr><td><div align=""center"">" & strCJanCode(lngLoop3) & "</div></td></tr><tr><td class=""area6"">" & strCJanNum(lngLoop3) & "</td></tr></table></td></tr><tr><td class=""area2"">" & strCHinmei(lngLoop3) & "</td></tr><tr><td class=""area31"">" & strCYMark & strCPrice(lngLoop3) & strCEnMark & "</td></tr><tr><td class=""area33"">" & strCZeikomi & "</td></tr><tr><td class=""area4"">(本体価格:" & strCHontai(lngLoop3) & "円)</td></tr></table></div></td>"
                                         Else
                                             buffer(lngLoop1) = "<td class=""top""><div class=""card""></div></td>"
                                         End If
@@ -406,14 +406,14 @@ Partial Friend Class frmNefuda
         System.Windows.Forms.Cursor.Current = Cursors.Default
 
         Exit Sub
-ERR_Renamed:
+ErrorHandler:
         ' The create button is re-enabled only when there is data to build from.
         If blnExistData = True Then
             Me.cmd作成.Enabled = True
         End If
 
         System.Windows.Forms.Cursor.Current = Cursors.Default
-        MsgBox("エラーが発生しました(MakeCHtml)" & Chr(13) & Chr(10) & "エラー番号: " & Str(Err.Number) & Chr(13) & Chr(10) & "内容: " & Err.Description, MsgBoxStyle.Critical, "エラー情報")
+        MsgBox("エラーが発生しました(MakeCHtml)" & vbCrLf & "エラー番号: " & Str(Err.Number) & vbCrLf & "内容: " & Err.Description, MsgBoxStyle.Critical, "エラー情報")
         Err.Clear()
     End Sub
 

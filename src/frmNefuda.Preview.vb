@@ -13,17 +13,17 @@ Partial Friend Class frmNefuda
     Private Sub MakeCPrevHtml()
         Dim i As Integer                            'counter variant
         Dim ind As Integer                          'row index of strCard()
-        Dim flh As Short                            'file handle
+        Dim intFileNum As Short                     'file handle
 
         ' Slots 1 to 37 are used: 35 head lines, one body line and the closing line. Slot 0 stays
         ' empty. More lines than 45 raise an error and land in ErrorProcess.
         Dim strCard(45) As String                   'html file buffer
 
         '-----変数の初期化-----
-        Dim strDefaultSize() As String
+        Dim strFontStyle() As String
         Dim strFontName() As String
         Dim strDefaultAlign() As String
-        ReDim strDefaultSize(4)
+        ReDim strFontStyle(4)
         ReDim strFontName(4)
         ReDim strDefaultAlign(4)
         Dim strLogoAlign As String = ""
@@ -187,13 +187,13 @@ Partial Friend Class frmNefuda
         For i = 0 To 4
             Select Case strCFontStyle(i)
                 Case "太字"
-                    strDefaultSize(i) = "normal normal bold "
+                    strFontStyle(i) = "normal normal bold "
                 Case "斜体"
-                    strDefaultSize(i) = "italic normal normal "
+                    strFontStyle(i) = "italic normal normal "
                 Case "両方"
-                    strDefaultSize(i) = "italic normal bold "
+                    strFontStyle(i) = "italic normal bold "
                 Case "通常"
-                    strDefaultSize(i) = "normal normal normal "
+                    strFontStyle(i) = "normal normal normal "
             End Select
         Next
 
@@ -245,7 +245,7 @@ Partial Friend Class frmNefuda
         strPadding = "padding:" & strCPadding(0) & "mm " & strCPadding(3) & "mm " & strCPadding(1) & "mm " & strCPadding(2) & "mm;" 'style
 
         '-----ここから書き込み-----
-        flh = FreeFile() '一番若いファイル番号を作成
+        intFileNum = FreeFile() '一番若いファイル番号を作成
         ind = 1: strCard(ind) = "<!DOCTYPE HTML PUBLIC " & Chr(34) & "-//W3C//DTD HTML 4.01 Transitional//EN" & Chr(34) & ">"
         ind = ind + 1: strCard(ind) = "<html>"
         ind = ind + 1: strCard(ind) = "<head>"
@@ -261,15 +261,15 @@ Partial Friend Class frmNefuda
         ' the line that ends the head.
         ind = ind + 1: strCard(ind) = "<style type=" & Chr(34) & "text/css" & Chr(34) & "><!--" 'css
         ind = ind + 1: strCard(ind) = "table.inside {width:100%;}"
-        ind = ind + 1: strCard(ind) = "td.area1 {font:" & strDefaultSize(0) & strCFontSize(0) & " " & strFontName(0) & ";"
+        ind = ind + 1: strCard(ind) = "td.area1 {font:" & strFontStyle(0) & strCFontSize(0) & " " & strFontName(0) & ";"
         ind = ind + 1: strCard(ind) = "        color:" & strCFontColor(0) & ";"
         ind = ind + 1: strCard(ind) = "        text-align:" & strDefaultAlign(0) & ";"
         ind = ind + 1: strCard(ind) = "        background-color:#ffffff;}"
-        ind = ind + 1: strCard(ind) = "td.area2 {font:" & strDefaultSize(1) & strCFontSize(1) & " " & strFontName(1) & ";"
+        ind = ind + 1: strCard(ind) = "td.area2 {font:" & strFontStyle(1) & strCFontSize(1) & " " & strFontName(1) & ";"
         ind = ind + 1: strCard(ind) = "        color:" & strCFontColor(1) & ";"
         ind = ind + 1: strCard(ind) = "        text-align:" & strDefaultAlign(1) & ";"
         ind = ind + 1: strCard(ind) = "        background-color:#ffffff;}"
-        ind = ind + 1: strCard(ind) = "td.area31 {font:" & strDefaultSize(2) & strCFontSize(2) & " " & strFontName(2) & ";"
+        ind = ind + 1: strCard(ind) = "td.area31 {font:" & strFontStyle(2) & strCFontSize(2) & " " & strFontName(2) & ";"
         ind = ind + 1: strCard(ind) = "        color:" & strCFontColor(2) & ";"
         ind = ind + 1: strCard(ind) = "        text-align:" & strDefaultAlign(2) & ";"
         ind = ind + 1: strCard(ind) = "        background-color:#ffffff;}"
@@ -340,14 +340,14 @@ Partial Friend Class frmNefuda
         ' OpenMode.Output replaces any earlier preview file. The name is stored first so
         ' ShowPreview can find it.
         strSampleFileName = strAppDataPath & "\cprev.html"
-        Call FileOpen(flh, strSampleFileName, OpenMode.Output)
+        Call FileOpen(intFileNum, strSampleFileName, OpenMode.Output)
 
         For i = 1 To ind
-            PrintLine(flh, strCard(i))
+            PrintLine(intFileNum, strCard(i))
             ' This lets pending window messages run between written lines.
             Application.DoEvents()
         Next i
-        Call FileClose(flh)
+        Call FileClose(intFileNum)
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
         Exit Sub
 

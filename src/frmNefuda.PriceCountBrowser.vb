@@ -81,7 +81,7 @@ LocalError:
             ' intWhichFont is set before dlgFont is shown. The form is shown modally, so the lines
             ' after it run only once the dialog closes.
             intWhichFont = 14
-            VB6.ShowForm(dlgFont, 1, Me)
+            VB6.ShowForm(dlgFont, VB6.FormShowConstants.Modal, Me)
             Cursor.Current = Cursors.Default
             If strCDesignName <> "" Then
                 blnDChanged = True
@@ -234,11 +234,11 @@ LocalError:
     End Sub
 
     Private Sub CountCards()
-        Dim i As Integer
+        Dim lngTotal As Integer
         ' The ten spinner values are added and stored in an Integer. For example, counts of 2, 3
         ' and eight zeros show "合計枚数 : 5".
-        i = NUDCCount_0.Value + NUDCCount_1.Value + NUDCCount_2.Value + NUDCCount_3.Value + NUDCCount_4.Value + NUDCCount_5.Value + NUDCCount_6.Value + NUDCCount_7.Value + NUDCCount_8.Value + NUDCCount_9.Value
-        StatusLabelCounter.Text = "合計枚数 : " & i
+        lngTotal = NUDCCount_0.Value + NUDCCount_1.Value + NUDCCount_2.Value + NUDCCount_3.Value + NUDCCount_4.Value + NUDCCount_5.Value + NUDCCount_6.Value + NUDCCount_7.Value + NUDCCount_8.Value + NUDCCount_9.Value
+        StatusLabelCounter.Text = "合計枚数 : " & lngTotal
     End Sub
 
     ''' <summary>

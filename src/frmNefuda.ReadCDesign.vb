@@ -48,9 +48,9 @@ Partial Friend Class frmNefuda
             '品番
             .lblCFontName_0.Text = GetIniFile(strCDesignName, "CFontName", 0)
             tmp = GetIniFile(strCDesignName, "CFontSize", 0)
-            ' Compare mode 1 makes the "mm" test case-insensitive. Sizes without a unit get "pt",
+            ' CompareMethod.Text makes the "mm" test case-insensitive. Sizes without a unit get "pt",
             ' so "9" shows as "9pt" while "3.5mm" and "3.5MM" stay as they are.
-            If InStr(1, tmp, "mm", 1) = 0 Then
+            If InStr(1, tmp, "mm", CompareMethod.Text) = 0 Then
                 .lblCFontSize_0.Text = tmp & "pt"
             Else
                 .lblCFontSize_0.Text = tmp
@@ -62,7 +62,7 @@ Partial Friend Class frmNefuda
             '名称
             .lblCFontName_1.Text = GetIniFile(strCDesignName, "CFontName", 1)
             tmp = GetIniFile(strCDesignName, "CFontSize", 1)
-            If InStr(1, tmp, "mm", 1) = 0 Then
+            If InStr(1, tmp, "mm", CompareMethod.Text) = 0 Then
                 .lblCFontSize_1.Text = tmp & "pt"
             Else
                 .lblCFontSize_1.Text = tmp
@@ -73,7 +73,7 @@ Partial Friend Class frmNefuda
 
             .lblCFontName_2.Text = GetIniFile(strCDesignName, "CFontName", 2)
             tmp = GetIniFile(strCDesignName, "CFontSize", 2)
-            If InStr(1, tmp, "mm", 1) = 0 Then
+            If InStr(1, tmp, "mm", CompareMethod.Text) = 0 Then
                 .lblCFontSize_2.Text = tmp & "pt"
             Else
                 .lblCFontSize_2.Text = tmp
@@ -93,7 +93,7 @@ Partial Friend Class frmNefuda
             End If
             tmp = GetIniFile(strCDesignName, "CFontSize", "3")
             If tmp <> "" Then
-                If InStr(1, tmp, "mm", 1) = 0 Then
+                If InStr(1, tmp, "mm", CompareMethod.Text) = 0 Then
                     .lblCFontSize_3.Text = tmp & "pt"
                 Else
                     .lblCFontSize_3.Text = tmp
@@ -137,7 +137,7 @@ Partial Friend Class frmNefuda
             End If
             tmp = GetIniFile(strCDesignName, "CFontSize", "4")
             If tmp <> "" Then
-                If InStr(1, tmp, "mm", 1) = 0 Then
+                If InStr(1, tmp, "mm", CompareMethod.Text) = 0 Then
                     .lblCFontSize_4.Text = tmp & "pt"
                 Else
                     .lblCFontSize_4.Text = tmp
@@ -178,11 +178,11 @@ Partial Friend Class frmNefuda
             End Select
             .CheckJanCode.CheckState = GetIniFile(strCDesignName, "CMake", "JC")
 
-            Dim ttmp As Object
-            ttmp = GetIniFile(strCDesignName, "CMake", "JN")
+            Dim objJanNum As Object
+            objJanNum = GetIniFile(strCDesignName, "CMake", "JN")
             ' The value is compared as an Object, so "0" selects OptionNum_0 and any other number
             ' selects OptionNum_1.
-            Select Case ttmp
+            Select Case objJanNum
                 Case 0
                     OptionNum_0.Checked = True
                 Case Else

@@ -15,7 +15,7 @@ Partial Friend Class frmNefuda
         '名札で設定した値を関数へ渡す
         bytCZeiKakaku = ComboBox消費税.SelectedIndex 'カスタムシートへ渡す
         'フォントデータ
-        On Error GoTo Err_Renamed
+        On Error GoTo ErrorHandler
         strCFontName(0) = lblCFontName_0.Text
         strCFontSize(0) = lblCFontSize_0.Text
         strCFontStyle(0) = lblCFontStyle_0.Text
@@ -123,7 +123,7 @@ Partial Friend Class frmNefuda
         ' handler.
         intCJanImageHeight = cmbJanImageHeight.Text
         Exit Sub
-Err_Renamed: 
+ErrorHandler: 
         ' The create button is turned back on only when data exists, so the user can retry after
         ' the error.
         If blnExistData = True Then cmd作成.Enabled = True

@@ -160,7 +160,7 @@ Partial Friend Class frmNefuda
                     System.Windows.Forms.Application.DoEvents() '処理を一旦、他に移す
                 Next
         End Select
-        'キャプション設定
+        '価格設定
         Select Case bytCZeiKakaku
             Case 1
                 ' Same walk as the code pass, so each price lines up with its code at the same

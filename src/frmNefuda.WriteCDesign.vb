@@ -148,7 +148,7 @@ Err0:
     ''' start.
     ''' </summary>
     Private Sub ShowExplorer()
-        Dim OK As Integer
+        Dim lngProcessId As Integer
 
         Try
 
@@ -170,7 +170,7 @@ Err0:
                         Try
                             ' Both paths are wrapped in quotes so that spaces in them survive, for
                             ' example "C:\Tools\b.exe" "C:\Data\ctemp.html".
-                            OK = Shell("""" & strBrowserPath & """ """ & IO.Path.Combine(strAppDataPath, "ctemp.html") & """", AppWinStyle.NormalFocus)
+                            lngProcessId = Shell("""" & strBrowserPath & """ """ & IO.Path.Combine(strAppDataPath, "ctemp.html") & """", AppWinStyle.NormalFocus)
                         Catch ex As Exception
                             MessageBox.Show("指定されたブラウザがが見つかりませんでした.", "表示", MessageBoxButtons.OK, MessageBoxIcon.Error)
                             ShowOrgBrowser()
