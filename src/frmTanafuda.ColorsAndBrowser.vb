@@ -43,7 +43,7 @@ Partial Friend Class frmTanafuda
             mnuDsgnSave.Enabled = True
         End If
     End Sub
-    '罫線色を設定
+    '枠飾り色を設定
     '値が変わったかをチェックして保存メニューの有効/無効を設定する
     Private Sub cmdBorderColor_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdBorderColor.Click
         ' The value 3 selects the border colour for dlgPalete. It is set before the modal dialog
@@ -66,10 +66,10 @@ Partial Friend Class frmTanafuda
             mnuDsgnSave.Enabled = True
         End If
     End Sub
-    '説明見出し色を設定
+    '罫線色を設定
     '値が変わったかをチェックして保存メニューの有効/無効を設定する
     Private Sub cmdColorLine_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdColorLine.Click
-        ' The value 2 selects the description heading colour for dlgPalete.
+        ' The value 2 selects the line colour for dlgPalete.
         intWhichColor = 2
         dlgPalete.ShowDialog()
         If strDesignName <> "" Then

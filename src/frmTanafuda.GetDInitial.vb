@@ -30,7 +30,7 @@ Partial Friend Class frmTanafuda
     ''' </summary>
     Private Sub GetDInitial()
         Try
-            Dim X, Y As Short
+            Dim shtCellCount, i As Short
 
             ' The font arrays share one index order: 0 Header, 1 Hinban, 2 Hinmei, 3 Kingaku, 4
             ' Tax, 5 Alt and 6 YMark. Alignment and colour stop at index 5, so YMark has no
@@ -293,12 +293,12 @@ Partial Friend Class frmTanafuda
             ' columns gives the items "1" to "12". This relies on cmbCountH and cmbCountW being
             ' set earlier. An empty or non-numeric count throws here, and a product above 32767
             ' overflows Short.
-            X = CShort(cmbCountH.Text) * CShort(cmbCountW.Text)
+            shtCellCount = CShort(cmbCountH.Text) * CShort(cmbCountW.Text)
             ' Setting the counts above has already filled the list through SetStartPos, so it is
             ' cleared before it is filled again.
             cmbStartPos.Items.Clear()
-            For Y = 1 To X
-                cmbStartPos.Items.Add(CStr(Y))
+            For i = 1 To shtCellCount
+                cmbStartPos.Items.Add(CStr(i))
             Next
 
             ' The start position is never restored from settings and always begins at the first

@@ -17,9 +17,9 @@ Partial Friend Class frmTanafuda
         Dim fp As Short
         Dim strHtmlLine(60) As String 'HTML 行
         Dim strMFontFamily(6) As String 'HTML font-family
-        Dim strMFontStyle1(6) As String 'HTML font-style font-weight
+        Dim strCssFontStyle(6) As String 'HTML font-style font-weight
         Dim strMFontAlign(5) As String 'HTML text-align
-        Dim strLogoAlign As String 'HTML test-align
+        Dim strLogoAlign As String 'HTML text-align
         Dim i As Integer 'HTML 行数
         Dim imax As Integer 'HTML 行数
         Dim lngJanWidth As Integer 'JAN 画像幅
@@ -41,10 +41,9 @@ Partial Friend Class frmTanafuda
         Dim strCardWidth As String
         Dim strCardPadding As String
         Dim strYMark As String
-        Dim Exception As Exception
+        Dim ex As Exception
 
         Dim strMark As String
-        Dim strMFontSize As String
 
         '' Init Var.
         strLogoAlign = ""
@@ -64,7 +63,6 @@ Partial Friend Class frmTanafuda
         strCardWidth = ""
         strYMark = ""
         strMark = ""
-        strMFontSize = ""
 
         System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
 
@@ -302,7 +300,7 @@ Partial Friend Class frmTanafuda
                 Case 2
                     strAlt = ""
             End Select
-            '型番部分
+            'バーコード部分
             Select Case mdlCapricorn.bytBarCode
                 Case 1
                     strBarCode = GetBarCodeIMG("4567891234540", mdlCapricorn.intJanImageHeight)
@@ -341,16 +339,16 @@ Partial Friend Class frmTanafuda
 
 
                     Case "太字"
-                        strMFontStyle1(i) = "normal normal bold "
+                        strCssFontStyle(i) = "normal normal bold "
 
                     Case "斜体"
-                        strMFontStyle1(i) = "italic normal normal "
+                        strCssFontStyle(i) = "italic normal normal "
 
                     Case "両方"
-                        strMFontStyle1(i) = "italic normal bold "
+                        strCssFontStyle(i) = "italic normal bold "
 
                     Case "通常"
-                        strMFontStyle1(i) = "normal normal normal "
+                        strCssFontStyle(i) = "normal normal normal "
                 End Select
 
             Next i
@@ -435,7 +433,7 @@ Partial Friend Class frmTanafuda
             i = i + 1
             strHtmlLine(i) = ("        border-style:none;}")
             i = i + 1
-            strHtmlLine(i) = "td.area0 {font:" & strMFontStyle1(0) & mdlCapricorn.strMFontSize(0) & " " & strMFontFamily(0) & ";"
+            strHtmlLine(i) = "td.area0 {font:" & strCssFontStyle(0) & mdlCapricorn.strMFontSize(0) & " " & strMFontFamily(0) & ";"
             i = i + 1
             strHtmlLine(i) = "        color:" & mdlCapricorn.strMFontColor(0) & ";"
             i = i + 1
@@ -443,7 +441,7 @@ Partial Friend Class frmTanafuda
             i = i + 1
             strHtmlLine(i) = "        background-color:" & strHeadcolor & ";}"
             i = i + 1
-            strHtmlLine(i) = "td.area1 {font:" & strMFontStyle1(1) & mdlCapricorn.strMFontSize(1) & " " & strMFontFamily(1) & ";"
+            strHtmlLine(i) = "td.area1 {font:" & strCssFontStyle(1) & mdlCapricorn.strMFontSize(1) & " " & strMFontFamily(1) & ";"
             i = i + 1
             strHtmlLine(i) = "        color:" & mdlCapricorn.strMFontColor(1) & ";"
             i = i + 1
@@ -451,7 +449,7 @@ Partial Friend Class frmTanafuda
             i = i + 1
             strHtmlLine(i) = "        background-color:" & mdlCapricorn.strBackColorB & ";}"
             i = i + 1
-            strHtmlLine(i) = "td.area2 {font:" & strMFontStyle1(2) & mdlCapricorn.strMFontSize(2) & " " & strMFontFamily(2) & ";"
+            strHtmlLine(i) = "td.area2 {font:" & strCssFontStyle(2) & mdlCapricorn.strMFontSize(2) & " " & strMFontFamily(2) & ";"
             i = i + 1
             strHtmlLine(i) = "        color:" & mdlCapricorn.strMFontColor(2) & ";"
             i = i + 1
@@ -463,7 +461,7 @@ Partial Friend Class frmTanafuda
             i = i + 1
             ' area30 and area32 use font index 6 but share colour index 3 with the price cell
             ' area31, so the marks always take the price colour.
-            strHtmlLine(i) = "td.area30 {font:" & strMFontStyle1(6) & mdlCapricorn.strMFontSize(6) & " " & strMFontFamily(6) & ";"
+            strHtmlLine(i) = "td.area30 {font:" & strCssFontStyle(6) & mdlCapricorn.strMFontSize(6) & " " & strMFontFamily(6) & ";"
             i = i + 1
             strHtmlLine(i) = "        color:" & mdlCapricorn.strMFontColor(3) & ";"
             i = i + 1
@@ -473,7 +471,7 @@ Partial Friend Class frmTanafuda
 
 
             i = i + 1
-            strHtmlLine(i) = "td.area31 {font:" & strMFontStyle1(3) & mdlCapricorn.strMFontSize(3) & " " & strMFontFamily(3) & ";"
+            strHtmlLine(i) = "td.area31 {font:" & strCssFontStyle(3) & mdlCapricorn.strMFontSize(3) & " " & strMFontFamily(3) & ";"
             i = i + 1
             strHtmlLine(i) = "        color:" & mdlCapricorn.strMFontColor(3) & ";"
             i = i + 1
@@ -483,7 +481,7 @@ Partial Friend Class frmTanafuda
 
 
             i = i + 1
-            strHtmlLine(i) = "td.area32 {font:" & strMFontStyle1(6) & mdlCapricorn.strMFontSize(6) & " " & strMFontFamily(6) & ";"
+            strHtmlLine(i) = "td.area32 {font:" & strCssFontStyle(6) & mdlCapricorn.strMFontSize(6) & " " & strMFontFamily(6) & ";"
             i = i + 1
             strHtmlLine(i) = "        color:" & mdlCapricorn.strMFontColor(3) & ";"
             i = i + 1
@@ -492,7 +490,7 @@ Partial Friend Class frmTanafuda
             strHtmlLine(i) = "        background-color:" & mdlCapricorn.strBackColorB & ";}"
 
             i = i + 1
-            strHtmlLine(i) = "td.area4 {font:" & strMFontStyle1(4) & mdlCapricorn.strMFontSize(4) & " " & strMFontFamily(4) & ";"
+            strHtmlLine(i) = "td.area4 {font:" & strCssFontStyle(4) & mdlCapricorn.strMFontSize(4) & " " & strMFontFamily(4) & ";"
             i = i + 1
             strHtmlLine(i) = "        color:" & mdlCapricorn.strMFontColor(4) & ";"
             i = i + 1
@@ -500,7 +498,7 @@ Partial Friend Class frmTanafuda
             i = i + 1
             strHtmlLine(i) = "        background-color:" & mdlCapricorn.strBackColorB & ";}"
             i = i + 1
-            strHtmlLine(i) = "td.area5 {font:" & strMFontStyle1(5) & mdlCapricorn.strMFontSize(5) & " " & strMFontFamily(5) & ";"
+            strHtmlLine(i) = "td.area5 {font:" & strCssFontStyle(5) & mdlCapricorn.strMFontSize(5) & " " & strMFontFamily(5) & ";"
             i = i + 1
             strHtmlLine(i) = "        color:" & mdlCapricorn.strMFontColor(5) & ";"
             i = i + 1
@@ -600,7 +598,7 @@ Partial Friend Class frmTanafuda
             Next i
             FileClose(fp)
             System.Windows.Forms.Cursor.Current = Cursors.Default
-        Catch Exception
+        Catch ex
             ' The cursor is restored on both paths, because the wait cursor is set before the Try.
             System.Windows.Forms.Cursor.Current = Cursors.Default
             MsgBox("エラーが発生しました(frmTanafuda.MakePreviewHtml)" _

@@ -302,8 +302,7 @@ Partial Friend Class frmTanafuda
             strArrHTML(intHtmlRowCount) = "</body></html>"
             intHtmlCount = intHtmlRowCount
             ' ShowExplorer opens this same fixed path, and each run overwrites the previous sheet.
-            Dim strTempPath As String = strAppDataPath & "\temp.html"
-            Call FileOpen(shtPreFN, strTempPath, OpenMode.Output)
+            Call FileOpen(shtPreFN, strAppDataPath & "\temp.html", OpenMode.Output)
             For intHtmlRowCount = 1 To intHtmlCount
                 PrintLine(shtPreFN, strArrHTML(intHtmlRowCount))
                 Application.DoEvents()
