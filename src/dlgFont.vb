@@ -21,7 +21,7 @@ Friend Class dlgFont
         Dim KeyCode As Short = eventArgs.KeyCode
         Dim Shift As Short = eventArgs.KeyData \ &H10000
 		If KeyCode = System.Windows.Forms.Keys.Delete Then
-			KeyCode = 8
+			KeyCode = System.Windows.Forms.Keys.Back
 		End If
 	End Sub
 	
@@ -42,7 +42,7 @@ Friend Class dlgFont
         Dim KeyCode As Short = eventArgs.KeyCode
         Dim Shift As Short = eventArgs.KeyData \ &H10000
 		If KeyCode = System.Windows.Forms.Keys.Delete Then
-			KeyCode = 8
+			KeyCode = System.Windows.Forms.Keys.Back
 		End If
 	End Sub
 	
@@ -71,7 +71,7 @@ Friend Class dlgFont
 	''' already in the list.
 	''' </summary>
 	Private Sub dlgFont_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        Dim FName As String
+        Dim strFontSize As String
 		
 		ShowUpDownNumbers(Me)
 		'フォントのリストを取得
@@ -88,13 +88,13 @@ Friend Class dlgFont
 					cmdColor.Enabled = True
 					cmbAlign.Enabled = True
 					lblFontName.Text = frmTanafuda.lblFontName_Header.Text
-					FName = frmTanafuda.lblFontSize_Header.Text
+					strFontSize = frmTanafuda.lblFontSize_Header.Text
 					' The size text is a number plus a two-character unit, for example "10.5pt"
 					' gives 10.5 and "pt". Text shorter than two characters, or a value outside
 					' the control's range, throws and jumps to the Catch.
-					NUDFontSize.Value = CDec(Strings.Left(FName, Len(FName) - 2))
+					NUDFontSize.Value = CDec(Strings.Left(strFontSize, Len(strFontSize) - 2))
 					' Any suffix other than "mm" is treated as points.
-					If Strings.Right(FName, 2) = "mm" Then
+					If Strings.Right(strFontSize, 2) = "mm" Then
 						cmbTani.Text = "mm"
 					Else
 						cmbTani.Text = "pt"
@@ -112,9 +112,9 @@ Friend Class dlgFont
 					cmdColor.Enabled = True
 					cmbAlign.Enabled = True
 					lblFontName.Text = frmTanafuda.lblFontName_Hinban.Text
-					FName = frmTanafuda.lblFontSize_Hinban.Text
-					NUDFontSize.Value = CDec(Strings.Left(FName, Len(FName) - 2))
-					If Strings.Right(FName, 2) = "mm" Then
+					strFontSize = frmTanafuda.lblFontSize_Hinban.Text
+					NUDFontSize.Value = CDec(Strings.Left(strFontSize, Len(strFontSize) - 2))
+					If Strings.Right(strFontSize, 2) = "mm" Then
 						cmbTani.Text = "mm"
 					Else
 						cmbTani.Text = "pt"
@@ -129,9 +129,9 @@ Friend Class dlgFont
 					cmdColor.Enabled = True
 					cmbAlign.Enabled = True
 					lblFontName.Text = frmTanafuda.lblFontName_Hinmei.Text
-					FName = frmTanafuda.lblFontSize_Hinmei.Text
-					NUDFontSize.Value = CDec(Strings.Left(FName, Len(FName) - 2))
-					If Strings.Right(FName, 2) = "mm" Then
+					strFontSize = frmTanafuda.lblFontSize_Hinmei.Text
+					NUDFontSize.Value = CDec(Strings.Left(strFontSize, Len(strFontSize) - 2))
+					If Strings.Right(strFontSize, 2) = "mm" Then
 						cmbTani.Text = "mm"
 					Else
 						cmbTani.Text = "pt"
@@ -146,9 +146,9 @@ Friend Class dlgFont
 					cmdColor.Enabled = True
 					cmbAlign.Enabled = True
 					lblFontName.Text = frmTanafuda.lblFontName_Kingaku.Text
-					FName = frmTanafuda.lblFontSize_Kingaku.Text
-					NUDFontSize.Value = CDec(Strings.Left(FName, Len(FName) - 2))
-					If Strings.Right(FName, 2) = "mm" Then
+					strFontSize = frmTanafuda.lblFontSize_Kingaku.Text
+					NUDFontSize.Value = CDec(Strings.Left(strFontSize, Len(strFontSize) - 2))
+					If Strings.Right(strFontSize, 2) = "mm" Then
 						cmbTani.Text = "mm"
 					Else
 						cmbTani.Text = "pt"
@@ -163,9 +163,9 @@ Friend Class dlgFont
 					cmdColor.Enabled = True
 					cmbAlign.Enabled = True
 					lblFontName.Text = frmTanafuda.lblFontName_Tax.Text
-					FName = frmTanafuda.lblFontSize_Tax.Text
-					NUDFontSize.Value = CDec(Strings.Left(FName, Len(FName) - 2))
-					If Strings.Right(FName, 2) = "mm" Then
+					strFontSize = frmTanafuda.lblFontSize_Tax.Text
+					NUDFontSize.Value = CDec(Strings.Left(strFontSize, Len(strFontSize) - 2))
+					If Strings.Right(strFontSize, 2) = "mm" Then
 						cmbTani.Text = "mm"
 					Else
 						cmbTani.Text = "pt"
@@ -180,9 +180,9 @@ Friend Class dlgFont
 					cmdColor.Enabled = True
 					cmbAlign.Enabled = True
 					lblFontName.Text = frmTanafuda.lblFontName_Alt.Text
-					FName = frmTanafuda.lblFontSize_Alt.Text
-					NUDFontSize.Value = CDec(Strings.Left(FName, Len(FName) - 2))
-					If Strings.Right(FName, 2) = "mm" Then
+					strFontSize = frmTanafuda.lblFontSize_Alt.Text
+					NUDFontSize.Value = CDec(Strings.Left(strFontSize, Len(strFontSize) - 2))
+					If Strings.Right(strFontSize, 2) = "mm" Then
 						cmbTani.Text = "mm"
 					Else
 						cmbTani.Text = "pt"
@@ -202,9 +202,9 @@ Friend Class dlgFont
 
 					lblFontName.Text = frmTanafuda.lblFontName_YMark.Text
 					List1.Text = lblFontName.Text
-					FName = frmTanafuda.lblFontSize_YMark.Text
-					NUDFontSize.Value = CDec(Strings.Left(FName, Len(FName) - 2))
-					If Strings.Right(FName, 2) = "mm" Then
+					strFontSize = frmTanafuda.lblFontSize_YMark.Text
+					NUDFontSize.Value = CDec(Strings.Left(strFontSize, Len(strFontSize) - 2))
+					If Strings.Right(strFontSize, 2) = "mm" Then
 						cmbTani.Text = "mm"
 					Else
 						cmbTani.Text = "pt"
@@ -217,9 +217,9 @@ Friend Class dlgFont
 					cmdColor.Enabled = True
 					cmbAlign.Enabled = True
 					lblFontName.Text = frmNefuda.lblCFontName_0.Text
-					FName = frmNefuda.lblCFontSize_0.Text
-					NUDFontSize.Value = CDec(Strings.Left(FName, Len(FName) - 2))
-					If Strings.Right(FName, 2) = "mm" Then
+					strFontSize = frmNefuda.lblCFontSize_0.Text
+					NUDFontSize.Value = CDec(Strings.Left(strFontSize, Len(strFontSize) - 2))
+					If Strings.Right(strFontSize, 2) = "mm" Then
 						cmbTani.Text = "mm"
 					Else
 						cmbTani.Text = "pt"
@@ -234,9 +234,9 @@ Friend Class dlgFont
 					cmdColor.Enabled = True
 					cmbAlign.Enabled = True
 					lblFontName.Text = frmNefuda.lblCFontName_1.Text
-					FName = frmNefuda.lblCFontSize_1.Text
-					NUDFontSize.Value = CDec(Strings.Left(FName, Len(FName) - 2))
-					If Strings.Right(FName, 2) = "mm" Then
+					strFontSize = frmNefuda.lblCFontSize_1.Text
+					NUDFontSize.Value = CDec(Strings.Left(strFontSize, Len(strFontSize) - 2))
+					If Strings.Right(strFontSize, 2) = "mm" Then
 						cmbTani.Text = "mm"
 					Else
 						cmbTani.Text = "pt"
@@ -251,9 +251,9 @@ Friend Class dlgFont
 					cmdColor.Enabled = True
 					cmbAlign.Enabled = True
 					lblFontName.Text = frmNefuda.lblCFontName_2.Text
-					FName = frmNefuda.lblCFontSize_2.Text
-					NUDFontSize.Value = CDec(Strings.Left(FName, Len(FName) - 2))
-					If Strings.Right(FName, 2) = "mm" Then
+					strFontSize = frmNefuda.lblCFontSize_2.Text
+					NUDFontSize.Value = CDec(Strings.Left(strFontSize, Len(strFontSize) - 2))
+					If Strings.Right(strFontSize, 2) = "mm" Then
 						cmbTani.Text = "mm"
 					Else
 						cmbTani.Text = "pt"
@@ -268,9 +268,9 @@ Friend Class dlgFont
 					cmdColor.Enabled = True
 					cmbAlign.Enabled = True
 					lblFontName.Text = frmNefuda.lblCFontName_3.Text
-					FName = frmNefuda.lblCFontSize_3.Text
-					NUDFontSize.Value = CDec(Strings.Left(FName, Len(FName) - 2))
-					If Strings.Right(FName, 2) = "mm" Then
+					strFontSize = frmNefuda.lblCFontSize_3.Text
+					NUDFontSize.Value = CDec(Strings.Left(strFontSize, Len(strFontSize) - 2))
+					If Strings.Right(strFontSize, 2) = "mm" Then
 						cmbTani.Text = "mm"
 					Else
 						cmbTani.Text = "pt"
@@ -285,9 +285,9 @@ Friend Class dlgFont
 					cmdColor.Enabled = True
 					cmbAlign.Enabled = True
 					lblFontName.Text = frmNefuda.lblCFontName_4.Text
-					FName = frmNefuda.lblCFontSize_4.Text
-					NUDFontSize.Value = CDec(Strings.Left(FName, Len(FName) - 2))
-					If Strings.Right(FName, 2) = "mm" Then
+					strFontSize = frmNefuda.lblCFontSize_4.Text
+					NUDFontSize.Value = CDec(Strings.Left(strFontSize, Len(strFontSize) - 2))
+					If Strings.Right(strFontSize, 2) = "mm" Then
 						cmbTani.Text = "mm"
 					Else
 						cmbTani.Text = "pt"

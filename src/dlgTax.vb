@@ -86,8 +86,7 @@ OKErr:
         ' CheckedChanged fires on the button losing its check as well, so only the newly checked
         ' one may change the lock.
         If eventSender.Checked Then
-            Dim Index As Short = Option基準.GetIndex(eventSender)
-            Select Case Index
+            Select Case Option基準.GetIndex(eventSender)
                 Case 0
                     Option丸め処理(0).Enabled = True
                     Option丸め処理(1).Enabled = True
